@@ -1,0 +1,66 @@
+''' <summary>
+''' Entity record for a security resource. Navigation collections are Overridable so Entity
+''' Framework can substitute lazy-loading proxies for them.
+''' </summary>
+Public Class TSC_RESOURCES
+
+#Region "Properties Scalar"
+    Public Property RSC_ID As Long
+    Public Property RSC_NAME As String
+    Public Property RSC_DESCRIPTION As String
+    Public Property RSC_CREATED_BY As String
+    Public Property RSC_CREATED_ON As DateTime
+    Public Property RSC_MODIFIED_BY As String
+    Public Property RSC_MODIFIED_ON As DateTime
+    Public Property RSC_VERSION As Long
+    Public Property RSC_DELETED As String
+    ''' <summary>
+    ''' Nullable, so a resource may exist without a type; callers must check HasValue before
+    ''' reading the value.
+    ''' </summary>
+    Public Property RCS_TYPE_ID As Nullable(Of Long)
+
+#End Region
+
+#Region "Relationships"
+    ''' <summary>
+    ''' Starts as an empty HashSet, so a newly constructed resource never has a Nothing
+    ''' collection to add to.
+    ''' </summary>
+    Public Overridable Property TSC_GROUP_RESOURCES As ICollection(Of TSC_GROUP_RESOURCES) = New HashSet(Of TSC_GROUP_RESOURCES)
+
+#End Region
+End Class
+
+''' <summary>
+''' Entity record for a system user. Each membership collection starts empty so new users can be
+''' linked before saving.
+''' </summary>
+Public Class TSC_USERS
+
+#Region "Properties Scalar"
+    Public Property USR_ID As Long
+    Public Property USR_NAME As String
+    Public Property USR_PASSWORD As String
+    Public Property USR_DESCRIPTION As String
+    Public Property USR_CREATED_BY As String
+    Public Property USR_CREATED_ON As DateTime
+    Public Property USR_MODIFIED_BY As String
+    Public Property USR_MODIFIED_ON As DateTime
+    Public Property USR_VERSION As Long
+    Public Property USR_DELETED As String
+    Public Property USR_PWCHANGE_ON As Nullable(Of DateTime)
+    Public Property USR_LOCKED As String
+
+#End Region
+
+#Region "Relationships"
+    Public Overridable Property TSC_DEPOT_MEMBERS As ICollection(Of TSC_DEPOT_MEMBERS) = New HashSet(Of TSC_DEPOT_MEMBERS)
+    Public Overridable Property TSC_OWNER_MEMBERS As ICollection(Of TSC_OWNER_MEMBERS) = New HashSet(Of TSC_OWNER_MEMBERS)
+    Public Overridable Property TMT_TASKS As ICollection(Of TMT_TASKS) = New HashSet(Of TMT_TASKS)
+    Public Overridable Property TMT_PRINTER_USERS As ICollection(Of TMT_PRINTER_USERS) = New HashSet(Of TMT_PRINTER_USERS)
+    Public Overridable Property TSC_GROUP_MEMBERS As ICollection(Of TSC_GROUP_MEMBERS) = New HashSet(Of TSC_GROUP_MEMBERS)
+#End Region
+
+
+End Class

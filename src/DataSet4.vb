@@ -1,0 +1,4 @@
+Partial Class DataSet4
+
+
+End Class

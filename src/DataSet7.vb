@@ -1,0 +1,2 @@
+Partial Class DataSet7
+End Class
