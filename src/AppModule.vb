@@ -63,6 +63,41 @@ Module AppModule
     Public WebProxy As IWebProxy
 
 
+    <STAThread>
+    Public Sub Main()
+        Application.EnableVisualStyles()
+        InitializeConnection()
+        Dim ctx As New SWSecure.SecurityContext
+        _LoginForm = New LoginFrm(ctx)
+        _MenuFrm = New MDIParent1(ctx)
+        Application.Run(_MenuFrm)
+    End Sub
+
+    ''' <summary>
+    ''' The configuration, the metadata file (copied from MetadataEntityFile when that is a URL) and the
+    ''' node's connect descriptor give the ContextInbound connection string.
+    ''' </summary>
+    Public Sub InitializeConnection()
+        InitializeAppConfiguration()
+        GetInfoMetadataEntityHttp()
+        Dim ds As New DataSet
+        ds.ReadXml(MetadataEntityInfo)
+        dtMetadataEntity = ds.Tables(0)
+        LoadConnection(False)
+        AddUpdateConnectionStrings("ContextInbound", NodeConnectionString)
+        ReloadConfiguration()
+    End Sub
+
+    ''' <summary>
+    ''' Mono's RefreshSection keeps the configuration read first, so the connection string just saved
+    ''' would be seen only at the next start; its cached configuration is dropped and read again.
+    ''' </summary>
+    Private Sub ReloadConfiguration()
+        Dim ConfigSystem = GetType(ConfigurationManager).GetField("configSystem", BindingFlags.NonPublic Or BindingFlags.Static)?.GetValue(Nothing)
+        ConfigSystem?.GetType().GetField("cfg", BindingFlags.NonPublic Or BindingFlags.Instance)?.SetValue(ConfigSystem, Nothing)
+    End Sub
+
+
     Public Sub AddUpdateAppSettings(key As String, value As String)
         Try
             Dim configFile As Configuration = ConfigurationManager.OpenExeConfiguration(ConfigurationUserLevel.None)
@@ -164,7 +199,7 @@ Module AppModule
                     connectionSection.SectionInformation.UnprotectSection()
                 End If
                 connectionSection.SectionInformation.ForceSave = True
-                appconfig.Save()
+                appconfig.Save(ConfigurationSaveMode.Full)
             End If
             Dim settingsSection As AppSettingsSection = DirectCast(appconfig.GetSection("appSettings"), AppSettingsSection)
             If (Not (settingsSection.ElementInformation.IsLocked) And Not (settingsSection.SectionInformation.IsLocked)) Then
@@ -175,7 +210,7 @@ Module AppModule
                     settingsSection.SectionInformation.UnprotectSection()
                 End If
                 settingsSection.SectionInformation.ForceSave = True
-                appconfig.Save()
+                appconfig.Save(ConfigurationSaveMode.Full)
             End If
         Catch ex As Exception
             Throw ex

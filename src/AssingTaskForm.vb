@@ -572,6 +572,10 @@ Public Class AssingTaskForm
             oUser.USR_ID = otmp.USR_ID
             oUser.USR_NAME = otmp.USR_NAME
 
+        ElseIf TypeOf LogInOut Is DataRowView Then
+            ' After a search the terminal grid is bound to a DataTable, so its rows are DataRowViews.
+            oUser = New TSC_USERS With {.USR_ID = LogInOut("USR_ID"), .USR_NAME = LogInOut("USR_NAME")}
+
         ElseIf TypeOf LogInOut Is VRP_CONNECTED_USERS_VO2 Then
             If DgvAllUsersConnected.SelectedRows.Count = 0 Then
                 Return Nothing

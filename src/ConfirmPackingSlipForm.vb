@@ -250,8 +250,8 @@ Public Class ConfirmPackingSlipForm
     Private Sub BtnReceivePartial_Click(sender As Object, e As EventArgs) Handles BtnReceivePartial.Click
         Try
 
-            ' The service check runs before the user is asked; a False result ends the click here
-            ' without a message from this form.
+            ' The service check runs before the user is asked; a refusal throws its reason, which
+            ' the Catch below shows.
             If Not ServiceInbound.TinPackingSlipConfirmVld(PackingSlip.TPS_ID, "N", ctx.UserName) Then
                 Exit Try
             End If

@@ -443,7 +443,7 @@ Partial Class FindTmtItemsForm
         Me.DgvAddedItem.Dock = System.Windows.Forms.DockStyle.Fill
         Me.DgvAddedItem.Location = New System.Drawing.Point(3, 25)
         Me.DgvAddedItem.Name = "DgvAddedItem"
-        Me.DgvAddedItem.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.DgvAddedItem.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.DgvAddedItem.Size = New System.Drawing.Size(682, 124)
         Me.DgvAddedItem.TabIndex = 1
         '

@@ -225,7 +225,8 @@ Public Class FindTmtItemsForm
             DataGridView1.DataSource = New List(Of VMT_ITEMS_VO1)
             ApplyCustomStyleDG1()
 
-            DgvAddedItem.DataSource = New List(Of VMT_ITEMS_VO1)
+            ' The basket stays bound to l, so its styled columns (the editable quantity) stay too.
+            DgvAddedItem.DataSource = New BindingSource With {.DataSource = l, .AllowNew = False}
             ApplyCustomStyleDG2()
 
         Catch ex As Exception
@@ -356,8 +357,8 @@ Public Class FindTmtItemsForm
                 End If
             Next
 
-            ' The grid is rebound to a new array each time so it shows the current contents of l.
-            DgvAddedItem.DataSource = l.ToArray
+            ' The binding is refreshed each time so the grid shows the current contents of l.
+            CType(DgvAddedItem.DataSource, BindingSource).ResetBindings(False)
 
             Using rm = New Resources.ResXResourceSet(My.Resources.langFile)
 
@@ -380,7 +381,7 @@ Public Class FindTmtItemsForm
                 hItems.Remove(at.MAI_ID)
                 l.Remove(at)
             Next
-            DgvAddedItem.DataSource = l.ToArray
+            CType(DgvAddedItem.DataSource, BindingSource).ResetBindings(False)
 
             Using rm = New Resources.ResXResourceSet(My.Resources.langFile)
                 TlsAddToList.Text = rm.GetString("AppRowCountLbl") & CStr(DgvAddedItem.RowCount)

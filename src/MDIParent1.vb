@@ -207,6 +207,10 @@ Public Class MDIParent1
         StatusStrip.Visible = StatusBarToolStripMenuItem.Checked
     End Sub
 
+    Private Sub ToolBarToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolBarToolStripMenuItem.Click
+        ToolStrip.Visible = ToolBarToolStripMenuItem.Checked
+    End Sub
+
     Private Sub CascadeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CascadeToolStripMenuItem.Click
         LayoutMdi(MdiLayout.Cascade)
     End Sub

@@ -1,5 +1,4 @@
 Imports SWSecure
-Imports NorroNor.IServiceInbound
 Imports Microsoft.Reporting.WinForms
 Imports System.ComponentModel
 

@@ -170,7 +170,7 @@ Public Class PrintPackingSlipInboundNoSerialForm
             ReportViewer1.LocalReport.DataSources.Add(rds2)
 
             'reportDataSource 3: datos del propietario
-            Dim _Owner As New List(Of TMT_OWNERS)
+            Dim _Owner As New List(Of SWSecure.TMT_OWNERS)
             ' Owner data comes from the security context, not from TPS_OWNER_ID in the row.
             _Owner.Add(ctx.Owner)
             Dim rdsOwner As New ReportDataSource("DataSet3", _Owner)

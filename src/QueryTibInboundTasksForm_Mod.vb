@@ -98,7 +98,7 @@ Public Class QueryTibInboundTasksForm_Mod
         End Try
     End Sub
 
-    Public Sub LoadBotonesPersonalizados()
+    Public Sub LoadBotonesPersonalizados() Implements CCLControls.CCLIDatagridControl.LoadBotonesPersonalizados
 
         Try
             ' Each name here must match a Case in CCLClickBotonesMenuItems, or its click does
@@ -121,7 +121,7 @@ Public Class QueryTibInboundTasksForm_Mod
         End Try
     End Sub
 
-    Public Sub LoadColumnas()
+    Public Sub LoadColumnas() Implements CCLControls.CCLIDatagridControl.LoadColumnas
 
         Try
             ' GetTasksIds and the menu handlers read the cell by the name TSK_ID, so this column
@@ -179,7 +179,7 @@ Public Class QueryTibInboundTasksForm_Mod
     ''' Initialize is passed to CCLPaginacionRegistroInicial. Searches pass True and follow-up
     ''' reloads pass False.
     ''' </summary>
-    Public Sub LoadDatos(Initialize As Boolean)
+    Public Sub LoadDatos(Initialize As Boolean) Implements CCLControls.CCLIDatagridControl.LoadDatos
         Try
             Dim TaskId As Long
             Dim PackingSlip As String
@@ -256,7 +256,7 @@ Public Class QueryTibInboundTasksForm_Mod
         End Try
     End Sub
 
-    Public Sub LoadDetalleColumnasTipoComboBox()
+    Public Sub LoadDetalleColumnasTipoComboBox() Implements CCLControls.CCLIDatagridControl.LoadDetalleColumnasTipoComboBox
         Try
         Catch ex As Exception
 
@@ -272,7 +272,7 @@ Public Class QueryTibInboundTasksForm_Mod
             ' The user submenu is rebuilt on each menu open. Clearing it first keeps items from an
             ' earlier row from piling up under the same names.
             CType(CCLDatagridControl1.CCLMenu.Items("UserToolStripMenuItem"), ToolStripMenuItem).DropDownItems.Clear()
-            For Each entity In ServiceInbound.VscUsersTaskVo1GetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Util.TaskTypes.IB.ToString)
+            For Each entity As VSC_USERS_TASKS_VO1 In ServiceInbound.VscUsersTaskVo1GetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, Util.TaskTypes.IB.ToString)
                 ' The item whose name matches the row's USR_NAME is added checked. The label shows
                 ' USR_NAME, then QTY_TASKS, then TOTAL_QTY_TASKS in brackets, for example "OPER1 3
                 ' [10]".
@@ -396,7 +396,7 @@ Public Class QueryTibInboundTasksForm_Mod
                             End If
                         End Using
                     Catch ex As Exception
-                        Throw
+                        MessageBox.Show(ex.Message, Util.GetResxMessage("AppMsgBoxAlertTitle"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
 
                     End Try
                 Case "TlsCompleteTask"
@@ -417,8 +417,10 @@ Public Class QueryTibInboundTasksForm_Mod
                     Try
                         ' The cancel check runs for the clicked row only. The cancel call that
                         ' follows covers every selected row through GetTasksIds. When the check
-                        ' returns False, nothing happens and no message is shown.
-                        If ServiceInbound.SpTasksCancelVld(Row("TSK_ID")) Then
+                        ' returns False, the refusal is shown.
+                        If Not ServiceInbound.SpTasksCancelVld(Row("TSK_ID")) Then
+                            MessageBox.Show(Util.GetResxMessage("TibInboundTasksMsgBoxWarning2Alert"), Util.GetResxMessage("TibInboundTasksMsgBoxNotValidAlert"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+                        Else
                             Using Rs = New Resources.ResXResourceSet(My.Resources.langFile)
                                 If MessageBox.Show(Rs.GetString("TmtTasksCancelAlert"), Rs.GetString("AppMsgBoxAlertTitle"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.Yes Then
                                     Me.Cursor = Cursors.WaitCursor
@@ -463,7 +465,7 @@ Public Class QueryTibInboundTasksForm_Mod
                     ' With late binding, a nonzero TSK_USER_ID counts as True. The state check
                     ' below therefore runs only when the row already has a user id other than
                     ' zero.
-                    If RowTaskUser("TSK_USER_ID") Then
+                    If Not IsDBNull(RowTaskUser("TSK_USER_ID")) AndAlso RowTaskUser("TSK_USER_ID") Then
                         ' Reassigning is allowed only while TSK_STATE is PE, AC or PS. Any other
                         ' state shows a warning and changes nothing.
                         If Not (RowTaskUser("TSK_STATE") = "PE" Or RowTaskUser("TSK_STATE") = "AC" Or RowTaskUser("TSK_STATE") = "PS") Then

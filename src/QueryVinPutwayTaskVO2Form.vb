@@ -95,7 +95,7 @@ Public Class QueryVinPutwayTaskVO2Form
         End Try
     End Sub
 
-    Public Sub LoadDatos(Initialize As Boolean)
+    Public Sub LoadDatos(Initialize As Boolean) Implements CCLControls.CCLIDatagridControl.LoadDatos
         Try
             ' The button is disabled during the load so a second click cannot start an overlapping
             ' query; Finally re-enables it even when the service throws.
@@ -103,12 +103,11 @@ Public Class QueryVinPutwayTaskVO2Form
             Cursor.Current = Cursors.WaitCursor
             ' Dates go to the service as the pickers' Short-format text, not as DateTime values,
             ' so the string it receives follows the current culture's short date pattern.
-            CCLDatagridControl1.DataSource = ServiceInbound.VinPutwayTaskVo2GetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, DtpDateFrom.Text, DtpDateTo.Text,
-                                                                                  CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize), CCLDatagridControl1.CCLPaginacionCantidadRegistros, CCLDatagridControl1.CCLOrdenamiento())
+            CCLDatagridControl1.DataSource(ServiceInbound.VinPutwayTaskVo2GetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, DtpDateFrom.Text, DtpDateTo.Text,
+                                                                                  CCLDatagridControl1.CCLPaginacionRegistroInicial(Initialize), CCLDatagridControl1.CCLPaginacionCantidadRegistros, CCLDatagridControl1.CCLOrdenamiento()), ServiceInbound.VinPutwayTaskVo2GetListCount(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, DtpDateFrom.Text, DtpDateTo.Text))
             ' The count takes the same owner, depot and date filters as the list but no paging or
             ' sort; both calls must keep identical filters or the pager total will not match the
             ' rows.
-            CCLDatagridControl1.CantidadTotalFilasEstimadas = ServiceInbound.VinPutwayTaskVo2GetListCount(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, DtpDateFrom.Text, DtpDateTo.Text)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         Finally
@@ -120,7 +119,7 @@ Public Class QueryVinPutwayTaskVO2Form
     ''' <summary>
     ''' Required by CCLIDatagridControl; no column here uses a combo box.
     ''' </summary>
-    Public Sub LoadDetalleColumnasTipoComboBox() Implements CCLControls.CCLIDatagridControl.LoadDetalleColumnas
+    Public Sub LoadDetalleColumnasTipoComboBox() Implements CCLControls.CCLIDatagridControl.LoadDetalleColumnasTipoComboBox
         Try
         Catch ex As Exception
         End Try

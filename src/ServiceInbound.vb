@@ -75,13 +75,13 @@ Friend Class ServiceInbound
             End Using
         Catch ex As Exception
             ' Callers receive a plain Exception holding only the text
-            ' Util.GetInnerExceptionMessage builds from the inner exception. The caught exception
+            ' Util.GetInnerExceptionMessage builds from the innermost exception. The caught exception
             ' is not attached as InnerException and its type is not kept.
-            Throw New Exception(Util.GetInnerExceptionMessage(ex.InnerException))
+            Throw New Exception(Util.GetInnerExceptionMessage(ex))
         End Try
     End Sub
 
-    Function TibInboundOrdersGetById(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal OrderId As Long) As VIB_INBOUND_ORDERS_VO1 Implements IServiceInbound.TibInboundOrdersGetById
+    Function TibInboundOrdersGetById(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal OrderId As Long) As VIB_INBOUND_ORDERS_VO1
         Try
             Using _dbContext As New Models.ContextInbound
                 Dim _dao As New TibInboundOrdersDao(_dbContext)
@@ -480,11 +480,7 @@ Friend Class ServiceInbound
 
 #Region "ENABLE"
 
-    ''' <summary>
-    ''' This and the other Sp* task members below are not part of IServiceInbound. Only code holding
-    ''' a ServiceInbound reference can call them.
-    ''' </summary>
-    Function SpTasksPriorityChangeVld(ByVal TaskId As Long, ByVal Value As Long) As Boolean
+    Function SpTasksPriorityChangeVld(ByVal TaskId As Long, ByVal Value As Long) As Boolean Implements IServiceInbound.SpTasksPriorityChangeVld
         ' Each Vld function and its matching action open separate contexts, so nothing ties the
         ' check to the later change and the state can move in between.
         Try
@@ -497,7 +493,7 @@ Friend Class ServiceInbound
         End Try
     End Function
 
-    Sub SpTasksPriorityChange(ByVal TaskId As Long, ByVal Value As Long, ByVal User As String)
+    Sub SpTasksPriorityChange(ByVal TaskId As Long, ByVal Value As Long, ByVal User As String) Implements IServiceInbound.SpTasksPriorityChange
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -511,7 +507,7 @@ Friend Class ServiceInbound
         End Try
     End Sub
 
-    Function SpTasksEnableVld(ByVal TaskId As Long) As Boolean
+    Function SpTasksEnableVld(ByVal TaskId As Long) As Boolean Implements IServiceInbound.SpTasksEnableVld
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -522,7 +518,7 @@ Friend Class ServiceInbound
         End Try
     End Function
 
-    Sub SpTasksEnable(ByVal TaskId As Long, ByVal User As String)
+    Sub SpTasksEnable(ByVal TaskId As Long, ByVal User As String) Implements IServiceInbound.SpTasksEnable
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -533,7 +529,7 @@ Friend Class ServiceInbound
         End Try
     End Sub
 
-    Sub SpTasksEnableAll(ByVal TaskId As String, ByVal User As String)
+    Sub SpTasksEnableAll(ByVal TaskId As String, ByVal User As String) Implements IServiceInbound.SpTasksEnableAll
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -549,7 +545,7 @@ Friend Class ServiceInbound
 
 #Region "COMPLETE"
 
-    Function SpTasksCompleteVld(ByVal TaskId As Long) As Boolean
+    Function SpTasksCompleteVld(ByVal TaskId As Long) As Boolean Implements IServiceInbound.SpTasksCompleteVld
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -560,7 +556,7 @@ Friend Class ServiceInbound
         End Try
     End Function
 
-    Sub SpTasksComplete(ByVal TaskId As Long, ByVal User As String)
+    Sub SpTasksComplete(ByVal TaskId As Long, ByVal User As String) Implements IServiceInbound.SpTasksComplete
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -571,7 +567,7 @@ Friend Class ServiceInbound
         End Try
     End Sub
 
-    Sub SpTasksCompleteAll(ByVal TaskId As String, ByVal User As String)
+    Sub SpTasksCompleteAll(ByVal TaskId As String, ByVal User As String) Implements IServiceInbound.SpTasksCompleteAll
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -586,7 +582,7 @@ Friend Class ServiceInbound
 
 #Region "ANULATE"
 
-    Function SpTasksCancelVld(ByVal TaskId As Long) As Boolean
+    Function SpTasksCancelVld(ByVal TaskId As Long) As Boolean Implements IServiceInbound.SpTasksCancelVld
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -597,7 +593,7 @@ Friend Class ServiceInbound
         End Try
     End Function
 
-    Sub SpTasksCancel(ByVal TaskId As Long, ByVal User As String)
+    Sub SpTasksCancel(ByVal TaskId As Long, ByVal User As String) Implements IServiceInbound.SpTasksCancel
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -608,7 +604,7 @@ Friend Class ServiceInbound
         End Try
     End Sub
 
-    Sub SpTasksCancelAll(ByVal TaskId As String, ByVal User As String)
+    Sub SpTasksCancelAll(ByVal TaskId As String, ByVal User As String) Implements IServiceInbound.SpTasksCancelAll
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -621,7 +617,7 @@ Friend Class ServiceInbound
 
 #End Region
 
-    Public Sub SpUserTaskChange(ByVal p_OwnerId As Long, ByVal p_DepotId As Long, ByVal p_TaskId As Long, ByVal p_TaskType As String, ByVal p_EnabledTasks As String, ByVal p_UserId As Long, ByVal p_UName As String)
+    Public Sub SpUserTaskChange(ByVal p_OwnerId As Long, ByVal p_DepotId As Long, ByVal p_TaskId As Long, ByVal p_TaskType As String, ByVal p_EnabledTasks As String, ByVal p_UserId As Long, ByVal p_UName As String) Implements IServiceInbound.SpUserTaskChange
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -632,7 +628,7 @@ Friend Class ServiceInbound
         End Try
     End Sub
 
-    Public Sub SpTasksDivide(ByVal p_tib_id As Long, ByVal p_username As String)
+    Public Sub SpTasksDivide(ByVal p_tib_id As Long, ByVal p_username As String) Implements IServiceInbound.SpTasksDivide
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TmtTasksDao(dbContext)
@@ -696,7 +692,7 @@ Friend Class ServiceInbound
     ''' Validation and TinPackingSlipConfirm each open their own context, so nothing holds the slip
     ''' between the two calls.
     ''' </summary>
-    Public Function TinPackingSlipConfirmVld(ByVal PackingSlipId As Long, ByVal CloseInboundOrder As String, ByVal UName As String) As Boolean
+    Public Function TinPackingSlipConfirmVld(ByVal PackingSlipId As Long, ByVal CloseInboundOrder As String, ByVal UName As String) As Boolean Implements IServiceInbound.TinPackingSlipConfirmVld
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TinPackingSlipDao(dbContext)
@@ -720,7 +716,7 @@ Friend Class ServiceInbound
         End Try
     End Sub
 
-    Public Function TinPackingSlipIsCompleteOrder(ByVal InboundOrderId As Long) As Boolean
+    Public Function TinPackingSlipIsCompleteOrder(ByVal InboundOrderId As Long) As Boolean Implements IServiceInbound.TinPackingSlipIsCompleteOrder
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TinPackingSlipDao(dbContext)
@@ -746,7 +742,7 @@ Friend Class ServiceInbound
     ''' The packing slip id comes first here, before OwnerId and DepotId, unlike most members of
     ''' this class.
     ''' </summary>
-    Public Sub SpDeletedPackingSlip(ByVal p_PackingSlipId As Long, ByVal p_OwnerId As Long, ByVal p_DepotId As Long, ByVal p_User As String)
+    Public Sub SpDeletedPackingSlip(ByVal p_PackingSlipId As Long, ByVal p_OwnerId As Long, ByVal p_DepotId As Long, ByVal p_User As String) Implements IServiceInbound.SpDeletedPackingSlip
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TinPackingSlipDao(dbContext)
@@ -775,7 +771,7 @@ Friend Class ServiceInbound
 #Region "Inbound PACKING SLIP LINES"
 
     ''' <remarks>17/09/2016</remarks>
-    Function TinPackingSlipLinesGetList(ByVal PackingSlipId As Long) As List(Of Models.TIN_PACKING_SLIPLINES)
+    Function TinPackingSlipLinesGetList(ByVal PackingSlipId As Long) As List(Of Models.TIN_PACKING_SLIPLINES) Implements IServiceInbound.TinPackingSlipLinesGetList
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TinPackingSlipLinesDao(dbContext)
@@ -787,7 +783,7 @@ Friend Class ServiceInbound
     End Function
 
 
-    Function TinPackingSlipLinesGetListVo1(ByVal PackingSlipId As Long) As List(Of VIN_PACKING_SLIPLINES_VO1)
+    Function TinPackingSlipLinesGetListVo1(ByVal PackingSlipId As Long) As List(Of VIN_PACKING_SLIPLINES_VO1) Implements IServiceInbound.TinPackingSlipLinesGetListVo1
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TinPackingSlipLinesDao(dbContext)
@@ -798,7 +794,7 @@ Friend Class ServiceInbound
         End Try
     End Function
 
-    Function TinPackingSlipLinesGetListVo1_2(ByVal PackingSlipId As Long, ByVal InOrderId As Long) As List(Of VIN_PACKING_SLIPLINES_VO1)
+    Function TinPackingSlipLinesGetListVo1_2(ByVal PackingSlipId As Long, ByVal InOrderId As Long) As List(Of VIN_PACKING_SLIPLINES_VO1) Implements IServiceInbound.TinPackingSlipLinesGetListVo1_2
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TinPackingSlipLinesDao(dbContext)
@@ -809,7 +805,7 @@ Friend Class ServiceInbound
         End Try
     End Function
 
-    Function TinPackingSlipLinesGetListVo2(ByVal PackingSlipId As Long, ByVal OrderId As Long) As List(Of TIN_PACKING_SLIPLINES_VO2)
+    Function TinPackingSlipLinesGetListVo2(ByVal PackingSlipId As Long, ByVal OrderId As Long) As List(Of TIN_PACKING_SLIPLINES_VO2) Implements IServiceInbound.TinPackingSlipLinesGetListVo2
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TinPackingSlipLinesDao(dbContext)
@@ -997,7 +993,7 @@ Friend Class ServiceInbound
     ''' o comes from outside this context, and the DAO Update decides how it is tracked. SaveChanges
     ''' then writes whatever was staged, and the returned entity belongs to a disposed context.
     ''' </summary>
-    Function TinPutawayTasksUpdate(ByVal o As Models.TIN_PUTAWAY_TASKS, ByVal UName As String) As Models.TIN_PUTAWAY_TASKS Implements IServiceInbound.TinPutwayTasksUpdate
+    Function TinPutawayTasksUpdate(ByVal o As Models.TIN_PUTAWAY_TASKS, ByVal UName As String) As Models.TIN_PUTAWAY_TASKS Implements IServiceInbound.TinPutawayTasksUpdate
         Try
             Using dbContext As New Models.ContextInbound
                 Dim dao As New TinPutawayTasksDao(dbContext)
@@ -1292,8 +1288,8 @@ Friend Class ServiceInbound
     Public Sub TobInterfaceExecuteImportOrders(ByVal Uid As Decimal, ByVal UName As String, ByRef InsertedRows As Integer?, ByRef ReadRows As Integer?) Implements IServiceInbound.TobInterfaceExecuteImportOrders
         Using dbContext As New Models.ContextInbound
             Dim dao As New TibInboundOrdersDao(dbContext)
-            ' InsertedRows and ReadRows reach the caller only if ExecuteImportOrders takes them
-            ' ByRef and assigns them. Otherwise they keep the caller's values, possibly Nothing.
+            ' ExecuteImportOrders takes InsertedRows and ReadRows ByRef and sets them from the
+            ' procedure's counts; a count the procedure leaves null keeps the caller's value.
             dao.ExecuteImportOrders(Uid, UName, InsertedRows, ReadRows)
         End Using
 
@@ -1410,12 +1406,10 @@ Friend Class ServiceInbound
                                     , ByVal DateTo As Date?) As Long Implements IServiceInbound.VinPutwayTaskVo2GetListCount
         Try
             Using dbContext As New Models.ContextInbound
-                Dim dao As New TinPutawayTasksDao(dbContext)
-                Return dao.GetByCountFilter(OwnerId, DepotId _
+                Dim dao As New VinPutawayTaskDao(dbContext)
+                Return dao.GetListCount(OwnerId, DepotId _
                                     , DateFrom _
-                                    , DateTo, Nothing, Nothing _
-                                    , Nothing, Nothing, Nothing, Nothing, Nothing, Nothing _
-                                    , Nothing, Nothing, Nothing, Nothing, Nothing)
+                                    , DateTo)
             End Using
         Catch ex As Exception
             Throw
