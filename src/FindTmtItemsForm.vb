@@ -280,7 +280,7 @@ Public Class FindTmtItemsForm
     End Sub
 
     Private Sub BtnCancel_Click_1(sender As Object, e As EventArgs) Handles BtnCancel.Click
-        Me.Close()
+        BtnCancel_Click(sender, e)
     End Sub
 
     Private Sub BtnSelect_Click(sender As Object, e As EventArgs) Handles BtnSelect.Click

@@ -8,6 +8,12 @@ Public Class GridTests
     Implements IDisposable
 
     Private ReadOnly Runner As System.Threading.SynchronizationContext = System.Threading.SynchronizationContext.Current
+    Private ReadOnly Watch As New Timer With {.Interval = 50}
+    ''' <summary>
+    ''' The texts of the message boxes the screens showed; each box is closed, so an error fails the
+    ''' test instead of waiting for a click.
+    ''' </summary>
+    Private ReadOnly Shown As New List(Of String)
 
     ''' <summary>
     ''' The Windows Forms context on the test thread, as in the program, so that the screens' background
@@ -15,9 +21,17 @@ Public Class GridTests
     ''' </summary>
     Public Sub New()
         System.Threading.SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+        AddHandler Watch.Tick, Sub()
+                                   For Each Box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
+                                       Shown.Add(CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box)))
+                                       Box.Close()
+                                   Next
+                               End Sub
+        Watch.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Watch.Dispose()
         System.Threading.SynchronizationContext.SetSynchronizationContext(Runner)
     End Sub
 
@@ -27,62 +41,44 @@ Public Class GridTests
             .Depot = New SWSecure.TMT_DEPOTS With {.DPT_ID = 1}, .Plant = New SWSecure.TMT_PLANTS With {.PLT_ID = 1}}
     End Function
 
-    ''' <summary>
-    ''' Runs an action on the screen; a message box it opens is closed and its text returned, so an
-    ''' error fails the test instead of waiting for a click.
-    ''' </summary>
-    Private Shared Function Run(Action As Action) As String
-        Dim Shown As String = Nothing
-        Using Watch As New Timer With {.Interval = 50}
-            AddHandler Watch.Tick, Sub()
-                                       For Each Box In Application.OpenForms.Cast(Of Form)().Where(Function(f) f.GetType().Name = "MessageBoxForm").ToList()
-                                           Shown = CStr(Box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Box))
-                                           Box.Close()
-                                       Next
-                                   End Sub
-            Watch.Start()
-            Action()
-            Application.DoEvents()
-        End Using
-        Return Shown
-    End Function
-
-    Private Shared Sub Pager(Grid As CCLControls.CCLDatagridControl, Text As String)
-        Dim Button = Grid.Controls.OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripButton)()).First(Function(b) b.Text = Text)
-        Assert.Null(Run(Sub() Button.PerformClick()))
+    Private Sub Pager(Grid As CCLControls.CCLDatagridControl, Text As String)
+        Grid.Controls.OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripButton)()).First(Function(b) b.Text = Text).PerformClick()
+        Assert.Empty(Shown)
     End Sub
 
-    Private Shared Sub HeaderClick(Grid As CCLControls.CCLDatagridControl, Column As String)
+    Private Sub HeaderClick(Grid As CCLControls.CCLDatagridControl, Column As String)
         Dim View = Grid.CCLDataGridView
-        Dim Click = GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Assert.Null(Run(Sub() Click.Invoke(View, {New DataGridViewCellMouseEventArgs(View.Columns(Column).Index, -1, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})))
+        GetType(DataGridView).GetMethod("OnColumnHeaderMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(View,
+            {New DataGridViewCellMouseEventArgs(View.Columns(Column).Index, -1, 1, 1, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+        Assert.Empty(Shown)
     End Sub
 
     ''' <summary>
     ''' A right-click on the row, then the grid's row menu shown over it.
     ''' </summary>
-    Private Shared Sub OpenMenu(Grid As CCLControls.CCLDatagridControl, RowIndex As Integer)
+    Private Sub OpenMenu(Grid As CCLControls.CCLDatagridControl, RowIndex As Integer)
         Dim View = Grid.CCLDataGridView
-        Dim MouseDown = GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance)
-        Assert.Null(Run(Sub()
-                            MouseDown.Invoke(View, {New DataGridViewCellMouseEventArgs(1, RowIndex, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))})
-                            Grid.CCLMenu.Show(View, New System.Drawing.Point(5, 5))
-                        End Sub))
+        GetType(DataGridView).GetMethod("OnCellMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(View,
+            {New DataGridViewCellMouseEventArgs(1, RowIndex, 1, 1, New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0))})
+        Grid.CCLMenu.Show(View, New System.Drawing.Point(5, 5))
+        Application.DoEvents()
+        Assert.Empty(Shown)
     End Sub
 
     Private Shared Function Column(Grid As CCLControls.CCLDatagridControl, Name As String) As String()
         Return Grid.CCLDataGridView.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(Name).Value)).ToArray()
     End Function
 
-    Private Shared Function OpenProviders() As TmtProvidersForm
+    Private Function OpenProviders() As TmtProvidersForm
         Dim Form As New TmtProvidersForm(Session())
         Form.Show()
         Dim Until = Date.Now.AddSeconds(30)
         Do Until Form.BtnSearch.Enabled OrElse Date.Now > Until
             Application.DoEvents()
         Loop
-        Assert.Null(Run(Sub() Form.CCLDatagridControl1.CCLPaginacionCantidadRegistros = 2))
-        Assert.Null(Run(Sub() Form.BtnSearch.PerformClick()))
+        Form.CCLDatagridControl1.CCLPaginacionCantidadRegistros = 2
+        Form.BtnSearch.PerformClick()
+        Assert.Empty(Shown)
         Return Form
     End Function
 
@@ -125,7 +121,8 @@ Public Class GridTests
         Using Form As New QueryTibInboundTasksForm_Mod(Session())
             Form.Show()
             Form.ChkAllStates.Checked = True
-            Assert.Null(Run(Sub() Form.BtnSearch.PerformClick()))
+            Form.BtnSearch.PerformClick()
+            Assert.Empty(Shown)
             Dim Grid = Form.CCLDatagridControl1
             Dim Ids = Column(Grid, "TSK_ID")
             Dim Users = CType(Grid.CCLMenu.Items("UserToolStripMenuItem"), ToolStripMenuItem).DropDownItems

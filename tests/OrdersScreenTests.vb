@@ -113,6 +113,7 @@ Public Class OrdersScreenTests
         Try
             Screen.CmbProvider.SelectedValue = 1L
             Screen.CmbState.SelectedValue = "PE"
+            Screen.CCLDatagridControl1.CCLPaginacionCantidadRegistros = 1000
             Screen.BtnSearch.PerformClick()
             Dim Expected As List(Of Long)
             Using Context As New ContextInbound

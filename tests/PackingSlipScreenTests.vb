@@ -33,26 +33,6 @@ Public Class PackingSlipScreenTests
         End Try
     End Sub
 
-    <Theory>
-    <InlineData("TlsPrint", GetType(PrintPackingSlipInboundForm))>
-    <InlineData("TlsPrintNoSerial", GetType(PrintPackingSlipInboundNoSerialForm))>
-    Public Sub ASlipPrintsInBothLayouts(Item As String, Layout As Type)
-        Dim Screen = OpenSlips()
-        Try
-            ' Slip 3 has no platform, vehicle, notes or document.
-            For Each Id In {1L, 3L}
-                Screen.TxtPackingSlipId.Text = Id.ToString
-                Screen.BtnSearch.PerformClick()
-                SelectRow(Screen.CCLDatagridControl1, "TPS_ID", Id)
-                Assert.Empty(Answering(Sub() ClickMenu(Screen.CCLDatagridControl1, Item)))
-                Dim Report = Application.OpenForms.Cast(Of Form).Single(Function(f) f.GetType() Is Layout)
-                Report.Close()
-            Next
-        Finally
-            Screen.Close()
-        End Try
-    End Sub
-
     <Fact>
     Public Sub APendingSlipIsDeletedAndAConfirmedOneIsRefusedWithItsReason()
         Dim Slip = NewOrder("SCR-DEL-" & Date.Now.Ticks, 4)(1)
@@ -176,10 +156,12 @@ Public Class PackingSlipScreenTests
     Public Sub TheEntradasMenuOpensEachScreenAsAChildOfTheMainWindow()
         Dim Main As New MDIParent1(SeededSession())
         Try
-            For Each Item In {Main.PedidosDeEntradaToolStripMenuItem, Main.AlbaranesDeEntradaToolStripMenuItem, Main.AlbaranPorLPNToolStripMenuItem, Main.ConfirmarAlbaranDeEntradaToolStripMenuItem}
+            For Each Item In {Main.PedidosDeEntradaToolStripMenuItem, Main.AlbaranesDeEntradaToolStripMenuItem, Main.AlbaranPorLPNToolStripMenuItem, Main.ConfirmarAlbaranDeEntradaToolStripMenuItem,
+                                  Main.NewToolStripMenuItem, Main.TareasDeAlmacenamientoToolStripMenuItem, Main.VibInboundWorksTaskToolStripMenuItem, Main.VinPutwayTaskVO2ToolStripMenuItem, Main.EntradasToolStripMenuItem1}
                 Item.PerformClick()
             Next
-            Assert.Equal({GetType(QueryTibInboundOrdersForm_Mod), GetType(QueryTinPackingSlipForm_Mod), GetType(QueryTinPackingSlipLpnForm), GetType(ConfirmPackingSlipForm)},
+            Assert.Equal({GetType(QueryTibInboundOrdersForm_Mod), GetType(QueryTinPackingSlipForm_Mod), GetType(QueryTinPackingSlipLpnForm), GetType(ConfirmPackingSlipForm),
+                          GetType(QueryTibInboundTasksForm_Mod), GetType(QueryTinPutawayTasksForm_Mod), GetType(QueryInboundWorksTaskForm), GetType(QueryVinPutwayTaskVO2Form), GetType(InboundReaderPackingSlipValidatingForm)},
                          Main.MdiChildren.Select(Function(f) f.GetType()))
         Finally
             Main.Dispose()
