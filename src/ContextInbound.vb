@@ -1,5 +1,5 @@
 Imports System.Data.Entity
-Imports System.Data.Entity.Core.Objects
+Imports Data = System.Data.Entity.Core
 
 ''' <summary>
 ''' Database-first context: the sets map the model's entity types and the functions wrap database
@@ -23,7 +23,7 @@ Public Class ContextInbound
         ' metadata, Entity Framework falls back to Code First. It then reaches this override and
         ' stops with this exception, instead of quietly inferring a model from the classes. Keep
         ' the override as long as the mapping files are the source of the model.
-        Throw New Data.Entity.Infrastructure.UnintentionalCodeFirstException()
+        Throw New Infrastructure.UnintentionalCodeFirstException()
     End Sub
 
     ''' <summary>
@@ -99,86 +99,86 @@ Public Class ContextInbound
     ''' name, unlike PK_MAINTENANCE_SP_TASKSPRIORITY_CHANGE, which takes the same task id and value
     ''' plus P_UNAME.
     ''' </summary>
-    Public Overridable Function PK_MAINTENANCE_SP_TASKSPRIORITY_CHANGE_VLD(p_TASK_ID As Nullable(Of Decimal), p_VALUE As Nullable(Of Decimal), p_MSG As ObjectParameter) As Integer
+    Public Overridable Function PK_MAINTENANCE_SP_TASKSPRIORITY_CHANGE_VLD(p_TASK_ID As Nullable(Of Decimal), p_VALUE As Nullable(Of Decimal), p_MSG As Data.Objects.ObjectParameter) As Integer
         ' With no task id, the parameter is built from the type alone, so a typed Decimal null
         ' reaches the procedure instead of an untyped Nothing that could not be mapped. Zero is a
         ' value, not a missing id, and is sent as 0. Every wrapper below follows this pattern. The
         ' name string and the type must match the parameter of the function import in the model,
         ' or the call fails at run time.
-        Dim p_TASK_IDParameter As ObjectParameter = If(p_TASK_ID.HasValue, New ObjectParameter("P_TASK_ID", p_TASK_ID), New ObjectParameter("P_TASK_ID", GetType(Decimal)))
+        Dim p_TASK_IDParameter As Data.Objects.ObjectParameter = If(p_TASK_ID.HasValue, New Data.Objects.ObjectParameter("P_TASK_ID", p_TASK_ID), New Data.Objects.ObjectParameter("P_TASK_ID", GetType(Decimal)))
 
-        Dim p_VALUEParameter As ObjectParameter = If(p_VALUE.HasValue, New ObjectParameter("P_VALUE", p_VALUE), New ObjectParameter("P_VALUE", GetType(Decimal)))
+        Dim p_VALUEParameter As Data.Objects.ObjectParameter = If(p_VALUE.HasValue, New Data.Objects.ObjectParameter("P_VALUE", p_VALUE), New Data.Objects.ObjectParameter("P_VALUE", GetType(Decimal)))
 
         ' Read the procedure's results from the output ObjectParameters after this returns, not
         ' from the Integer. ExecuteFunction with no result type gives back the provider's
         ' affected-row count, which does not tell whether the change was accepted. The DirectCast
         ' is needed because DbContext implements IObjectContextAdapter explicitly, so
         ' ObjectContext is reachable only through the interface.
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKSPRIORITY_CHANGE_VLD", p_TASK_IDParameter, p_VALUEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKSPRIORITY_CHANGE_VLD", p_TASK_IDParameter, p_VALUEParameter, p_MSG)
     End Function
 
     ''' <summary>
     ''' Same task id and value as the _VLD call, plus the user as P_UNAME. Both numbers are Decimal,
     ''' so a missing one is sent as a typed Decimal null, never as 0.
     ''' </summary>
-    Public Overridable Function PK_MAINTENANCE_SP_TASKSPRIORITY_CHANGE(p_TASK_ID As Nullable(Of Decimal), p_VALUE As Nullable(Of Decimal), p_UNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TASK_IDParameter As ObjectParameter = If(p_TASK_ID.HasValue, New ObjectParameter("P_TASK_ID", p_TASK_ID), New ObjectParameter("P_TASK_ID", GetType(Decimal)))
+    Public Overridable Function PK_MAINTENANCE_SP_TASKSPRIORITY_CHANGE(p_TASK_ID As Nullable(Of Decimal), p_VALUE As Nullable(Of Decimal), p_UNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TASK_IDParameter As Data.Objects.ObjectParameter = If(p_TASK_ID.HasValue, New Data.Objects.ObjectParameter("P_TASK_ID", p_TASK_ID), New Data.Objects.ObjectParameter("P_TASK_ID", GetType(Decimal)))
 
-        Dim p_VALUEParameter As ObjectParameter = If(p_VALUE.HasValue, New ObjectParameter("P_VALUE", p_VALUE), New ObjectParameter("P_VALUE", GetType(Decimal)))
+        Dim p_VALUEParameter As Data.Objects.ObjectParameter = If(p_VALUE.HasValue, New Data.Objects.ObjectParameter("P_VALUE", p_VALUE), New Data.Objects.ObjectParameter("P_VALUE", GetType(Decimal)))
 
         ' The user name goes to the procedure as P_UNAME. Other procedures in this class call the
         ' same thing P_USER or P_USERNAME, so a wrapper copied from another one must keep the name
         ' of its own procedure. Only Nothing becomes a typed null; an empty string passes the
         ' IsNot Nothing test and is sent as a value.
-        Dim p_UNAMEParameter As ObjectParameter = If(p_UNAME IsNot Nothing, New ObjectParameter("P_UNAME", p_UNAME), New ObjectParameter("P_UNAME", GetType(String)))
+        Dim p_UNAMEParameter As Data.Objects.ObjectParameter = If(p_UNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_UNAME", p_UNAME), New Data.Objects.ObjectParameter("P_UNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKSPRIORITY_CHANGE", p_TASK_IDParameter, p_VALUEParameter, p_UNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKSPRIORITY_CHANGE", p_TASK_IDParameter, p_VALUEParameter, p_UNAMEParameter, p_MSG)
     End Function
 
     ''' <summary>
     ''' The _VLD call takes only the task id and p_MSG. Its partner PK_MAINTENANCE_SP_TASKS_ENABLE
     ''' adds the user as P_UNAME.
     ''' </summary>
-    Public Overridable Function PK_MAINTENANCE_SP_TASKS_ENABLE_VLD(p_TASK_ID As Nullable(Of Decimal), p_MSG As ObjectParameter) As Integer
-        Dim p_TASK_IDParameter As ObjectParameter = If(p_TASK_ID.HasValue, New ObjectParameter("P_TASK_ID", p_TASK_ID), New ObjectParameter("P_TASK_ID", GetType(Decimal)))
+    Public Overridable Function PK_MAINTENANCE_SP_TASKS_ENABLE_VLD(p_TASK_ID As Nullable(Of Decimal), p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TASK_IDParameter As Data.Objects.ObjectParameter = If(p_TASK_ID.HasValue, New Data.Objects.ObjectParameter("P_TASK_ID", p_TASK_ID), New Data.Objects.ObjectParameter("P_TASK_ID", GetType(Decimal)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_ENABLE_VLD", p_TASK_IDParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_ENABLE_VLD", p_TASK_IDParameter, p_MSG)
     End Function
 
-    Public Overridable Function PK_MAINTENANCE_SP_TASKS_ENABLE(p_TASK_ID As Nullable(Of Decimal), p_UNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TASK_IDParameter As ObjectParameter = If(p_TASK_ID.HasValue, New ObjectParameter("P_TASK_ID", p_TASK_ID), New ObjectParameter("P_TASK_ID", GetType(Decimal)))
+    Public Overridable Function PK_MAINTENANCE_SP_TASKS_ENABLE(p_TASK_ID As Nullable(Of Decimal), p_UNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TASK_IDParameter As Data.Objects.ObjectParameter = If(p_TASK_ID.HasValue, New Data.Objects.ObjectParameter("P_TASK_ID", p_TASK_ID), New Data.Objects.ObjectParameter("P_TASK_ID", GetType(Decimal)))
 
-        Dim p_UNAMEParameter As ObjectParameter = If(p_UNAME IsNot Nothing, New ObjectParameter("P_UNAME", p_UNAME), New ObjectParameter("P_UNAME", GetType(String)))
+        Dim p_UNAMEParameter As Data.Objects.ObjectParameter = If(p_UNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_UNAME", p_UNAME), New Data.Objects.ObjectParameter("P_UNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_ENABLE", p_TASK_IDParameter, p_UNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_ENABLE", p_TASK_IDParameter, p_UNAMEParameter, p_MSG)
     End Function
 
-    Public Overridable Function PK_MAINTENANCE_SP_TASKS_COMPLETE_VLD(p_TASK_ID As Nullable(Of Decimal), p_MSG As ObjectParameter) As Integer
-        Dim p_TASK_IDParameter As ObjectParameter = If(p_TASK_ID.HasValue, New ObjectParameter("P_TASK_ID", p_TASK_ID), New ObjectParameter("P_TASK_ID", GetType(Decimal)))
+    Public Overridable Function PK_MAINTENANCE_SP_TASKS_COMPLETE_VLD(p_TASK_ID As Nullable(Of Decimal), p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TASK_IDParameter As Data.Objects.ObjectParameter = If(p_TASK_ID.HasValue, New Data.Objects.ObjectParameter("P_TASK_ID", p_TASK_ID), New Data.Objects.ObjectParameter("P_TASK_ID", GetType(Decimal)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_COMPLETE_VLD", p_TASK_IDParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_COMPLETE_VLD", p_TASK_IDParameter, p_MSG)
     End Function
 
-    Public Overridable Function PK_MAINTENANCE_SP_TASKS_COMPLETE(p_TASK_ID As Nullable(Of Decimal), p_UNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TASK_IDParameter As ObjectParameter = If(p_TASK_ID.HasValue, New ObjectParameter("P_TASK_ID", p_TASK_ID), New ObjectParameter("P_TASK_ID", GetType(Decimal)))
+    Public Overridable Function PK_MAINTENANCE_SP_TASKS_COMPLETE(p_TASK_ID As Nullable(Of Decimal), p_UNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TASK_IDParameter As Data.Objects.ObjectParameter = If(p_TASK_ID.HasValue, New Data.Objects.ObjectParameter("P_TASK_ID", p_TASK_ID), New Data.Objects.ObjectParameter("P_TASK_ID", GetType(Decimal)))
 
-        Dim p_UNAMEParameter As ObjectParameter = If(p_UNAME IsNot Nothing, New ObjectParameter("P_UNAME", p_UNAME), New ObjectParameter("P_UNAME", GetType(String)))
+        Dim p_UNAMEParameter As Data.Objects.ObjectParameter = If(p_UNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_UNAME", p_UNAME), New Data.Objects.ObjectParameter("P_UNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_COMPLETE", p_TASK_IDParameter, p_UNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_COMPLETE", p_TASK_IDParameter, p_UNAMEParameter, p_MSG)
     End Function
 
-    Public Overridable Function PK_MAINTENANCE_SP_TASKS_CANCEL_VLD(p_TASK_ID As Nullable(Of Decimal), p_MSG As ObjectParameter) As Integer
-        Dim p_TASK_IDParameter As ObjectParameter = If(p_TASK_ID.HasValue, New ObjectParameter("P_TASK_ID", p_TASK_ID), New ObjectParameter("P_TASK_ID", GetType(Decimal)))
+    Public Overridable Function PK_MAINTENANCE_SP_TASKS_CANCEL_VLD(p_TASK_ID As Nullable(Of Decimal), p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TASK_IDParameter As Data.Objects.ObjectParameter = If(p_TASK_ID.HasValue, New Data.Objects.ObjectParameter("P_TASK_ID", p_TASK_ID), New Data.Objects.ObjectParameter("P_TASK_ID", GetType(Decimal)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_CANCEL_VLD", p_TASK_IDParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_CANCEL_VLD", p_TASK_IDParameter, p_MSG)
     End Function
 
-    Public Overridable Function PK_MAINTENANCE_SP_TASKS_CANCEL(p_TASK_ID As Nullable(Of Decimal), p_UNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TASK_IDParameter As ObjectParameter = If(p_TASK_ID.HasValue, New ObjectParameter("P_TASK_ID", p_TASK_ID), New ObjectParameter("P_TASK_ID", GetType(Decimal)))
+    Public Overridable Function PK_MAINTENANCE_SP_TASKS_CANCEL(p_TASK_ID As Nullable(Of Decimal), p_UNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TASK_IDParameter As Data.Objects.ObjectParameter = If(p_TASK_ID.HasValue, New Data.Objects.ObjectParameter("P_TASK_ID", p_TASK_ID), New Data.Objects.ObjectParameter("P_TASK_ID", GetType(Decimal)))
 
-        Dim p_UNAMEParameter As ObjectParameter = If(p_UNAME IsNot Nothing, New ObjectParameter("P_UNAME", p_UNAME), New ObjectParameter("P_UNAME", GetType(String)))
+        Dim p_UNAMEParameter As Data.Objects.ObjectParameter = If(p_UNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_UNAME", p_UNAME), New Data.Objects.ObjectParameter("P_UNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_CANCEL", p_TASK_IDParameter, p_UNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_CANCEL", p_TASK_IDParameter, p_UNAMEParameter, p_MSG)
     End Function
 
     ''' <summary>
@@ -187,22 +187,22 @@ Public Class ContextInbound
     ''' no splitting, trimming or checking, so their format is whatever the procedure reads.
     ''' p_ENABLE_TASKS is a string too, not a Boolean.
     ''' </summary>
-    Public Overridable Function PK_MAINTENANCE_SP_USER_TASK_CHANGE(p_OWNER_ID As String, p_DEPOT_ID As Nullable(Of Decimal), p_TASK_ID As String, p_TASK_TYPES As String, p_ENABLE_TASKS As String, p_USER_ID As Nullable(Of Decimal), p_UNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID IsNot Nothing, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(String)))
+    Public Overridable Function PK_MAINTENANCE_SP_USER_TASK_CHANGE(p_OWNER_ID As String, p_DEPOT_ID As Nullable(Of Decimal), p_TASK_ID As String, p_TASK_TYPES As String, p_ENABLE_TASKS As String, p_USER_ID As Nullable(Of Decimal), p_UNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_OWNER_IDParameter As Data.Objects.ObjectParameter = If(p_OWNER_ID IsNot Nothing, New Data.Objects.ObjectParameter("P_OWNER_ID", p_OWNER_ID), New Data.Objects.ObjectParameter("P_OWNER_ID", GetType(String)))
 
-        Dim p_DEPOT_IDParameter As ObjectParameter = If(p_DEPOT_ID.HasValue, New ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
+        Dim p_DEPOT_IDParameter As Data.Objects.ObjectParameter = If(p_DEPOT_ID.HasValue, New Data.Objects.ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New Data.Objects.ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
 
-        Dim p_TASK_IDParameter As ObjectParameter = If(p_TASK_ID IsNot Nothing, New ObjectParameter("P_TASK_ID", p_TASK_ID), New ObjectParameter("P_TASK_ID", GetType(String)))
+        Dim p_TASK_IDParameter As Data.Objects.ObjectParameter = If(p_TASK_ID IsNot Nothing, New Data.Objects.ObjectParameter("P_TASK_ID", p_TASK_ID), New Data.Objects.ObjectParameter("P_TASK_ID", GetType(String)))
 
-        Dim p_TASK_TYPESParameter As ObjectParameter = If(p_TASK_TYPES IsNot Nothing, New ObjectParameter("P_TASK_TYPES", p_TASK_TYPES), New ObjectParameter("P_TASK_TYPES", GetType(String)))
+        Dim p_TASK_TYPESParameter As Data.Objects.ObjectParameter = If(p_TASK_TYPES IsNot Nothing, New Data.Objects.ObjectParameter("P_TASK_TYPES", p_TASK_TYPES), New Data.Objects.ObjectParameter("P_TASK_TYPES", GetType(String)))
 
-        Dim p_ENABLE_TASKSParameter As ObjectParameter = If(p_ENABLE_TASKS IsNot Nothing, New ObjectParameter("P_ENABLE_TASKS", p_ENABLE_TASKS), New ObjectParameter("P_ENABLE_TASKS", GetType(String)))
+        Dim p_ENABLE_TASKSParameter As Data.Objects.ObjectParameter = If(p_ENABLE_TASKS IsNot Nothing, New Data.Objects.ObjectParameter("P_ENABLE_TASKS", p_ENABLE_TASKS), New Data.Objects.ObjectParameter("P_ENABLE_TASKS", GetType(String)))
 
-        Dim p_USER_IDParameter As ObjectParameter = If(p_USER_ID.HasValue, New ObjectParameter("P_USER_ID", p_USER_ID), New ObjectParameter("P_USER_ID", GetType(Decimal)))
+        Dim p_USER_IDParameter As Data.Objects.ObjectParameter = If(p_USER_ID.HasValue, New Data.Objects.ObjectParameter("P_USER_ID", p_USER_ID), New Data.Objects.ObjectParameter("P_USER_ID", GetType(Decimal)))
 
-        Dim p_UNAMEParameter As ObjectParameter = If(p_UNAME IsNot Nothing, New ObjectParameter("P_UNAME", p_UNAME), New ObjectParameter("P_UNAME", GetType(String)))
+        Dim p_UNAMEParameter As Data.Objects.ObjectParameter = If(p_UNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_UNAME", p_UNAME), New Data.Objects.ObjectParameter("P_UNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_USER_TASK_CHANGE", p_OWNER_IDParameter, p_DEPOT_IDParameter, p_TASK_IDParameter, p_TASK_TYPESParameter, p_ENABLE_TASKSParameter, p_USER_IDParameter, p_UNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_USER_TASK_CHANGE", p_OWNER_IDParameter, p_DEPOT_IDParameter, p_TASK_IDParameter, p_TASK_TYPESParameter, p_ENABLE_TASKSParameter, p_USER_IDParameter, p_UNAMEParameter, p_MSG)
     End Function
 
     ''' <summary>
@@ -210,32 +210,32 @@ Public Class ContextInbound
     ''' p_SKIPPED and p_MSG are caller-owned outputs, so their names must match the procedure and
     ''' their values are read after the call returns.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_UNFILLED_ORDERS(p_OWNER_ID As String, p_DEPOT_ID As Nullable(Of Decimal), p_ORDERS As String, p_UNAME As String, p_PROCESSED As ObjectParameter, p_SKIPPED As ObjectParameter, p_MSG As ObjectParameter) As Integer
-        Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID IsNot Nothing, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(String)))
+    Public Overridable Function PK_INBOUND_SP_UNFILLED_ORDERS(p_OWNER_ID As String, p_DEPOT_ID As Nullable(Of Decimal), p_ORDERS As String, p_UNAME As String, p_PROCESSED As Data.Objects.ObjectParameter, p_SKIPPED As Data.Objects.ObjectParameter, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_OWNER_IDParameter As Data.Objects.ObjectParameter = If(p_OWNER_ID IsNot Nothing, New Data.Objects.ObjectParameter("P_OWNER_ID", p_OWNER_ID), New Data.Objects.ObjectParameter("P_OWNER_ID", GetType(String)))
 
-        Dim p_DEPOT_IDParameter As ObjectParameter = If(p_DEPOT_ID.HasValue, New ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
+        Dim p_DEPOT_IDParameter As Data.Objects.ObjectParameter = If(p_DEPOT_ID.HasValue, New Data.Objects.ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New Data.Objects.ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
 
-        Dim p_ORDERSParameter As ObjectParameter = If(p_ORDERS IsNot Nothing, New ObjectParameter("P_ORDERS", p_ORDERS), New ObjectParameter("P_ORDERS", GetType(String)))
+        Dim p_ORDERSParameter As Data.Objects.ObjectParameter = If(p_ORDERS IsNot Nothing, New Data.Objects.ObjectParameter("P_ORDERS", p_ORDERS), New Data.Objects.ObjectParameter("P_ORDERS", GetType(String)))
 
-        Dim p_UNAMEParameter As ObjectParameter = If(p_UNAME IsNot Nothing, New ObjectParameter("P_UNAME", p_UNAME), New ObjectParameter("P_UNAME", GetType(String)))
+        Dim p_UNAMEParameter As Data.Objects.ObjectParameter = If(p_UNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_UNAME", p_UNAME), New Data.Objects.ObjectParameter("P_UNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_UNFILLED_ORDERS", p_OWNER_IDParameter, p_DEPOT_IDParameter, p_ORDERSParameter, p_UNAMEParameter, p_PROCESSED, p_SKIPPED, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_UNFILLED_ORDERS", p_OWNER_IDParameter, p_DEPOT_IDParameter, p_ORDERSParameter, p_UNAMEParameter, p_PROCESSED, p_SKIPPED, p_MSG)
     End Function
 
     ''' <summary>
     ''' Same parameter shape as PK_INBOUND_SP_UNFILLED_ORDERS, with only the procedure name
     ''' different. Owner id is a string and depot id a Decimal, as in that call.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_ENABLED_ORDERS(p_OWNER_ID As String, p_DEPOT_ID As Nullable(Of Decimal), p_ORDERS As String, p_UNAME As String, p_PROCESSED As ObjectParameter, p_SKIPPED As ObjectParameter, p_MSG As ObjectParameter) As Integer
-        Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID IsNot Nothing, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(String)))
+    Public Overridable Function PK_INBOUND_SP_ENABLED_ORDERS(p_OWNER_ID As String, p_DEPOT_ID As Nullable(Of Decimal), p_ORDERS As String, p_UNAME As String, p_PROCESSED As Data.Objects.ObjectParameter, p_SKIPPED As Data.Objects.ObjectParameter, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_OWNER_IDParameter As Data.Objects.ObjectParameter = If(p_OWNER_ID IsNot Nothing, New Data.Objects.ObjectParameter("P_OWNER_ID", p_OWNER_ID), New Data.Objects.ObjectParameter("P_OWNER_ID", GetType(String)))
 
-        Dim p_DEPOT_IDParameter As ObjectParameter = If(p_DEPOT_ID.HasValue, New ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
+        Dim p_DEPOT_IDParameter As Data.Objects.ObjectParameter = If(p_DEPOT_ID.HasValue, New Data.Objects.ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New Data.Objects.ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
 
-        Dim p_ORDERSParameter As ObjectParameter = If(p_ORDERS IsNot Nothing, New ObjectParameter("P_ORDERS", p_ORDERS), New ObjectParameter("P_ORDERS", GetType(String)))
+        Dim p_ORDERSParameter As Data.Objects.ObjectParameter = If(p_ORDERS IsNot Nothing, New Data.Objects.ObjectParameter("P_ORDERS", p_ORDERS), New Data.Objects.ObjectParameter("P_ORDERS", GetType(String)))
 
-        Dim p_UNAMEParameter As ObjectParameter = If(p_UNAME IsNot Nothing, New ObjectParameter("P_UNAME", p_UNAME), New ObjectParameter("P_UNAME", GetType(String)))
+        Dim p_UNAMEParameter As Data.Objects.ObjectParameter = If(p_UNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_UNAME", p_UNAME), New Data.Objects.ObjectParameter("P_UNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_ENABLED_ORDERS", p_OWNER_IDParameter, p_DEPOT_IDParameter, p_ORDERSParameter, p_UNAMEParameter, p_PROCESSED, p_SKIPPED, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_ENABLED_ORDERS", p_OWNER_IDParameter, p_DEPOT_IDParameter, p_ORDERSParameter, p_UNAMEParameter, p_PROCESSED, p_SKIPPED, p_MSG)
     End Function
 
     ''' <summary>
@@ -243,147 +243,147 @@ Public Class ContextInbound
     ''' slip id, close flag and user can be given to both calls. Keep the two lists in step when
     ''' either procedure changes.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_PSL_CONFIRM(p_PACKING_SLIP_ID As Nullable(Of Decimal), p_CLOSE_INBOUND_ORDER As String, p_UNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_PACKING_SLIP_IDParameter As ObjectParameter = If(p_PACKING_SLIP_ID.HasValue, New ObjectParameter("P_PACKING_SLIP_ID", p_PACKING_SLIP_ID), New ObjectParameter("P_PACKING_SLIP_ID", GetType(Decimal)))
+    Public Overridable Function PK_INBOUND_SP_PSL_CONFIRM(p_PACKING_SLIP_ID As Nullable(Of Decimal), p_CLOSE_INBOUND_ORDER As String, p_UNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_PACKING_SLIP_IDParameter As Data.Objects.ObjectParameter = If(p_PACKING_SLIP_ID.HasValue, New Data.Objects.ObjectParameter("P_PACKING_SLIP_ID", p_PACKING_SLIP_ID), New Data.Objects.ObjectParameter("P_PACKING_SLIP_ID", GetType(Decimal)))
 
-        Dim p_CLOSE_INBOUND_ORDERParameter As ObjectParameter = If(p_CLOSE_INBOUND_ORDER IsNot Nothing, New ObjectParameter("P_CLOSE_INBOUND_ORDER", p_CLOSE_INBOUND_ORDER), New ObjectParameter("P_CLOSE_INBOUND_ORDER", GetType(String)))
+        Dim p_CLOSE_INBOUND_ORDERParameter As Data.Objects.ObjectParameter = If(p_CLOSE_INBOUND_ORDER IsNot Nothing, New Data.Objects.ObjectParameter("P_CLOSE_INBOUND_ORDER", p_CLOSE_INBOUND_ORDER), New Data.Objects.ObjectParameter("P_CLOSE_INBOUND_ORDER", GetType(String)))
 
-        Dim p_UNAMEParameter As ObjectParameter = If(p_UNAME IsNot Nothing, New ObjectParameter("P_UNAME", p_UNAME), New ObjectParameter("P_UNAME", GetType(String)))
+        Dim p_UNAMEParameter As Data.Objects.ObjectParameter = If(p_UNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_UNAME", p_UNAME), New Data.Objects.ObjectParameter("P_UNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_PSL_CONFIRM", p_PACKING_SLIP_IDParameter, p_CLOSE_INBOUND_ORDERParameter, p_UNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_PSL_CONFIRM", p_PACKING_SLIP_IDParameter, p_CLOSE_INBOUND_ORDERParameter, p_UNAMEParameter, p_MSG)
     End Function
 
     ''' <summary>
     ''' Same signature as PK_INBOUND_SP_PSL_CONFIRM. The close flag is a string handed over
     ''' unchanged, and a missing packing slip id goes as a typed Decimal null.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_VALIDATE_PSL_CONFIRM(p_PACKING_SLIP_ID As Nullable(Of Decimal), p_CLOSE_INBOUND_ORDER As String, p_UNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_PACKING_SLIP_IDParameter As ObjectParameter = If(p_PACKING_SLIP_ID.HasValue, New ObjectParameter("P_PACKING_SLIP_ID", p_PACKING_SLIP_ID), New ObjectParameter("P_PACKING_SLIP_ID", GetType(Decimal)))
+    Public Overridable Function PK_INBOUND_SP_VALIDATE_PSL_CONFIRM(p_PACKING_SLIP_ID As Nullable(Of Decimal), p_CLOSE_INBOUND_ORDER As String, p_UNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_PACKING_SLIP_IDParameter As Data.Objects.ObjectParameter = If(p_PACKING_SLIP_ID.HasValue, New Data.Objects.ObjectParameter("P_PACKING_SLIP_ID", p_PACKING_SLIP_ID), New Data.Objects.ObjectParameter("P_PACKING_SLIP_ID", GetType(Decimal)))
 
-        Dim p_CLOSE_INBOUND_ORDERParameter As ObjectParameter = If(p_CLOSE_INBOUND_ORDER IsNot Nothing, New ObjectParameter("P_CLOSE_INBOUND_ORDER", p_CLOSE_INBOUND_ORDER), New ObjectParameter("P_CLOSE_INBOUND_ORDER", GetType(String)))
+        Dim p_CLOSE_INBOUND_ORDERParameter As Data.Objects.ObjectParameter = If(p_CLOSE_INBOUND_ORDER IsNot Nothing, New Data.Objects.ObjectParameter("P_CLOSE_INBOUND_ORDER", p_CLOSE_INBOUND_ORDER), New Data.Objects.ObjectParameter("P_CLOSE_INBOUND_ORDER", GetType(String)))
 
-        Dim p_UNAMEParameter As ObjectParameter = If(p_UNAME IsNot Nothing, New ObjectParameter("P_UNAME", p_UNAME), New ObjectParameter("P_UNAME", GetType(String)))
+        Dim p_UNAMEParameter As Data.Objects.ObjectParameter = If(p_UNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_UNAME", p_UNAME), New Data.Objects.ObjectParameter("P_UNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_VALIDATE_PSL_CONFIRM", p_PACKING_SLIP_IDParameter, p_CLOSE_INBOUND_ORDERParameter, p_UNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_VALIDATE_PSL_CONFIRM", p_PACKING_SLIP_IDParameter, p_CLOSE_INBOUND_ORDERParameter, p_UNAMEParameter, p_MSG)
     End Function
 
     ''' <summary>
     ''' Owner and depot are Decimal here. The user goes as P_USERNAME, not P_UNAME or P_USER.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_INBOUND_AUTOMATIC(p_TPS_ID As Nullable(Of Decimal), p_OWNER_ID As Nullable(Of Decimal), p_DEPOT_ID As Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TPS_IDParameter As ObjectParameter = If(p_TPS_ID.HasValue, New ObjectParameter("P_TPS_ID", p_TPS_ID), New ObjectParameter("P_TPS_ID", GetType(Decimal)))
+    Public Overridable Function PK_INBOUND_SP_INBOUND_AUTOMATIC(p_TPS_ID As Nullable(Of Decimal), p_OWNER_ID As Nullable(Of Decimal), p_DEPOT_ID As Nullable(Of Decimal), p_USERNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TPS_IDParameter As Data.Objects.ObjectParameter = If(p_TPS_ID.HasValue, New Data.Objects.ObjectParameter("P_TPS_ID", p_TPS_ID), New Data.Objects.ObjectParameter("P_TPS_ID", GetType(Decimal)))
 
-        Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID.HasValue, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(Decimal)))
+        Dim p_OWNER_IDParameter As Data.Objects.ObjectParameter = If(p_OWNER_ID.HasValue, New Data.Objects.ObjectParameter("P_OWNER_ID", p_OWNER_ID), New Data.Objects.ObjectParameter("P_OWNER_ID", GetType(Decimal)))
 
-        Dim p_DEPOT_IDParameter As ObjectParameter = If(p_DEPOT_ID.HasValue, New ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
+        Dim p_DEPOT_IDParameter As Data.Objects.ObjectParameter = If(p_DEPOT_ID.HasValue, New Data.Objects.ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New Data.Objects.ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
 
-        Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
+        Dim p_USERNAMEParameter As Data.Objects.ObjectParameter = If(p_USERNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_USERNAME", p_USERNAME), New Data.Objects.ObjectParameter("P_USERNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_INBOUND_AUTOMATIC", p_TPS_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_USERNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_INBOUND_AUTOMATIC", p_TPS_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_USERNAMEParameter, p_MSG)
     End Function
 
     ''' <summary>
     ''' Same inputs as PK_INBOUND_SP_INBOUND_AUTOMATIC. Besides p_MSG, the caller supplies
     ''' p_PROCESS_ID as a second output and reads both after the call.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_INBOUND_AUTOMATIC_SIM(p_TPS_ID As Nullable(Of Decimal), p_OWNER_ID As Nullable(Of Decimal), p_DEPOT_ID As Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter, p_PROCESS_ID As ObjectParameter) As Integer
-        Dim p_TPS_IDParameter As ObjectParameter = If(p_TPS_ID.HasValue, New ObjectParameter("P_TPS_ID", p_TPS_ID), New ObjectParameter("P_TPS_ID", GetType(Decimal)))
+    Public Overridable Function PK_INBOUND_SP_INBOUND_AUTOMATIC_SIM(p_TPS_ID As Nullable(Of Decimal), p_OWNER_ID As Nullable(Of Decimal), p_DEPOT_ID As Nullable(Of Decimal), p_USERNAME As String, p_MSG As Data.Objects.ObjectParameter, p_PROCESS_ID As Data.Objects.ObjectParameter) As Integer
+        Dim p_TPS_IDParameter As Data.Objects.ObjectParameter = If(p_TPS_ID.HasValue, New Data.Objects.ObjectParameter("P_TPS_ID", p_TPS_ID), New Data.Objects.ObjectParameter("P_TPS_ID", GetType(Decimal)))
 
-        Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID.HasValue, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(Decimal)))
+        Dim p_OWNER_IDParameter As Data.Objects.ObjectParameter = If(p_OWNER_ID.HasValue, New Data.Objects.ObjectParameter("P_OWNER_ID", p_OWNER_ID), New Data.Objects.ObjectParameter("P_OWNER_ID", GetType(Decimal)))
 
-        Dim p_DEPOT_IDParameter As ObjectParameter = If(p_DEPOT_ID.HasValue, New ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
+        Dim p_DEPOT_IDParameter As Data.Objects.ObjectParameter = If(p_DEPOT_ID.HasValue, New Data.Objects.ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New Data.Objects.ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
 
-        Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
+        Dim p_USERNAMEParameter As Data.Objects.ObjectParameter = If(p_USERNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_USERNAME", p_USERNAME), New Data.Objects.ObjectParameter("P_USERNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_INBOUND_AUTOMATIC_SIM", p_TPS_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_USERNAMEParameter, p_MSG, p_PROCESS_ID)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_INBOUND_AUTOMATIC_SIM", p_TPS_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_USERNAMEParameter, p_MSG, p_PROCESS_ID)
     End Function
 
     ''' <summary>
     ''' The user goes as P_USER. Owner and depot are Decimal, so a missing one is sent as a typed
     ''' Decimal null.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_DELETE_PACKING_SLIP(p_PACKING_SLIP_ID As Nullable(Of Decimal), p_OWNER_ID As Nullable(Of Decimal), p_DEPOT_ID As Nullable(Of Decimal), p_USER As String, p_MSG As ObjectParameter) As Integer
-        Dim p_PACKING_SLIP_IDParameter As ObjectParameter = If(p_PACKING_SLIP_ID.HasValue, New ObjectParameter("P_PACKING_SLIP_ID", p_PACKING_SLIP_ID), New ObjectParameter("P_PACKING_SLIP_ID", GetType(Decimal)))
+    Public Overridable Function PK_INBOUND_SP_DELETE_PACKING_SLIP(p_PACKING_SLIP_ID As Nullable(Of Decimal), p_OWNER_ID As Nullable(Of Decimal), p_DEPOT_ID As Nullable(Of Decimal), p_USER As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_PACKING_SLIP_IDParameter As Data.Objects.ObjectParameter = If(p_PACKING_SLIP_ID.HasValue, New Data.Objects.ObjectParameter("P_PACKING_SLIP_ID", p_PACKING_SLIP_ID), New Data.Objects.ObjectParameter("P_PACKING_SLIP_ID", GetType(Decimal)))
 
-        Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID.HasValue, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(Decimal)))
+        Dim p_OWNER_IDParameter As Data.Objects.ObjectParameter = If(p_OWNER_ID.HasValue, New Data.Objects.ObjectParameter("P_OWNER_ID", p_OWNER_ID), New Data.Objects.ObjectParameter("P_OWNER_ID", GetType(Decimal)))
 
-        Dim p_DEPOT_IDParameter As ObjectParameter = If(p_DEPOT_ID.HasValue, New ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
+        Dim p_DEPOT_IDParameter As Data.Objects.ObjectParameter = If(p_DEPOT_ID.HasValue, New Data.Objects.ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New Data.Objects.ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
 
-        Dim p_USERParameter As ObjectParameter = If(p_USER IsNot Nothing, New ObjectParameter("P_USER", p_USER), New ObjectParameter("P_USER", GetType(String)))
+        Dim p_USERParameter As Data.Objects.ObjectParameter = If(p_USER IsNot Nothing, New Data.Objects.ObjectParameter("P_USER", p_USER), New Data.Objects.ObjectParameter("P_USER", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_DELETE_PACKING_SLIP", p_PACKING_SLIP_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_USERParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_DELETE_PACKING_SLIP", p_PACKING_SLIP_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_USERParameter, p_MSG)
     End Function
 
     ''' <summary>
     ''' The source id goes as P_IBOSRCID. A missing id is sent as a typed Decimal null, not as 0.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_COPY_INORDER(p_IBOSRCID As Nullable(Of Decimal), p_USER As String, p_MSG As ObjectParameter) As Integer
-        Dim p_IBOSRCIDParameter As ObjectParameter = If(p_IBOSRCID.HasValue, New ObjectParameter("P_IBOSRCID", p_IBOSRCID), New ObjectParameter("P_IBOSRCID", GetType(Decimal)))
+    Public Overridable Function PK_INBOUND_COPY_INORDER(p_IBOSRCID As Nullable(Of Decimal), p_USER As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_IBOSRCIDParameter As Data.Objects.ObjectParameter = If(p_IBOSRCID.HasValue, New Data.Objects.ObjectParameter("P_IBOSRCID", p_IBOSRCID), New Data.Objects.ObjectParameter("P_IBOSRCID", GetType(Decimal)))
 
-        Dim p_USERParameter As ObjectParameter = If(p_USER IsNot Nothing, New ObjectParameter("P_USER", p_USER), New ObjectParameter("P_USER", GetType(String)))
+        Dim p_USERParameter As Data.Objects.ObjectParameter = If(p_USER IsNot Nothing, New Data.Objects.ObjectParameter("P_USER", p_USER), New Data.Objects.ObjectParameter("P_USER", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_COPY_INORDER", p_IBOSRCIDParameter, p_USERParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_COPY_INORDER", p_IBOSRCIDParameter, p_USERParameter, p_MSG)
     End Function
 
     ''' <summary>
     ''' p_PROCESS_ID is a plain Decimal input here. The two row counts, p_INSERTED_ROWS and
     ''' p_ROWS_READ, come back through caller-owned output parameters along with p_MSG.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_INBOUNDORDERS_IMPORT_WIZARD(p_PROCESS_ID As Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter, p_INSERTED_ROWS As ObjectParameter, p_ROWS_READ As ObjectParameter) As Integer
-        Dim p_PROCESS_IDParameter As ObjectParameter = If(p_PROCESS_ID.HasValue, New ObjectParameter("P_PROCESS_ID", p_PROCESS_ID), New ObjectParameter("P_PROCESS_ID", GetType(Decimal)))
+    Public Overridable Function PK_INBOUND_SP_INBOUNDORDERS_IMPORT_WIZARD(p_PROCESS_ID As Nullable(Of Decimal), p_USERNAME As String, p_MSG As Data.Objects.ObjectParameter, p_INSERTED_ROWS As Data.Objects.ObjectParameter, p_ROWS_READ As Data.Objects.ObjectParameter) As Integer
+        Dim p_PROCESS_IDParameter As Data.Objects.ObjectParameter = If(p_PROCESS_ID.HasValue, New Data.Objects.ObjectParameter("P_PROCESS_ID", p_PROCESS_ID), New Data.Objects.ObjectParameter("P_PROCESS_ID", GetType(Decimal)))
 
-        Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
+        Dim p_USERNAMEParameter As Data.Objects.ObjectParameter = If(p_USERNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_USERNAME", p_USERNAME), New Data.Objects.ObjectParameter("P_USERNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_INBOUNDORDERS_IMPORT_WIZARD", p_PROCESS_IDParameter, p_USERNAMEParameter, p_MSG, p_INSERTED_ROWS, p_ROWS_READ)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_INBOUNDORDERS_IMPORT_WIZARD", p_PROCESS_IDParameter, p_USERNAMEParameter, p_MSG, p_INSERTED_ROWS, p_ROWS_READ)
     End Function
 
     ''' <summary>
     ''' The task ids travel as one string named P_TASKS_ID, handed over unchanged. The _ALL calls
     ''' take the user as P_USERNAME, while the single-task cancel takes P_UNAME.
     ''' </summary>
-    Public Overridable Function PK_MAINTENANCE_SP_TASKS_CANCEL_ALL(p_TASKS_ID As String, p_USERNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TASKS_IDParameter As ObjectParameter = If(p_TASKS_ID IsNot Nothing, New ObjectParameter("P_TASKS_ID", p_TASKS_ID), New ObjectParameter("P_TASKS_ID", GetType(String)))
+    Public Overridable Function PK_MAINTENANCE_SP_TASKS_CANCEL_ALL(p_TASKS_ID As String, p_USERNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TASKS_IDParameter As Data.Objects.ObjectParameter = If(p_TASKS_ID IsNot Nothing, New Data.Objects.ObjectParameter("P_TASKS_ID", p_TASKS_ID), New Data.Objects.ObjectParameter("P_TASKS_ID", GetType(String)))
 
-        Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
+        Dim p_USERNAMEParameter As Data.Objects.ObjectParameter = If(p_USERNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_USERNAME", p_USERNAME), New Data.Objects.ObjectParameter("P_USERNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_CANCEL_ALL", p_TASKS_IDParameter, p_USERNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_CANCEL_ALL", p_TASKS_IDParameter, p_USERNAMEParameter, p_MSG)
     End Function
 
     ''' <summary>
     ''' Same shape as PK_MAINTENANCE_SP_TASKS_CANCEL_ALL: one string of task ids and the user as
     ''' P_USERNAME.
     ''' </summary>
-    Public Overridable Function PK_MAINTENANCE_SP_TASKS_COMPLETE_ALL(p_TASKS_ID As String, p_USERNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TASKS_IDParameter As ObjectParameter = If(p_TASKS_ID IsNot Nothing, New ObjectParameter("P_TASKS_ID", p_TASKS_ID), New ObjectParameter("P_TASKS_ID", GetType(String)))
+    Public Overridable Function PK_MAINTENANCE_SP_TASKS_COMPLETE_ALL(p_TASKS_ID As String, p_USERNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TASKS_IDParameter As Data.Objects.ObjectParameter = If(p_TASKS_ID IsNot Nothing, New Data.Objects.ObjectParameter("P_TASKS_ID", p_TASKS_ID), New Data.Objects.ObjectParameter("P_TASKS_ID", GetType(String)))
 
-        Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
+        Dim p_USERNAMEParameter As Data.Objects.ObjectParameter = If(p_USERNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_USERNAME", p_USERNAME), New Data.Objects.ObjectParameter("P_USERNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_COMPLETE_ALL", p_TASKS_IDParameter, p_USERNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_COMPLETE_ALL", p_TASKS_IDParameter, p_USERNAMEParameter, p_MSG)
     End Function
 
     ''' <summary>
     ''' Same shape as the other _ALL calls. The id string is not parsed or checked on this side.
     ''' </summary>
-    Public Overridable Function PK_MAINTENANCE_SP_TASKS_ENABLE_ALL(p_TASKS_ID As String, p_USERNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TASKS_IDParameter As ObjectParameter = If(p_TASKS_ID IsNot Nothing, New ObjectParameter("P_TASKS_ID", p_TASKS_ID), New ObjectParameter("P_TASKS_ID", GetType(String)))
+    Public Overridable Function PK_MAINTENANCE_SP_TASKS_ENABLE_ALL(p_TASKS_ID As String, p_USERNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TASKS_IDParameter As Data.Objects.ObjectParameter = If(p_TASKS_ID IsNot Nothing, New Data.Objects.ObjectParameter("P_TASKS_ID", p_TASKS_ID), New Data.Objects.ObjectParameter("P_TASKS_ID", GetType(String)))
 
-        Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
+        Dim p_USERNAMEParameter As Data.Objects.ObjectParameter = If(p_USERNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_USERNAME", p_USERNAME), New Data.Objects.ObjectParameter("P_USERNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_ENABLE_ALL", p_TASKS_IDParameter, p_USERNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_TASKS_ENABLE_ALL", p_TASKS_IDParameter, p_USERNAMEParameter, p_MSG)
     End Function
 
     ''' <summary>
     ''' The id string here is named P_TASK_IDS, not P_TASKS_ID as in the other _ALL calls.
     ''' p_USERTASK_IS is an Integer, so a missing value goes as a typed Integer null.
     ''' </summary>
-    Public Overridable Function PK_MAINTENANCE_SP_USERTASK_CHANGE_ALL(p_TASK_IDS As String, p_USERTASK_IS As Nullable(Of Integer), p_USERNAME As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TASK_IDSParameter As ObjectParameter = If(p_TASK_IDS IsNot Nothing, New ObjectParameter("P_TASK_IDS", p_TASK_IDS), New ObjectParameter("P_TASK_IDS", GetType(String)))
+    Public Overridable Function PK_MAINTENANCE_SP_USERTASK_CHANGE_ALL(p_TASK_IDS As String, p_USERTASK_IS As Nullable(Of Integer), p_USERNAME As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TASK_IDSParameter As Data.Objects.ObjectParameter = If(p_TASK_IDS IsNot Nothing, New Data.Objects.ObjectParameter("P_TASK_IDS", p_TASK_IDS), New Data.Objects.ObjectParameter("P_TASK_IDS", GetType(String)))
 
-        Dim p_USERTASK_ISParameter As ObjectParameter = If(p_USERTASK_IS.HasValue, New ObjectParameter("P_USERTASK_IS", p_USERTASK_IS), New ObjectParameter("P_USERTASK_IS", GetType(Integer)))
+        Dim p_USERTASK_ISParameter As Data.Objects.ObjectParameter = If(p_USERTASK_IS.HasValue, New Data.Objects.ObjectParameter("P_USERTASK_IS", p_USERTASK_IS), New Data.Objects.ObjectParameter("P_USERTASK_IS", GetType(Integer)))
 
-        Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
+        Dim p_USERNAMEParameter As Data.Objects.ObjectParameter = If(p_USERNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_USERNAME", p_USERNAME), New Data.Objects.ObjectParameter("P_USERNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_USERTASK_CHANGE_ALL", p_TASK_IDSParameter, p_USERTASK_ISParameter, p_USERNAMEParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_MAINTENANCE_SP_USERTASK_CHANGE_ALL", p_TASK_IDSParameter, p_USERTASK_ISParameter, p_USERNAMEParameter, p_MSG)
     End Function
 
     ''' <summary>
@@ -394,34 +394,34 @@ Public Class ContextInbound
     ''' id is Integer while owner, depot and QA state are Decimal in the same call, and each typed
     ''' null follows its own type.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_INBOUND21(p_TPS_ID As Nullable(Of Integer), p_ITEM_CODE As String, p_LPN_CODE As ObjectParameter, p_QTY As Nullable(Of Decimal), p_LOT As String, p_CREATED_DATE As String, p_EXP_DATE As String, p_WHEIGH As Nullable(Of Decimal), p_FIELDS As String, p_SERIAL_NUMBERS As String, p_QA_STATE_ID As Nullable(Of Decimal), p_OWNER_ID As Nullable(Of Decimal), p_DEPOT_ID As Nullable(Of Decimal), p_USER As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TPS_IDParameter As ObjectParameter = If(p_TPS_ID.HasValue, New ObjectParameter("P_TPS_ID", p_TPS_ID), New ObjectParameter("P_TPS_ID", GetType(Integer)))
+    Public Overridable Function PK_INBOUND_SP_INBOUND21(p_TPS_ID As Nullable(Of Integer), p_ITEM_CODE As String, p_LPN_CODE As Data.Objects.ObjectParameter, p_QTY As Nullable(Of Decimal), p_LOT As String, p_CREATED_DATE As String, p_EXP_DATE As String, p_WHEIGH As Nullable(Of Decimal), p_FIELDS As String, p_SERIAL_NUMBERS As String, p_QA_STATE_ID As Nullable(Of Decimal), p_OWNER_ID As Nullable(Of Decimal), p_DEPOT_ID As Nullable(Of Decimal), p_USER As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TPS_IDParameter As Data.Objects.ObjectParameter = If(p_TPS_ID.HasValue, New Data.Objects.ObjectParameter("P_TPS_ID", p_TPS_ID), New Data.Objects.ObjectParameter("P_TPS_ID", GetType(Integer)))
 
-        Dim p_ITEM_CODEParameter As ObjectParameter = If(p_ITEM_CODE IsNot Nothing, New ObjectParameter("P_ITEM_CODE", p_ITEM_CODE), New ObjectParameter("P_ITEM_CODE", GetType(String)))
+        Dim p_ITEM_CODEParameter As Data.Objects.ObjectParameter = If(p_ITEM_CODE IsNot Nothing, New Data.Objects.ObjectParameter("P_ITEM_CODE", p_ITEM_CODE), New Data.Objects.ObjectParameter("P_ITEM_CODE", GetType(String)))
 
-        Dim p_QTYParameter As ObjectParameter = If(p_QTY.HasValue, New ObjectParameter("P_QTY", p_QTY), New ObjectParameter("P_QTY", GetType(Decimal)))
+        Dim p_QTYParameter As Data.Objects.ObjectParameter = If(p_QTY.HasValue, New Data.Objects.ObjectParameter("P_QTY", p_QTY), New Data.Objects.ObjectParameter("P_QTY", GetType(Decimal)))
 
-        Dim p_LOTParameter As ObjectParameter = If(p_LOT IsNot Nothing, New ObjectParameter("P_LOT", p_LOT), New ObjectParameter("P_LOT", GetType(String)))
+        Dim p_LOTParameter As Data.Objects.ObjectParameter = If(p_LOT IsNot Nothing, New Data.Objects.ObjectParameter("P_LOT", p_LOT), New Data.Objects.ObjectParameter("P_LOT", GetType(String)))
 
-        Dim p_CREATED_DATEParameter As ObjectParameter = If(p_CREATED_DATE IsNot Nothing, New ObjectParameter("P_CREATED_DATE", p_CREATED_DATE), New ObjectParameter("P_CREATED_DATE", GetType(String)))
+        Dim p_CREATED_DATEParameter As Data.Objects.ObjectParameter = If(p_CREATED_DATE IsNot Nothing, New Data.Objects.ObjectParameter("P_CREATED_DATE", p_CREATED_DATE), New Data.Objects.ObjectParameter("P_CREATED_DATE", GetType(String)))
 
-        Dim p_EXP_DATEParameter As ObjectParameter = If(p_EXP_DATE IsNot Nothing, New ObjectParameter("P_EXP_DATE", p_EXP_DATE), New ObjectParameter("P_EXP_DATE", GetType(String)))
+        Dim p_EXP_DATEParameter As Data.Objects.ObjectParameter = If(p_EXP_DATE IsNot Nothing, New Data.Objects.ObjectParameter("P_EXP_DATE", p_EXP_DATE), New Data.Objects.ObjectParameter("P_EXP_DATE", GetType(String)))
 
-        Dim p_WHEIGHParameter As ObjectParameter = If(p_WHEIGH.HasValue, New ObjectParameter("P_WHEIGH", p_WHEIGH), New ObjectParameter("P_WHEIGH", GetType(Decimal)))
+        Dim p_WHEIGHParameter As Data.Objects.ObjectParameter = If(p_WHEIGH.HasValue, New Data.Objects.ObjectParameter("P_WHEIGH", p_WHEIGH), New Data.Objects.ObjectParameter("P_WHEIGH", GetType(Decimal)))
 
-        Dim p_FIELDSParameter As ObjectParameter = If(p_FIELDS IsNot Nothing, New ObjectParameter("P_FIELDS", p_FIELDS), New ObjectParameter("P_FIELDS", GetType(String)))
+        Dim p_FIELDSParameter As Data.Objects.ObjectParameter = If(p_FIELDS IsNot Nothing, New Data.Objects.ObjectParameter("P_FIELDS", p_FIELDS), New Data.Objects.ObjectParameter("P_FIELDS", GetType(String)))
 
-        Dim p_SERIAL_NUMBERSParameter As ObjectParameter = If(p_SERIAL_NUMBERS IsNot Nothing, New ObjectParameter("P_SERIAL_NUMBERS", p_SERIAL_NUMBERS), New ObjectParameter("P_SERIAL_NUMBERS", GetType(String)))
+        Dim p_SERIAL_NUMBERSParameter As Data.Objects.ObjectParameter = If(p_SERIAL_NUMBERS IsNot Nothing, New Data.Objects.ObjectParameter("P_SERIAL_NUMBERS", p_SERIAL_NUMBERS), New Data.Objects.ObjectParameter("P_SERIAL_NUMBERS", GetType(String)))
 
-        Dim p_QA_STATE_IDParameter As ObjectParameter = If(p_QA_STATE_ID.HasValue, New ObjectParameter("P_QA_STATE_ID", p_QA_STATE_ID), New ObjectParameter("P_QA_STATE_ID", GetType(Decimal)))
+        Dim p_QA_STATE_IDParameter As Data.Objects.ObjectParameter = If(p_QA_STATE_ID.HasValue, New Data.Objects.ObjectParameter("P_QA_STATE_ID", p_QA_STATE_ID), New Data.Objects.ObjectParameter("P_QA_STATE_ID", GetType(Decimal)))
 
-        Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID.HasValue, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(Decimal)))
+        Dim p_OWNER_IDParameter As Data.Objects.ObjectParameter = If(p_OWNER_ID.HasValue, New Data.Objects.ObjectParameter("P_OWNER_ID", p_OWNER_ID), New Data.Objects.ObjectParameter("P_OWNER_ID", GetType(Decimal)))
 
-        Dim p_DEPOT_IDParameter As ObjectParameter = If(p_DEPOT_ID.HasValue, New ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
+        Dim p_DEPOT_IDParameter As Data.Objects.ObjectParameter = If(p_DEPOT_ID.HasValue, New Data.Objects.ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New Data.Objects.ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
 
-        Dim p_USERParameter As ObjectParameter = If(p_USER IsNot Nothing, New ObjectParameter("P_USER", p_USER), New ObjectParameter("P_USER", GetType(String)))
+        Dim p_USERParameter As Data.Objects.ObjectParameter = If(p_USER IsNot Nothing, New Data.Objects.ObjectParameter("P_USER", p_USER), New Data.Objects.ObjectParameter("P_USER", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_INBOUND21", p_TPS_IDParameter, p_ITEM_CODEParameter, p_LPN_CODE, p_QTYParameter, p_LOTParameter, p_CREATED_DATEParameter, p_EXP_DATEParameter, p_WHEIGHParameter, p_FIELDSParameter, p_SERIAL_NUMBERSParameter, p_QA_STATE_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_USERParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_INBOUND21", p_TPS_IDParameter, p_ITEM_CODEParameter, p_LPN_CODE, p_QTYParameter, p_LOTParameter, p_CREATED_DATEParameter, p_EXP_DATEParameter, p_WHEIGHParameter, p_FIELDSParameter, p_SERIAL_NUMBERSParameter, p_QA_STATE_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_USERParameter, p_MSG)
     End Function
 
     ''' <summary>
@@ -430,18 +430,18 @@ Public Class ContextInbound
     ''' changing a type here needs the function import changed with it. p_CLOSE_INBOUND_ORDER is a
     ''' string flag passed as given; Nothing sends null rather than any default.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_CLOSE_INBOUND2(p_TPS_ID As Nullable(Of Integer), p_OWNER_ID As Nullable(Of Integer), p_DEPOT_ID As Nullable(Of Integer), p_CLOSE_INBOUND_ORDER As String, p_USER As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TPS_IDParameter As ObjectParameter = If(p_TPS_ID.HasValue, New ObjectParameter("P_TPS_ID", p_TPS_ID), New ObjectParameter("P_TPS_ID", GetType(Integer)))
+    Public Overridable Function PK_INBOUND_SP_CLOSE_INBOUND2(p_TPS_ID As Nullable(Of Integer), p_OWNER_ID As Nullable(Of Integer), p_DEPOT_ID As Nullable(Of Integer), p_CLOSE_INBOUND_ORDER As String, p_USER As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TPS_IDParameter As Data.Objects.ObjectParameter = If(p_TPS_ID.HasValue, New Data.Objects.ObjectParameter("P_TPS_ID", p_TPS_ID), New Data.Objects.ObjectParameter("P_TPS_ID", GetType(Integer)))
 
-        Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID.HasValue, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(Integer)))
+        Dim p_OWNER_IDParameter As Data.Objects.ObjectParameter = If(p_OWNER_ID.HasValue, New Data.Objects.ObjectParameter("P_OWNER_ID", p_OWNER_ID), New Data.Objects.ObjectParameter("P_OWNER_ID", GetType(Integer)))
 
-        Dim p_DEPOT_IDParameter As ObjectParameter = If(p_DEPOT_ID.HasValue, New ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New ObjectParameter("P_DEPOT_ID", GetType(Integer)))
+        Dim p_DEPOT_IDParameter As Data.Objects.ObjectParameter = If(p_DEPOT_ID.HasValue, New Data.Objects.ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New Data.Objects.ObjectParameter("P_DEPOT_ID", GetType(Integer)))
 
-        Dim p_CLOSE_INBOUND_ORDERParameter As ObjectParameter = If(p_CLOSE_INBOUND_ORDER IsNot Nothing, New ObjectParameter("P_CLOSE_INBOUND_ORDER", p_CLOSE_INBOUND_ORDER), New ObjectParameter("P_CLOSE_INBOUND_ORDER", GetType(String)))
+        Dim p_CLOSE_INBOUND_ORDERParameter As Data.Objects.ObjectParameter = If(p_CLOSE_INBOUND_ORDER IsNot Nothing, New Data.Objects.ObjectParameter("P_CLOSE_INBOUND_ORDER", p_CLOSE_INBOUND_ORDER), New Data.Objects.ObjectParameter("P_CLOSE_INBOUND_ORDER", GetType(String)))
 
-        Dim p_USERParameter As ObjectParameter = If(p_USER IsNot Nothing, New ObjectParameter("P_USER", p_USER), New ObjectParameter("P_USER", GetType(String)))
+        Dim p_USERParameter As Data.Objects.ObjectParameter = If(p_USER IsNot Nothing, New Data.Objects.ObjectParameter("P_USER", p_USER), New Data.Objects.ObjectParameter("P_USER", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_CLOSE_INBOUND2", p_TPS_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_CLOSE_INBOUND_ORDERParameter, p_USERParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_CLOSE_INBOUND2", p_TPS_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_CLOSE_INBOUND_ORDERParameter, p_USERParameter, p_MSG)
     End Function
 
     ''' <summary>
@@ -449,64 +449,64 @@ Public Class ContextInbound
     ''' procedure name differs. A change to either list must be checked against the other, including
     ''' the caller-owned p_LPN_CODE and the string dates.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_INBOUND2(p_TPS_ID As Nullable(Of Integer), p_ITEM_CODE As String, p_LPN_CODE As ObjectParameter, p_QTY As Nullable(Of Decimal), p_LOT As String, p_CREATED_DATE As String, p_EXP_DATE As String, p_WHEIGH As Nullable(Of Decimal), p_FIELDS As String, p_SERIAL_NUMBERS As String, p_QA_STATE_ID As Nullable(Of Decimal), p_OWNER_ID As Nullable(Of Decimal), p_DEPOT_ID As Nullable(Of Decimal), p_USER As String, p_MSG As ObjectParameter) As Integer
-        Dim p_TPS_IDParameter As ObjectParameter = If(p_TPS_ID.HasValue, New ObjectParameter("P_TPS_ID", p_TPS_ID), New ObjectParameter("P_TPS_ID", GetType(Integer)))
+    Public Overridable Function PK_INBOUND_SP_INBOUND2(p_TPS_ID As Nullable(Of Integer), p_ITEM_CODE As String, p_LPN_CODE As Data.Objects.ObjectParameter, p_QTY As Nullable(Of Decimal), p_LOT As String, p_CREATED_DATE As String, p_EXP_DATE As String, p_WHEIGH As Nullable(Of Decimal), p_FIELDS As String, p_SERIAL_NUMBERS As String, p_QA_STATE_ID As Nullable(Of Decimal), p_OWNER_ID As Nullable(Of Decimal), p_DEPOT_ID As Nullable(Of Decimal), p_USER As String, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TPS_IDParameter As Data.Objects.ObjectParameter = If(p_TPS_ID.HasValue, New Data.Objects.ObjectParameter("P_TPS_ID", p_TPS_ID), New Data.Objects.ObjectParameter("P_TPS_ID", GetType(Integer)))
 
-        Dim p_ITEM_CODEParameter As ObjectParameter = If(p_ITEM_CODE IsNot Nothing, New ObjectParameter("P_ITEM_CODE", p_ITEM_CODE), New ObjectParameter("P_ITEM_CODE", GetType(String)))
+        Dim p_ITEM_CODEParameter As Data.Objects.ObjectParameter = If(p_ITEM_CODE IsNot Nothing, New Data.Objects.ObjectParameter("P_ITEM_CODE", p_ITEM_CODE), New Data.Objects.ObjectParameter("P_ITEM_CODE", GetType(String)))
 
-        Dim p_QTYParameter As ObjectParameter = If(p_QTY.HasValue, New ObjectParameter("P_QTY", p_QTY), New ObjectParameter("P_QTY", GetType(Decimal)))
+        Dim p_QTYParameter As Data.Objects.ObjectParameter = If(p_QTY.HasValue, New Data.Objects.ObjectParameter("P_QTY", p_QTY), New Data.Objects.ObjectParameter("P_QTY", GetType(Decimal)))
 
-        Dim p_LOTParameter As ObjectParameter = If(p_LOT IsNot Nothing, New ObjectParameter("P_LOT", p_LOT), New ObjectParameter("P_LOT", GetType(String)))
+        Dim p_LOTParameter As Data.Objects.ObjectParameter = If(p_LOT IsNot Nothing, New Data.Objects.ObjectParameter("P_LOT", p_LOT), New Data.Objects.ObjectParameter("P_LOT", GetType(String)))
 
-        Dim p_CREATED_DATEParameter As ObjectParameter = If(p_CREATED_DATE IsNot Nothing, New ObjectParameter("P_CREATED_DATE", p_CREATED_DATE), New ObjectParameter("P_CREATED_DATE", GetType(String)))
+        Dim p_CREATED_DATEParameter As Data.Objects.ObjectParameter = If(p_CREATED_DATE IsNot Nothing, New Data.Objects.ObjectParameter("P_CREATED_DATE", p_CREATED_DATE), New Data.Objects.ObjectParameter("P_CREATED_DATE", GetType(String)))
 
-        Dim p_EXP_DATEParameter As ObjectParameter = If(p_EXP_DATE IsNot Nothing, New ObjectParameter("P_EXP_DATE", p_EXP_DATE), New ObjectParameter("P_EXP_DATE", GetType(String)))
+        Dim p_EXP_DATEParameter As Data.Objects.ObjectParameter = If(p_EXP_DATE IsNot Nothing, New Data.Objects.ObjectParameter("P_EXP_DATE", p_EXP_DATE), New Data.Objects.ObjectParameter("P_EXP_DATE", GetType(String)))
 
-        Dim p_WHEIGHParameter As ObjectParameter = If(p_WHEIGH.HasValue, New ObjectParameter("P_WHEIGH", p_WHEIGH), New ObjectParameter("P_WHEIGH", GetType(Decimal)))
+        Dim p_WHEIGHParameter As Data.Objects.ObjectParameter = If(p_WHEIGH.HasValue, New Data.Objects.ObjectParameter("P_WHEIGH", p_WHEIGH), New Data.Objects.ObjectParameter("P_WHEIGH", GetType(Decimal)))
 
-        Dim p_FIELDSParameter As ObjectParameter = If(p_FIELDS IsNot Nothing, New ObjectParameter("P_FIELDS", p_FIELDS), New ObjectParameter("P_FIELDS", GetType(String)))
+        Dim p_FIELDSParameter As Data.Objects.ObjectParameter = If(p_FIELDS IsNot Nothing, New Data.Objects.ObjectParameter("P_FIELDS", p_FIELDS), New Data.Objects.ObjectParameter("P_FIELDS", GetType(String)))
 
-        Dim p_SERIAL_NUMBERSParameter As ObjectParameter = If(p_SERIAL_NUMBERS IsNot Nothing, New ObjectParameter("P_SERIAL_NUMBERS", p_SERIAL_NUMBERS), New ObjectParameter("P_SERIAL_NUMBERS", GetType(String)))
+        Dim p_SERIAL_NUMBERSParameter As Data.Objects.ObjectParameter = If(p_SERIAL_NUMBERS IsNot Nothing, New Data.Objects.ObjectParameter("P_SERIAL_NUMBERS", p_SERIAL_NUMBERS), New Data.Objects.ObjectParameter("P_SERIAL_NUMBERS", GetType(String)))
 
-        Dim p_QA_STATE_IDParameter As ObjectParameter = If(p_QA_STATE_ID.HasValue, New ObjectParameter("P_QA_STATE_ID", p_QA_STATE_ID), New ObjectParameter("P_QA_STATE_ID", GetType(Decimal)))
+        Dim p_QA_STATE_IDParameter As Data.Objects.ObjectParameter = If(p_QA_STATE_ID.HasValue, New Data.Objects.ObjectParameter("P_QA_STATE_ID", p_QA_STATE_ID), New Data.Objects.ObjectParameter("P_QA_STATE_ID", GetType(Decimal)))
 
-        Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID.HasValue, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(Decimal)))
+        Dim p_OWNER_IDParameter As Data.Objects.ObjectParameter = If(p_OWNER_ID.HasValue, New Data.Objects.ObjectParameter("P_OWNER_ID", p_OWNER_ID), New Data.Objects.ObjectParameter("P_OWNER_ID", GetType(Decimal)))
 
-        Dim p_DEPOT_IDParameter As ObjectParameter = If(p_DEPOT_ID.HasValue, New ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
+        Dim p_DEPOT_IDParameter As Data.Objects.ObjectParameter = If(p_DEPOT_ID.HasValue, New Data.Objects.ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New Data.Objects.ObjectParameter("P_DEPOT_ID", GetType(Decimal)))
 
-        Dim p_USERParameter As ObjectParameter = If(p_USER IsNot Nothing, New ObjectParameter("P_USER", p_USER), New ObjectParameter("P_USER", GetType(String)))
+        Dim p_USERParameter As Data.Objects.ObjectParameter = If(p_USER IsNot Nothing, New Data.Objects.ObjectParameter("P_USER", p_USER), New Data.Objects.ObjectParameter("P_USER", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_INBOUND2", p_TPS_IDParameter, p_ITEM_CODEParameter, p_LPN_CODE, p_QTYParameter, p_LOTParameter, p_CREATED_DATEParameter, p_EXP_DATEParameter, p_WHEIGHParameter, p_FIELDSParameter, p_SERIAL_NUMBERSParameter, p_QA_STATE_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_USERParameter, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_INBOUND2", p_TPS_IDParameter, p_ITEM_CODEParameter, p_LPN_CODE, p_QTYParameter, p_LOTParameter, p_CREATED_DATEParameter, p_EXP_DATEParameter, p_WHEIGHParameter, p_FIELDSParameter, p_SERIAL_NUMBERSParameter, p_QA_STATE_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_USERParameter, p_MSG)
     End Function
 
     ''' <summary>
     ''' This call has no message output. Anything the procedure reports must come back through
     ''' p_LABELS or as an exception from the provider. All three inputs are Integer.
     ''' </summary>
-    Public Overridable Function PK_TSPL_SP_LABEL_INBOUNDORDER(p_IBO_ID As Nullable(Of Integer), p_ITEM_ID As Nullable(Of Integer), p_QTY As Nullable(Of Integer), p_LABELS As ObjectParameter) As Integer
-        Dim p_IBO_IDParameter As ObjectParameter = If(p_IBO_ID.HasValue, New ObjectParameter("P_IBO_ID", p_IBO_ID), New ObjectParameter("P_IBO_ID", GetType(Integer)))
+    Public Overridable Function PK_TSPL_SP_LABEL_INBOUNDORDER(p_IBO_ID As Nullable(Of Integer), p_ITEM_ID As Nullable(Of Integer), p_QTY As Nullable(Of Integer), p_LABELS As Data.Objects.ObjectParameter) As Integer
+        Dim p_IBO_IDParameter As Data.Objects.ObjectParameter = If(p_IBO_ID.HasValue, New Data.Objects.ObjectParameter("P_IBO_ID", p_IBO_ID), New Data.Objects.ObjectParameter("P_IBO_ID", GetType(Integer)))
 
-        Dim p_ITEM_IDParameter As ObjectParameter = If(p_ITEM_ID.HasValue, New ObjectParameter("P_ITEM_ID", p_ITEM_ID), New ObjectParameter("P_ITEM_ID", GetType(Integer)))
+        Dim p_ITEM_IDParameter As Data.Objects.ObjectParameter = If(p_ITEM_ID.HasValue, New Data.Objects.ObjectParameter("P_ITEM_ID", p_ITEM_ID), New Data.Objects.ObjectParameter("P_ITEM_ID", GetType(Integer)))
 
-        Dim p_QTYParameter As ObjectParameter = If(p_QTY.HasValue, New ObjectParameter("P_QTY", p_QTY), New ObjectParameter("P_QTY", GetType(Integer)))
+        Dim p_QTYParameter As Data.Objects.ObjectParameter = If(p_QTY.HasValue, New Data.Objects.ObjectParameter("P_QTY", p_QTY), New Data.Objects.ObjectParameter("P_QTY", GetType(Integer)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_TSPL_SP_LABEL_INBOUNDORDER", p_IBO_IDParameter, p_ITEM_IDParameter, p_QTYParameter, p_LABELS)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_TSPL_SP_LABEL_INBOUNDORDER", p_IBO_IDParameter, p_ITEM_IDParameter, p_QTYParameter, p_LABELS)
     End Function
 
     ''' <summary>
     ''' Besides p_MSG, p_QTY_ORDER is a caller-owned output read after the call. The quantity going
     ''' in is Decimal while the order id is Integer.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_PROCESS_INBOUND_LINE(p_IBO_ID As Nullable(Of Integer), p_CODE As String, p_QTY As Nullable(Of Decimal), p_USERNAME As String, p_MSG As ObjectParameter, p_QTY_ORDER As ObjectParameter) As Integer
-        Dim p_IBO_IDParameter As ObjectParameter = If(p_IBO_ID.HasValue, New ObjectParameter("P_IBO_ID", p_IBO_ID), New ObjectParameter("P_IBO_ID", GetType(Integer)))
+    Public Overridable Function PK_INBOUND_SP_PROCESS_INBOUND_LINE(p_IBO_ID As Nullable(Of Integer), p_CODE As String, p_QTY As Nullable(Of Decimal), p_USERNAME As String, p_MSG As Data.Objects.ObjectParameter, p_QTY_ORDER As Data.Objects.ObjectParameter) As Integer
+        Dim p_IBO_IDParameter As Data.Objects.ObjectParameter = If(p_IBO_ID.HasValue, New Data.Objects.ObjectParameter("P_IBO_ID", p_IBO_ID), New Data.Objects.ObjectParameter("P_IBO_ID", GetType(Integer)))
 
-        Dim p_CODEParameter As ObjectParameter = If(p_CODE IsNot Nothing, New ObjectParameter("P_CODE", p_CODE), New ObjectParameter("P_CODE", GetType(String)))
+        Dim p_CODEParameter As Data.Objects.ObjectParameter = If(p_CODE IsNot Nothing, New Data.Objects.ObjectParameter("P_CODE", p_CODE), New Data.Objects.ObjectParameter("P_CODE", GetType(String)))
 
-        Dim p_QTYParameter As ObjectParameter = If(p_QTY.HasValue, New ObjectParameter("P_QTY", p_QTY), New ObjectParameter("P_QTY", GetType(Decimal)))
+        Dim p_QTYParameter As Data.Objects.ObjectParameter = If(p_QTY.HasValue, New Data.Objects.ObjectParameter("P_QTY", p_QTY), New Data.Objects.ObjectParameter("P_QTY", GetType(Decimal)))
 
-        Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
+        Dim p_USERNAMEParameter As Data.Objects.ObjectParameter = If(p_USERNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_USERNAME", p_USERNAME), New Data.Objects.ObjectParameter("P_USERNAME", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_PROCESS_INBOUND_LINE", p_IBO_IDParameter, p_CODEParameter, p_QTYParameter, p_USERNAMEParameter, p_MSG, p_QTY_ORDER)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_PROCESS_INBOUND_LINE", p_IBO_IDParameter, p_CODEParameter, p_QTYParameter, p_USERNAMEParameter, p_MSG, p_QTY_ORDER)
     End Function
 
     ''' <summary>
@@ -515,74 +515,74 @@ Public Class ContextInbound
     ''' string. The location is sent both as an id and as text. Each one that is Nothing becomes
     ''' null on its own, and this code does not choose between them.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_CREATE_PACKING_SLIPS(p_OWNER_ID As Nullable(Of Integer), p_DEPOT_ID As Nullable(Of Integer), p_INBORDERS As String, p_PLATFORM_ID As Nullable(Of Integer), p_TRAFICCONTROL_ID As Nullable(Of Integer), p_DATE As Nullable(Of Date), p_NOTE As String, p_CROSSDOCKING As String, p_LOCATION_TYPE As String, p_LOCATION_ID As Nullable(Of Integer), p_LOCATION As String, p_USERNAME As String, p_DOCUMENT As String, p_DOCUMENT2 As String, p_PROCESSED As ObjectParameter, p_SKIPPED As ObjectParameter, p_ERROR As ObjectParameter, p_MSG As ObjectParameter) As Integer
-        Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID.HasValue, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(Integer)))
+    Public Overridable Function PK_INBOUND_SP_CREATE_PACKING_SLIPS(p_OWNER_ID As Nullable(Of Integer), p_DEPOT_ID As Nullable(Of Integer), p_INBORDERS As String, p_PLATFORM_ID As Nullable(Of Integer), p_TRAFICCONTROL_ID As Nullable(Of Integer), p_DATE As Nullable(Of Date), p_NOTE As String, p_CROSSDOCKING As String, p_LOCATION_TYPE As String, p_LOCATION_ID As Nullable(Of Integer), p_LOCATION As String, p_USERNAME As String, p_DOCUMENT As String, p_DOCUMENT2 As String, p_PROCESSED As Data.Objects.ObjectParameter, p_SKIPPED As Data.Objects.ObjectParameter, p_ERROR As Data.Objects.ObjectParameter, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_OWNER_IDParameter As Data.Objects.ObjectParameter = If(p_OWNER_ID.HasValue, New Data.Objects.ObjectParameter("P_OWNER_ID", p_OWNER_ID), New Data.Objects.ObjectParameter("P_OWNER_ID", GetType(Integer)))
 
-        Dim p_DEPOT_IDParameter As ObjectParameter = If(p_DEPOT_ID.HasValue, New ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New ObjectParameter("P_DEPOT_ID", GetType(Integer)))
+        Dim p_DEPOT_IDParameter As Data.Objects.ObjectParameter = If(p_DEPOT_ID.HasValue, New Data.Objects.ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New Data.Objects.ObjectParameter("P_DEPOT_ID", GetType(Integer)))
 
-        Dim p_INBORDERSParameter As ObjectParameter = If(p_INBORDERS IsNot Nothing, New ObjectParameter("P_INBORDERS", p_INBORDERS), New ObjectParameter("P_INBORDERS", GetType(String)))
+        Dim p_INBORDERSParameter As Data.Objects.ObjectParameter = If(p_INBORDERS IsNot Nothing, New Data.Objects.ObjectParameter("P_INBORDERS", p_INBORDERS), New Data.Objects.ObjectParameter("P_INBORDERS", GetType(String)))
 
-        Dim p_PLATFORM_IDParameter As ObjectParameter = If(p_PLATFORM_ID.HasValue, New ObjectParameter("P_PLATFORM_ID", p_PLATFORM_ID), New ObjectParameter("P_PLATFORM_ID", GetType(Integer)))
+        Dim p_PLATFORM_IDParameter As Data.Objects.ObjectParameter = If(p_PLATFORM_ID.HasValue, New Data.Objects.ObjectParameter("P_PLATFORM_ID", p_PLATFORM_ID), New Data.Objects.ObjectParameter("P_PLATFORM_ID", GetType(Integer)))
 
-        Dim p_TRAFICCONTROL_IDParameter As ObjectParameter = If(p_TRAFICCONTROL_ID.HasValue, New ObjectParameter("P_TRAFICCONTROL_ID", p_TRAFICCONTROL_ID), New ObjectParameter("P_TRAFICCONTROL_ID", GetType(Integer)))
+        Dim p_TRAFICCONTROL_IDParameter As Data.Objects.ObjectParameter = If(p_TRAFICCONTROL_ID.HasValue, New Data.Objects.ObjectParameter("P_TRAFICCONTROL_ID", p_TRAFICCONTROL_ID), New Data.Objects.ObjectParameter("P_TRAFICCONTROL_ID", GetType(Integer)))
 
-        Dim p_DATEParameter As ObjectParameter = If(p_DATE.HasValue, New ObjectParameter("P_DATE", p_DATE), New ObjectParameter("P_DATE", GetType(Date)))
+        Dim p_DATEParameter As Data.Objects.ObjectParameter = If(p_DATE.HasValue, New Data.Objects.ObjectParameter("P_DATE", p_DATE), New Data.Objects.ObjectParameter("P_DATE", GetType(Date)))
 
-        Dim p_NOTEParameter As ObjectParameter = If(p_NOTE IsNot Nothing, New ObjectParameter("P_NOTE", p_NOTE), New ObjectParameter("P_NOTE", GetType(String)))
+        Dim p_NOTEParameter As Data.Objects.ObjectParameter = If(p_NOTE IsNot Nothing, New Data.Objects.ObjectParameter("P_NOTE", p_NOTE), New Data.Objects.ObjectParameter("P_NOTE", GetType(String)))
 
-        Dim p_CROSSDOCKINGParameter As ObjectParameter = If(p_CROSSDOCKING IsNot Nothing, New ObjectParameter("P_CROSSDOCKING", p_CROSSDOCKING), New ObjectParameter("P_CROSSDOCKING", GetType(String)))
+        Dim p_CROSSDOCKINGParameter As Data.Objects.ObjectParameter = If(p_CROSSDOCKING IsNot Nothing, New Data.Objects.ObjectParameter("P_CROSSDOCKING", p_CROSSDOCKING), New Data.Objects.ObjectParameter("P_CROSSDOCKING", GetType(String)))
 
-        Dim p_LOCATION_TYPEParameter As ObjectParameter = If(p_LOCATION_TYPE IsNot Nothing, New ObjectParameter("P_LOCATION_TYPE", p_LOCATION_TYPE), New ObjectParameter("P_LOCATION_TYPE", GetType(String)))
+        Dim p_LOCATION_TYPEParameter As Data.Objects.ObjectParameter = If(p_LOCATION_TYPE IsNot Nothing, New Data.Objects.ObjectParameter("P_LOCATION_TYPE", p_LOCATION_TYPE), New Data.Objects.ObjectParameter("P_LOCATION_TYPE", GetType(String)))
 
-        Dim p_LOCATION_IDParameter As ObjectParameter = If(p_LOCATION_ID.HasValue, New ObjectParameter("P_LOCATION_ID", p_LOCATION_ID), New ObjectParameter("P_LOCATION_ID", GetType(Integer)))
+        Dim p_LOCATION_IDParameter As Data.Objects.ObjectParameter = If(p_LOCATION_ID.HasValue, New Data.Objects.ObjectParameter("P_LOCATION_ID", p_LOCATION_ID), New Data.Objects.ObjectParameter("P_LOCATION_ID", GetType(Integer)))
 
-        Dim p_LOCATIONParameter As ObjectParameter = If(p_LOCATION IsNot Nothing, New ObjectParameter("P_LOCATION", p_LOCATION), New ObjectParameter("P_LOCATION", GetType(String)))
+        Dim p_LOCATIONParameter As Data.Objects.ObjectParameter = If(p_LOCATION IsNot Nothing, New Data.Objects.ObjectParameter("P_LOCATION", p_LOCATION), New Data.Objects.ObjectParameter("P_LOCATION", GetType(String)))
 
-        Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
+        Dim p_USERNAMEParameter As Data.Objects.ObjectParameter = If(p_USERNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_USERNAME", p_USERNAME), New Data.Objects.ObjectParameter("P_USERNAME", GetType(String)))
 
-        Dim p_DOCUMENTParameter As ObjectParameter = If(p_DOCUMENT IsNot Nothing, New ObjectParameter("P_DOCUMENT", p_DOCUMENT), New ObjectParameter("P_DOCUMENT", GetType(String)))
+        Dim p_DOCUMENTParameter As Data.Objects.ObjectParameter = If(p_DOCUMENT IsNot Nothing, New Data.Objects.ObjectParameter("P_DOCUMENT", p_DOCUMENT), New Data.Objects.ObjectParameter("P_DOCUMENT", GetType(String)))
 
-        Dim p_DOCUMENT2Parameter As ObjectParameter = If(p_DOCUMENT2 IsNot Nothing, New ObjectParameter("P_DOCUMENT2", p_DOCUMENT2), New ObjectParameter("P_DOCUMENT2", GetType(String)))
+        Dim p_DOCUMENT2Parameter As Data.Objects.ObjectParameter = If(p_DOCUMENT2 IsNot Nothing, New Data.Objects.ObjectParameter("P_DOCUMENT2", p_DOCUMENT2), New Data.Objects.ObjectParameter("P_DOCUMENT2", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_CREATE_PACKING_SLIPS", p_OWNER_IDParameter, p_DEPOT_IDParameter, p_INBORDERSParameter, p_PLATFORM_IDParameter, p_TRAFICCONTROL_IDParameter, p_DATEParameter, p_NOTEParameter, p_CROSSDOCKINGParameter, p_LOCATION_TYPEParameter, p_LOCATION_IDParameter, p_LOCATIONParameter, p_USERNAMEParameter, p_DOCUMENTParameter, p_DOCUMENT2Parameter, p_PROCESSED, p_SKIPPED, p_ERROR, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_CREATE_PACKING_SLIPS", p_OWNER_IDParameter, p_DEPOT_IDParameter, p_INBORDERSParameter, p_PLATFORM_IDParameter, p_TRAFICCONTROL_IDParameter, p_DATEParameter, p_NOTEParameter, p_CROSSDOCKINGParameter, p_LOCATION_TYPEParameter, p_LOCATION_IDParameter, p_LOCATIONParameter, p_USERNAMEParameter, p_DOCUMENTParameter, p_DOCUMENT2Parameter, p_PROCESSED, p_SKIPPED, p_ERROR, p_MSG)
     End Function
 
     ''' <summary>
     ''' Same as PK_INBOUND_SP_CREATE_PACKING_SLIPS with P_TPS_ID added in front. Keep the two lists
     ''' in step when the shared parameters change.
     ''' </summary>
-    Public Overridable Function PK_INBOUND_SP_CREATE_PACKING_SLIPS_WS(p_TPS_ID As Nullable(Of Integer), p_OWNER_ID As Nullable(Of Integer), p_DEPOT_ID As Nullable(Of Integer), p_INBORDERS As String, p_PLATFORM_ID As Nullable(Of Integer), p_TRAFICCONTROL_ID As Nullable(Of Integer), p_DATE As Nullable(Of Date), p_NOTE As String, p_CROSSDOCKING As String, p_LOCATION_TYPE As String, p_LOCATION_ID As Nullable(Of Integer), p_LOCATION As String, p_USERNAME As String, p_DOCUMENT As String, p_DOCUMENT2 As String, p_PROCESSED As ObjectParameter, p_SKIPPED As ObjectParameter, p_ERROR As ObjectParameter, p_MSG As ObjectParameter) As Integer
-        Dim p_TPS_IDParameter As ObjectParameter = If(p_TPS_ID.HasValue, New ObjectParameter("P_TPS_ID", p_TPS_ID), New ObjectParameter("P_TPS_ID", GetType(Integer)))
+    Public Overridable Function PK_INBOUND_SP_CREATE_PACKING_SLIPS_WS(p_TPS_ID As Nullable(Of Integer), p_OWNER_ID As Nullable(Of Integer), p_DEPOT_ID As Nullable(Of Integer), p_INBORDERS As String, p_PLATFORM_ID As Nullable(Of Integer), p_TRAFICCONTROL_ID As Nullable(Of Integer), p_DATE As Nullable(Of Date), p_NOTE As String, p_CROSSDOCKING As String, p_LOCATION_TYPE As String, p_LOCATION_ID As Nullable(Of Integer), p_LOCATION As String, p_USERNAME As String, p_DOCUMENT As String, p_DOCUMENT2 As String, p_PROCESSED As Data.Objects.ObjectParameter, p_SKIPPED As Data.Objects.ObjectParameter, p_ERROR As Data.Objects.ObjectParameter, p_MSG As Data.Objects.ObjectParameter) As Integer
+        Dim p_TPS_IDParameter As Data.Objects.ObjectParameter = If(p_TPS_ID.HasValue, New Data.Objects.ObjectParameter("P_TPS_ID", p_TPS_ID), New Data.Objects.ObjectParameter("P_TPS_ID", GetType(Integer)))
 
-        Dim p_OWNER_IDParameter As ObjectParameter = If(p_OWNER_ID.HasValue, New ObjectParameter("P_OWNER_ID", p_OWNER_ID), New ObjectParameter("P_OWNER_ID", GetType(Integer)))
+        Dim p_OWNER_IDParameter As Data.Objects.ObjectParameter = If(p_OWNER_ID.HasValue, New Data.Objects.ObjectParameter("P_OWNER_ID", p_OWNER_ID), New Data.Objects.ObjectParameter("P_OWNER_ID", GetType(Integer)))
 
-        Dim p_DEPOT_IDParameter As ObjectParameter = If(p_DEPOT_ID.HasValue, New ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New ObjectParameter("P_DEPOT_ID", GetType(Integer)))
+        Dim p_DEPOT_IDParameter As Data.Objects.ObjectParameter = If(p_DEPOT_ID.HasValue, New Data.Objects.ObjectParameter("P_DEPOT_ID", p_DEPOT_ID), New Data.Objects.ObjectParameter("P_DEPOT_ID", GetType(Integer)))
 
-        Dim p_INBORDERSParameter As ObjectParameter = If(p_INBORDERS IsNot Nothing, New ObjectParameter("P_INBORDERS", p_INBORDERS), New ObjectParameter("P_INBORDERS", GetType(String)))
+        Dim p_INBORDERSParameter As Data.Objects.ObjectParameter = If(p_INBORDERS IsNot Nothing, New Data.Objects.ObjectParameter("P_INBORDERS", p_INBORDERS), New Data.Objects.ObjectParameter("P_INBORDERS", GetType(String)))
 
-        Dim p_PLATFORM_IDParameter As ObjectParameter = If(p_PLATFORM_ID.HasValue, New ObjectParameter("P_PLATFORM_ID", p_PLATFORM_ID), New ObjectParameter("P_PLATFORM_ID", GetType(Integer)))
+        Dim p_PLATFORM_IDParameter As Data.Objects.ObjectParameter = If(p_PLATFORM_ID.HasValue, New Data.Objects.ObjectParameter("P_PLATFORM_ID", p_PLATFORM_ID), New Data.Objects.ObjectParameter("P_PLATFORM_ID", GetType(Integer)))
 
-        Dim p_TRAFICCONTROL_IDParameter As ObjectParameter = If(p_TRAFICCONTROL_ID.HasValue, New ObjectParameter("P_TRAFICCONTROL_ID", p_TRAFICCONTROL_ID), New ObjectParameter("P_TRAFICCONTROL_ID", GetType(Integer)))
+        Dim p_TRAFICCONTROL_IDParameter As Data.Objects.ObjectParameter = If(p_TRAFICCONTROL_ID.HasValue, New Data.Objects.ObjectParameter("P_TRAFICCONTROL_ID", p_TRAFICCONTROL_ID), New Data.Objects.ObjectParameter("P_TRAFICCONTROL_ID", GetType(Integer)))
 
-        Dim p_DATEParameter As ObjectParameter = If(p_DATE.HasValue, New ObjectParameter("P_DATE", p_DATE), New ObjectParameter("P_DATE", GetType(Date)))
+        Dim p_DATEParameter As Data.Objects.ObjectParameter = If(p_DATE.HasValue, New Data.Objects.ObjectParameter("P_DATE", p_DATE), New Data.Objects.ObjectParameter("P_DATE", GetType(Date)))
 
-        Dim p_NOTEParameter As ObjectParameter = If(p_NOTE IsNot Nothing, New ObjectParameter("P_NOTE", p_NOTE), New ObjectParameter("P_NOTE", GetType(String)))
+        Dim p_NOTEParameter As Data.Objects.ObjectParameter = If(p_NOTE IsNot Nothing, New Data.Objects.ObjectParameter("P_NOTE", p_NOTE), New Data.Objects.ObjectParameter("P_NOTE", GetType(String)))
 
-        Dim p_CROSSDOCKINGParameter As ObjectParameter = If(p_CROSSDOCKING IsNot Nothing, New ObjectParameter("P_CROSSDOCKING", p_CROSSDOCKING), New ObjectParameter("P_CROSSDOCKING", GetType(String)))
+        Dim p_CROSSDOCKINGParameter As Data.Objects.ObjectParameter = If(p_CROSSDOCKING IsNot Nothing, New Data.Objects.ObjectParameter("P_CROSSDOCKING", p_CROSSDOCKING), New Data.Objects.ObjectParameter("P_CROSSDOCKING", GetType(String)))
 
-        Dim p_LOCATION_TYPEParameter As ObjectParameter = If(p_LOCATION_TYPE IsNot Nothing, New ObjectParameter("P_LOCATION_TYPE", p_LOCATION_TYPE), New ObjectParameter("P_LOCATION_TYPE", GetType(String)))
+        Dim p_LOCATION_TYPEParameter As Data.Objects.ObjectParameter = If(p_LOCATION_TYPE IsNot Nothing, New Data.Objects.ObjectParameter("P_LOCATION_TYPE", p_LOCATION_TYPE), New Data.Objects.ObjectParameter("P_LOCATION_TYPE", GetType(String)))
 
-        Dim p_LOCATION_IDParameter As ObjectParameter = If(p_LOCATION_ID.HasValue, New ObjectParameter("P_LOCATION_ID", p_LOCATION_ID), New ObjectParameter("P_LOCATION_ID", GetType(Integer)))
+        Dim p_LOCATION_IDParameter As Data.Objects.ObjectParameter = If(p_LOCATION_ID.HasValue, New Data.Objects.ObjectParameter("P_LOCATION_ID", p_LOCATION_ID), New Data.Objects.ObjectParameter("P_LOCATION_ID", GetType(Integer)))
 
-        Dim p_LOCATIONParameter As ObjectParameter = If(p_LOCATION IsNot Nothing, New ObjectParameter("P_LOCATION", p_LOCATION), New ObjectParameter("P_LOCATION", GetType(String)))
+        Dim p_LOCATIONParameter As Data.Objects.ObjectParameter = If(p_LOCATION IsNot Nothing, New Data.Objects.ObjectParameter("P_LOCATION", p_LOCATION), New Data.Objects.ObjectParameter("P_LOCATION", GetType(String)))
 
-        Dim p_USERNAMEParameter As ObjectParameter = If(p_USERNAME IsNot Nothing, New ObjectParameter("P_USERNAME", p_USERNAME), New ObjectParameter("P_USERNAME", GetType(String)))
+        Dim p_USERNAMEParameter As Data.Objects.ObjectParameter = If(p_USERNAME IsNot Nothing, New Data.Objects.ObjectParameter("P_USERNAME", p_USERNAME), New Data.Objects.ObjectParameter("P_USERNAME", GetType(String)))
 
-        Dim p_DOCUMENTParameter As ObjectParameter = If(p_DOCUMENT IsNot Nothing, New ObjectParameter("P_DOCUMENT", p_DOCUMENT), New ObjectParameter("P_DOCUMENT", GetType(String)))
+        Dim p_DOCUMENTParameter As Data.Objects.ObjectParameter = If(p_DOCUMENT IsNot Nothing, New Data.Objects.ObjectParameter("P_DOCUMENT", p_DOCUMENT), New Data.Objects.ObjectParameter("P_DOCUMENT", GetType(String)))
 
-        Dim p_DOCUMENT2Parameter As ObjectParameter = If(p_DOCUMENT2 IsNot Nothing, New ObjectParameter("P_DOCUMENT2", p_DOCUMENT2), New ObjectParameter("P_DOCUMENT2", GetType(String)))
+        Dim p_DOCUMENT2Parameter As Data.Objects.ObjectParameter = If(p_DOCUMENT2 IsNot Nothing, New Data.Objects.ObjectParameter("P_DOCUMENT2", p_DOCUMENT2), New Data.Objects.ObjectParameter("P_DOCUMENT2", GetType(String)))
 
-        Return DirectCast(Me, Data.Entity.Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_CREATE_PACKING_SLIPS_WS", p_TPS_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_INBORDERSParameter, p_PLATFORM_IDParameter, p_TRAFICCONTROL_IDParameter, p_DATEParameter, p_NOTEParameter, p_CROSSDOCKINGParameter, p_LOCATION_TYPEParameter, p_LOCATION_IDParameter, p_LOCATIONParameter, p_USERNAMEParameter, p_DOCUMENTParameter, p_DOCUMENT2Parameter, p_PROCESSED, p_SKIPPED, p_ERROR, p_MSG)
+        Return DirectCast(Me, Infrastructure.IObjectContextAdapter).ObjectContext.ExecuteFunction("PK_INBOUND_SP_CREATE_PACKING_SLIPS_WS", p_TPS_IDParameter, p_OWNER_IDParameter, p_DEPOT_IDParameter, p_INBORDERSParameter, p_PLATFORM_IDParameter, p_TRAFICCONTROL_IDParameter, p_DATEParameter, p_NOTEParameter, p_CROSSDOCKINGParameter, p_LOCATION_TYPEParameter, p_LOCATION_IDParameter, p_LOCATIONParameter, p_USERNAMEParameter, p_DOCUMENTParameter, p_DOCUMENT2Parameter, p_PROCESSED, p_SKIPPED, p_ERROR, p_MSG)
     End Function
 
 End Class
