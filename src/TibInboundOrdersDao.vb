@@ -238,7 +238,7 @@ Public Class TibInboundOrdersDao
             Dim Lines = IO.File.ReadAllLines(IO.Path.Combine(IO.Directory.GetCurrentDirectory(), "Temp", "inboundorders_" & Uid.ToString() & ".csv"))
             Dim Columns = Lines(0).Split(";"c)
             ' Column names go into the SQL text, so only plain identifiers pass.
-            If Not Columns.All(Function(c) Regex.IsMatch(c, "^[A-Za-z_][A-Za-z0-9_]*$")) Then Throw New ArgumentException("Invalid column name in the import file.")
+            If Not Columns.All(Function(c) Regex.IsMatch(c, "^[A-Za-z_][A-Za-z0-9_]*$")) Then Throw New ArgumentException(Util.GetResxMessage("TmtInterfaceInvalidFileAlert"))
             Dim Sql As String = "INSERT INTO TIB_INBOUND_ORDERS_LOAD (" & String.Join(", ", Columns) & ") VALUES (" & String.Join(", ", Columns.Select(Function(c, i) "{" & i & "}")) & ")"
             Context.Database.ExecuteSqlCommand("DELETE FROM TIB_INBOUND_ORDERS_LOAD WHERE IBL_PROCESS_ID = {0}", Uid)
             For Each Line In Lines.Skip(1).Where(Function(l) l.Trim() <> "")

@@ -6,8 +6,9 @@ Public Class TinPutawayTasksDao
     End Sub
 
     ''' <summary>
-    ''' 0 and empty texts leave a filter out; codes and names match on a part. The view has no SKU
-    ''' column, so Sku narrows nothing. The state flags are those of the inbound task list.
+    ''' 0 and empty texts leave a filter out; codes and names match on a part, and Sku keeps the
+    ''' tasks whose LPN holds a slip line of such an item. The state flags are those of the inbound
+    ''' task list.
     ''' </summary>
     Private Function Filter(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal LocationType As String, ByVal LocationCode As String, ByVal LpnCode As String, ByVal Sku As String, ByVal TaskId As Long, ByVal TaskUserName As String, ByVal AllState As Boolean, ByVal PendingState As Boolean, ByVal ActiveState As Boolean, ByVal PausedState As Boolean, ByVal WPState As Boolean, ByVal CompleteState As Boolean, ByVal CanceledState As Boolean, ByVal PWT_PACKINGSLIP_ID As Long, ByVal IBO_ID As Long, ByVal IBO_ORDER As String) As IQueryable(Of VIN_PUTAWAY_TASKS_VO1)
         Dim query As IQueryable(Of VIN_PUTAWAY_TASKS_VO1) = From o In Context.VIN_PUTAWAY_TASKS_VO1
@@ -16,6 +17,7 @@ Public Class TinPutawayTasksDao
         If Not String.IsNullOrEmpty(LocationType) Then query = query.Where(Function(o) o.PWT_LOCATION_TYPE = LocationType)
         If Not String.IsNullOrEmpty(LocationCode) Then query = query.Where(Function(o) o.PWT_LOCATION.Contains(LocationCode))
         If Not String.IsNullOrEmpty(LpnCode) Then query = query.Where(Function(o) o.LPN_CODE.Contains(LpnCode))
+        If Not String.IsNullOrEmpty(Sku) Then query = query.Where(Function(o) Context.TIN_PACKING_SLIPLINES.Any(Function(l) l.PSL_LPN_ID = o.PWT_LPN_ID And l.PSL_DELETED = "N" And Context.TMT_ITEMS.Any(Function(m) m.MAI_ID = l.PSL_ITEM_ID And m.MAI_SKU.Contains(Sku))))
         If TaskId <> 0 Then query = query.Where(Function(o) o.TSK_ID = TaskId)
         If Not String.IsNullOrEmpty(TaskUserName) Then query = query.Where(Function(o) o.USR_NAME.Contains(TaskUserName))
         If PWT_PACKINGSLIP_ID <> 0 Then query = query.Where(Function(o) o.PWT_PACKINGSLIP_ID = PWT_PACKINGSLIP_ID)

@@ -6,7 +6,8 @@ Public Class TmtItemsDao
     End Sub
 
     ''' <summary>
-    ''' 0, Nothing and "" leave a filter out; SKUs and description match on a part, the rest exactly.
+    ''' 0, Nothing and "" leave a filter out, but Deleted then keeps the items not deleted; SKUs
+    ''' and description match on a part, the rest exactly.
     ''' </summary>
     Private Function Filter(ByVal OwnerId As Long, ByVal Sku As String, ByVal Description As String, ByVal ItemTypeId As Long, ByVal Ean13 As String, ByVal Price As Decimal, ByVal Deleted As String, ByVal Sku2 As String) As IQueryable(Of VMT_ITEMS_VO1)
         Dim query As IQueryable(Of VMT_ITEMS_VO1) = From o In Context.VMT_ITEMS_VO1
@@ -17,7 +18,8 @@ Public Class TmtItemsDao
         If ItemTypeId <> 0 Then query = query.Where(Function(o) o.MAI_ITEMTYPE_ID = ItemTypeId)
         If Not String.IsNullOrEmpty(Ean13) Then query = query.Where(Function(o) o.MAI_EAN13 = Ean13)
         If Price <> 0 Then query = query.Where(Function(o) o.MAI_PRICE = Price)
-        If Not String.IsNullOrEmpty(Deleted) Then query = query.Where(Function(o) o.MAI_DELETED = Deleted)
+        Dim DeletedFlag As String = If(String.IsNullOrEmpty(Deleted), "N", Deleted)
+        query = query.Where(Function(o) o.MAI_DELETED = DeletedFlag)
         If Not String.IsNullOrEmpty(Sku2) Then query = query.Where(Function(o) o.MAI_SKU2.Contains(Sku2))
         Return query
     End Function

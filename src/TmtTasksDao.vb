@@ -165,8 +165,8 @@ Public Class TmtTasksDao
     End Sub
 
     ''' <summary>
-    ''' EnabledTasks "Y" gives the task to the user, "N" takes it away; TaskType is the task type
-    ''' code, such as "IB".
+    ''' Gives the task to the user; EnabledTasks "Y" also enables it, "N" leaves its state. TaskType
+    ''' is the task type code, such as "IB".
     ''' </summary>
     Public Sub SpUserTaskChange(ByVal p_OwnerId As Long, ByVal p_DepotId As Long, ByVal p_TaskId As Long, ByVal p_TaskType As String, ByVal p_EnabledTasks As String, ByVal p_UserId As Long, ByVal p_UName As String)
         Try

@@ -220,10 +220,11 @@ Public Class ProcedureTests
     End Sub
 
     <Fact>
-    Public Sub ImportMakesOrdersFromTheProcessRowsAndLogsTheBadOnes()
+    Public Sub ImportGathersAnOrdersRowsInOneNewOrderAndRefusesAnOrderThatExisted()
+        Dim Existing = "PT-" & NewOrder()(0)
         Using Context As New ContextInbound
             Dim Uid = Util.GetSequence("TIB_INBOUND_ORDERS_SEQ", Context)
-            Dim Rows = {"IMP-" & Uid & "|PRV001|2026-01-15|A-100|4|UN", "IMP-" & Uid & "|PRV001|2026-01-15|A-200|2|CJ", "IMP-X" & Uid & "|PRV001|2026-01-15|NOPE|1|UN"}
+            Dim Rows = {"IMP-" & Uid & "|PRV001|2026-01-15|A-100|4|UN", "IMP-" & Uid & "|PRV001|2026-01-15|A-200|2|CJ", Existing & "|PRV001|2026-01-15|A-100|1|UN"}
             For i = 0 To Rows.Length - 1
                 Dim F = Rows(i).Split("|"c)
                 Context.Database.ExecuteSqlCommand("INSERT INTO TIB_INBOUND_ORDERS_LOAD (IBL_PROCESS_ID, IBL_OWNER_ID, IBL_DEPOT_ID, IBL_LINE_IDX, N_ORDER, PROVIDER_UID, ORDER_DATE, INBOUNDTYPE_CODE, SKU, QTY, UOM_CODE, OBL_CREATED_BY) VALUES ({0}, 1, 1, {1}, {2}, {3}, {4}, 'COM', {5}, {6}, {7}, 'admin')",
@@ -236,7 +237,7 @@ Public Class ProcedureTests
             Assert.Equal(2, Context.TIB_INBOUND_ORDERLINES.Count(Function(l) l.IOL_INORDER_ID = Imported.IBO_ID))
             Dim Bad = Svc.TobInterfaceGetLogImportOrders(Uid, "admin").Single(Function(l) l.LDL_LOG_TYPE = "E")
             Assert.Equal(3L, Bad.LDL_LINE_IDX.Value)
-            Assert.Contains("NOPE", Bad.LDL_MESSAGE)
+            Assert.Contains(Existing, Bad.LDL_MESSAGE)
         End Using
     End Sub
 

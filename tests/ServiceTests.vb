@@ -109,6 +109,32 @@ Public Class ServiceTests
     End Sub
 
     <Fact>
+    Public Sub PutawayTasksAreFoundBySkuOfTheirLpn()
+        ' The seeded LPNs 3 and 4 (putaway tasks 1 and 2) hold L-400, LPN 5 (task 3) A-100.
+        Dim Found = Service.TinPutwayTasksGetListVO1(Owner, Depot, 0, 0, Sku:="L-400", AllState:=True).Select(Function(t) t.PWT_ID).ToList()
+        Assert.Superset(New HashSet(Of Long)({1L, 2L}), New HashSet(Of Long)(Found))
+        Assert.DoesNotContain(3L, Found)
+        Assert.Equal(CLng(Found.Count), Service.TinPutwayTasksGetCountListVO1(Owner, Depot, Sku:="L-400", AllState:=True))
+    End Sub
+
+    <Fact>
+    Public Sub DeletedItemsAreNeitherListedNorCounted()
+        Using Context As New ContextInbound
+            Context.TMT_ITEMS.Find(5L).MAI_DELETED = "Y"
+            Context.SaveChanges()
+        End Using
+        Try
+            Assert.Equal({"A-100", "A-200"}, Service.TmtItemsGetFilter(Owner, 0, 0, "A-").Select(Function(i) i.MAI_SKU))
+            Assert.Equal(2L, Service.TmtItemsGetCountByFilter(Owner, "A-"))
+        Finally
+            Using Context As New ContextInbound
+                Context.TMT_ITEMS.Find(5L).MAI_DELETED = "N"
+                Context.SaveChanges()
+            End Using
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub LoginListsAreKeyedByLongIds()
         Dim Tables = Service.QueryHashTables()
         Assert.Equal({1L}, CType(Tables("lc"), List(Of TMT_CITIES)).Select(Function(c) c.CIT_ID))
