@@ -90,6 +90,7 @@ Public Class FindTmtItemsForm
             ItemTypeId = CLng(CmbTypeItem.SelectedValue)
 
             DataGridView1.DataSource = ServiceInbound.TmtItemsGetFilter(ctx.Owner.OWN_ID, CurrentIndex, Range, TxtSku.Text.Trim(), TxtDescription.Text, ItemTypeId, Nothing, 0, TxtSku2.Text.Trim())
+            ApplyCustomStyleDG1()
 
             EstimatedRowCount = ServiceInbound.TmtItemsGetCountByFilter(ctx.Owner.OWN_ID, TxtSku.Text, TxtDescription.Text, ItemTypeId, Nothing, 0, Nothing, TxtSku2.Text.Trim())
 

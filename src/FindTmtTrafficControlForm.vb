@@ -158,6 +158,7 @@ Public Class FindTmtTrafficControlForm
             ' The query runs on the UI thread. The wait cursor and disabled button cover the
             ' blocking call, and the Finally undoes both.
             DataGridView1.DataSource = ServiceInbound.TmtTrafficControlGetByFilterCheckInNull(ctx.Owner.OWN_ID, ctx.Plant.PLT_ID, carrier, trucker, truckerUid, plate, state)
+            ApplyCustomStyleDG1()
 
             ' Actualizar label
             Using _LangRs As New Resources.ResXResourceSet(My.Resources.langFile)

@@ -148,7 +148,7 @@ Public Class InterfaceInboundOrdersSPMDI
 
     Private Sub BtnFile_Click(sender As Object, e As EventArgs) Handles BtnFile.Click
         Using Dialog As New OpenFileDialog
-            Dialog.Filter = "Excel (*.xls;*.xlsx)|*.xls;*.xlsx"
+            Dialog.Filter = Util.GetResxMessage("TibInboundOrdersInterfaceInfoFilesLbl") & "|*.xls;*.xlsx"
             If Dialog.ShowDialog(Me) = DialogResult.OK Then
                 TxtFile.Text = Dialog.FileName
             End If

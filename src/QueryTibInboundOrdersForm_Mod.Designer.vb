@@ -345,7 +345,7 @@ Partial Class QueryTibInboundOrdersForm_Mod
         '
         Me.SplitContainer1.Panel2.Controls.Add(Me.GrpLines)
         Me.SplitContainer1.Size = New System.Drawing.Size(884, 370)
-        Me.SplitContainer1.SplitterDistance = 220
+        Me.SplitContainer1.SplitterDistance = 185
         Me.SplitContainer1.TabIndex = 29
         '
         'CCLDatagridControl1
@@ -396,6 +396,8 @@ Partial Class QueryTibInboundOrdersForm_Mod
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.AutoScroll = True
+        Me.AutoScrollMinSize = New System.Drawing.Size(0, 562)
         Me.ClientSize = New System.Drawing.Size(884, 562)
         Me.Controls.Add(Me.SplitContainer1)
         Me.Controls.Add(Me.PanelHeader)

@@ -108,6 +108,7 @@ Public Class SelectLocationTinPutwayTaskForm
                 StateCode = CType(Me.CmbState.SelectedValue, String)
             End If
             DataGridView1.DataSource = ServiceInbound.vlyLocationsVo1(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, LocationTypeCode, TxtDescription.Text, StateCode)
+            ApplyCustomStyleDG1()
             ' Select stays disabled until a search returns rows.
             If DataGridView1.Rows.Count > 0 Then
                 BtnSelect.Enabled = True

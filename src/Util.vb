@@ -130,6 +130,8 @@ Public Class Util
     End Sub
 
     Public Shared Sub ApplyCustomStyleComboBoxColumn(ByRef Dgv As DataGridView, ByVal Ds As Object, ByVal Name As String, ByVal DataPropertyName As String, ByVal Header As String, DisplayMember As String, ByVal ValueMember As String, Width As Integer, Index As Integer, Optional IsReadOnly As Boolean = True)
+        ' Styling again after a new data source replaces the column instead of adding a second one.
+        If Dgv.Columns.Contains(Name) Then Dgv.Columns.Remove(Name)
         Dim ColumnCommand As New DataGridViewComboBoxColumn
         ' Ds is late-bound and must expose ToArray, such as a LINQ query or a List.
         ColumnCommand.DataSource = Ds.ToArray()

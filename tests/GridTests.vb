@@ -35,12 +35,6 @@ Public Class GridTests
         System.Threading.SynchronizationContext.SetSynchronizationContext(Runner)
     End Sub
 
-    Private Shared Function Session() As SWSecure.SecurityContext
-        Return New SWSecure.SecurityContext With {.UserName = "admin", .IsAuthenticated = True,
-            .Owner = New SWSecure.TMT_OWNERS With {.OWN_ID = 1, .OWN_NAME = "Norte Distribución"},
-            .Depot = New SWSecure.TMT_DEPOTS With {.DPT_ID = 1}, .Plant = New SWSecure.TMT_PLANTS With {.PLT_ID = 1}}
-    End Function
-
     Private Sub Pager(Grid As CCLControls.CCLDatagridControl, Text As String)
         Grid.Controls.OfType(Of ToolStrip)().SelectMany(Function(s) s.Items.OfType(Of ToolStripButton)()).First(Function(b) b.Text = Text).PerformClick()
         Assert.Empty(Shown)
@@ -70,7 +64,7 @@ Public Class GridTests
     End Function
 
     Private Function OpenProviders() As TmtProvidersForm
-        Dim Form As New TmtProvidersForm(Session())
+        Dim Form As New TmtProvidersForm(SeededSession())
         Form.Show()
         Dim Until = Date.Now.AddSeconds(30)
         Do Until Form.BtnSearch.Enabled OrElse Date.Now > Until
@@ -118,7 +112,7 @@ Public Class GridTests
 
     <Fact>
     Public Sub TaskRowMenuOpensOnTheClickedRowWithItsUserChecked()
-        Using Form As New QueryTibInboundTasksForm_Mod(Session())
+        Using Form As New QueryTibInboundTasksForm_Mod(SeededSession())
             Form.Show()
             Form.ChkAllStates.Checked = True
             Form.BtnSearch.PerformClick()

@@ -2,9 +2,9 @@ Imports System.Reflection
 
 ''' <summary>
 ''' What the screen tests share: the seeded session, rows of their own (an order with a line and,
-''' when asked, a pending packing slip receiving part of it), a grid's rows, and answering the
-''' message boxes a screen shows (each is answered with its first button, Yes or OK, and its text
-''' is kept).
+''' when asked, a pending packing slip receiving part of it), a grid's rows, selecting a row, driving
+''' the dialogs a screen opens, and answering the message boxes it shows (each is answered with its
+''' first button, Yes or OK, and its text is kept).
 ''' </summary>
 Friend Module ScreenTestKit
 
@@ -52,19 +52,55 @@ Friend Module ScreenTestKit
     End Function
 
     ''' <summary>
+    ''' Makes the one row of Grid that Predicate picks the current and only selected row.
+    ''' </summary>
+    Friend Sub SelectOnly(Grid As DataGridView, Predicate As Func(Of DataGridViewRow, Boolean))
+        Dim Row = Grid.Rows.Cast(Of DataGridViewRow).Single(Predicate)
+        Grid.ClearSelection()
+        Grid.CurrentCell = Row.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
+        Row.Selected = True
+    End Sub
+
+    ''' <summary>
     ''' Makes the grid row holding Value in Column the current and only selected row.
     ''' </summary>
     Friend Sub SelectRow(Grid As CCLControls.CCLDatagridControl, Column As String, Value As Object)
-        Dim View = Grid.CCLDataGridView
-        For Each Row As DataGridViewRow In View.Rows
-            If Row.Cells(Column).Value.Equals(Value) Then
-                View.ClearSelection()
-                View.CurrentCell = Row.Cells(Column)
-                Row.Selected = True
-                Return
-            End If
-        Next
-        Throw New Exception(Column & " " & Value.ToString & " is not in the grid")
+        SelectOnly(Grid.CCLDataGridView, Function(r) Value.Equals(r.Cells(Column).Value))
+    End Sub
+
+    ''' <summary>
+    ''' Runs Action while a dialog of type T it opens is driven by Drive, once the dialog is shown.
+    ''' </summary>
+    Friend Sub Driving(Of T As Form)(Drive As Action(Of T), Action As Action)
+        Dim Failure As Exception = Nothing
+        Dim Clock As New Timer With {.Interval = 100}
+        AddHandler Clock.Tick, Sub()
+                                   Dim Dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault()
+                                   If Dialog Is Nothing OrElse Not Dialog.Visible Then Return
+                                   Clock.Stop()
+                                   Try
+                                       Drive(Dialog)
+                                   Catch ex As Exception
+                                       Failure = ex
+                                       Dialog.Close()
+                                   End Try
+                               End Sub
+        Clock.Start()
+        Try
+            Action()
+        Finally
+            Clock.Stop()
+            Clock.Dispose()
+        End Try
+        If Failure IsNot Nothing Then Throw New Exception("The dialog failed", Failure)
+    End Sub
+
+    Friend Sub WaitFor(Condition As Func(Of Boolean))
+        Dim Until = Date.Now.AddSeconds(30)
+        Do Until Condition() OrElse Date.Now > Until
+            Application.DoEvents()
+        Loop
+        Assert.True(Condition())
     End Sub
 
     Friend Sub ClickMenu(Grid As CCLControls.CCLDatagridControl, Name As String)

@@ -87,10 +87,7 @@ Public Class PackingSlipScreenTests
     Private Function ConfirmScreenOn(Slip As Long) As ConfirmPackingSlipForm
         Dim Screen As New ConfirmPackingSlipForm(SeededSession())
         Screen.Show()
-        Dim Limit = Date.Now.AddSeconds(30)
-        Do While Screen.CmbPackingSlip.Items.Count = 0 And Date.Now < Limit
-            Application.DoEvents()
-        Loop
+        WaitFor(Function() Screen.CmbPackingSlip.Items.Count > 0)
         Screen.CmbPackingSlip.SelectedItem = Screen.CmbPackingSlip.Items.Cast(Of TIN_PACKING_SLIP).Single(Function(s) s.TPS_ID = Slip)
         Screen.BtnSearch.PerformClick()
         Return Screen

@@ -4,25 +4,21 @@
 ''' </summary>
 Public Class PickerScreenTests
 
-    Private Shared Sub SelectOnly(Grid As DataGridView, Predicate As Func(Of DataGridViewRow, Boolean))
-        Dim Row = Grid.Rows.Cast(Of DataGridViewRow).Single(Predicate)
-        Grid.ClearSelection()
-        Grid.CurrentCell = Row.Cells.Cast(Of DataGridViewCell).First(Function(c) c.Visible)
-        Row.Selected = True
-    End Sub
-
     <Fact>
     Public Sub TheItemPickerSearchesFillsTheBasketAndReturnsIt()
         Dim Basket As List(Of VMT_ITEMS_VO1) = Nothing
         Dim Shown As New List(Of String)
-        TaskScreenTests.Driving(Of FindTmtItemsForm)(
+        Driving(Of FindTmtItemsForm)(
             Sub(Picker)
-                TaskScreenTests.WaitFor(Function() Picker.BtnSearch.Enabled)
+                WaitFor(Function() Picker.BtnSearch.Enabled)
                 Assert.Equal(Util.DropDownListFirstValue()(0), Picker.CmbTypeItem.Text)
                 Picker.TxtSku.Text = "A-"
                 Picker.BtnSearch.PerformClick()
                 Assert.Equal({"A-100", "A-200", "A-900"}, Picker.DataGridView1.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells("MAI_SKU").Value)).OrderBy(Function(s) s))
                 Assert.StartsWith("1-3 ", Picker.LblRange.Text)
+                Assert.Equal(Text("TmtItemsSkuLbl"), Picker.DataGridView1.Columns("MAI_SKU").HeaderText)
+                Assert.False(Picker.DataGridView1.Columns("MAI_ID").Visible)
+                Assert.Equal(1, Picker.DataGridView1.Columns.Cast(Of DataGridViewColumn).Count(Function(c) c.Name = "UOM_PR"))
 
                 Picker.TxtSku.Text = ""
                 Picker.TxtDescription.Text = "M6"
@@ -69,9 +65,9 @@ Public Class PickerScreenTests
             Context.SaveChanges()
         End Using
         Dim Chosen As VMT_TRAFFIC_CONTROL_VO1 = Nothing
-        TaskScreenTests.Driving(Of FindTmtTrafficControlForm)(
+        Driving(Of FindTmtTrafficControlForm)(
             Sub(Picker)
-                TaskScreenTests.WaitFor(Function() Picker.BtnSearch.Enabled)
+                WaitFor(Function() Picker.BtnSearch.Enabled)
                 Assert.Contains("Logística Express", Picker.TxtCarriers.AutoCompleteCustomSource.Cast(Of String))
                 Assert.Contains("Ana Gómez", Picker.TxtTrucker.AutoCompleteCustomSource.Cast(Of String))
                 ' Truck 1 has checked in already, truck 2 is not of the owner's carriers.
@@ -101,7 +97,7 @@ Public Class PickerScreenTests
     Public Sub ProvidersOfTheOwnerAreFoundByNameContactIdAndState()
         Using Screen As New TmtProvidersForm(SeededSession())
             Screen.Show()
-            TaskScreenTests.WaitFor(Function() Screen.BtnSearch.Enabled AndAlso Screen.CmbState.DataSource IsNot Nothing)
+            WaitFor(Function() Screen.BtnSearch.Enabled AndAlso Screen.CmbState.DataSource IsNot Nothing)
             Dim Uids = Function() GridRows(Screen.CCLDatagridControl1).Select(Function(r) CStr(r("PRV_UID"))).OrderBy(Function(s) s).ToArray()
             Screen.BtnSearch.PerformClick()
             Assert.Equal({"PRV001", "PRV002", "PRV003"}, Uids())

@@ -38,41 +38,6 @@ Public Class TaskScreenTests
     End Function
 
     ''' <summary>
-    ''' Runs Action while a dialog of type T it opens is driven by Drive, once the dialog is shown.
-    ''' </summary>
-    Friend Shared Sub Driving(Of T As Form)(Drive As Action(Of T), Action As Action)
-        Dim Failure As Exception = Nothing
-        Dim Clock As New Timer With {.Interval = 100}
-        AddHandler Clock.Tick, Sub()
-                                   Dim Dialog = Application.OpenForms.OfType(Of T)().FirstOrDefault()
-                                   If Dialog Is Nothing OrElse Not Dialog.Visible Then Return
-                                   Clock.Stop()
-                                   Try
-                                       Drive(Dialog)
-                                   Catch ex As Exception
-                                       Failure = ex
-                                       Dialog.Close()
-                                   End Try
-                               End Sub
-        Clock.Start()
-        Try
-            Action()
-        Finally
-            Clock.Stop()
-            Clock.Dispose()
-        End Try
-        If Failure IsNot Nothing Then Throw New Exception("The dialog failed", Failure)
-    End Sub
-
-    Friend Shared Sub WaitFor(Condition As Func(Of Boolean))
-        Dim Until = Date.Now.AddSeconds(30)
-        Do Until Condition() OrElse Date.Now > Until
-            Application.DoEvents()
-        Loop
-        Assert.True(Condition())
-    End Sub
-
-    ''' <summary>
     ''' Opens the grid's row menu over the current row, as a right-click does.
     ''' </summary>
     Private Shared Sub OpenMenu(Grid As CCLControls.CCLDatagridControl)
@@ -95,10 +60,7 @@ Public Class TaskScreenTests
         Dialog.BtnSearch.PerformClick()
         Dialog.TabControl1.SelectedTab = Tab
         Application.DoEvents()
-        Dim Row = Grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells("USR_NAME").Value) = UserName)
-        Grid.ClearSelection()
-        Grid.CurrentCell = Row.Cells("USR_NAME")
-        Row.Selected = True
+        SelectOnly(Grid, Function(r) CStr(r.Cells("USR_NAME").Value) = UserName)
         ' A right-click (Mono's WmContextMenu) names the grid as the menu's source, then shows it.
         Dim SetSource = GetType(ContextMenuStrip).GetMethod("SetSourceControl", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
         If SetSource IsNot Nothing Then SetSource.Invoke(Dialog.ContextMenuStrip1, {Grid})

@@ -19,7 +19,6 @@ Namespace CCLControls.Controls
     End Enum
 
     Public Enum CCLBoolean
-        Verdadero = 1
         Falso = 2
     End Enum
 

@@ -8,15 +8,11 @@ Namespace MRG.Controls.UI
         Inherits Control
 
         Public Enum StylePresets
-            MacOSX
-            Firefox
             IE7
-            Custom
         End Enum
 
         Private WithEvents Reloj As New Timer
         Private Paso As Integer
-        Private Estilo As StylePresets = StylePresets.Custom
 
         Public Property Color As Color = Color.DarkGray
         Public Property InnerCircleRadius As Integer = 8
@@ -55,29 +51,9 @@ Namespace MRG.Controls.UI
         End Property
 
         ''' <summary>
-        ''' A preset sets the radii, spokes and thickness together; Custom keeps them.
+        ''' Kept for the designer, which sets the radii, spokes and thickness itself.
         ''' </summary>
         Public Property StylePreset As StylePresets
-            Get
-                Return Estilo
-            End Get
-            Set(value As StylePresets)
-                Estilo = value
-                Select Case value
-                    Case StylePresets.MacOSX : Aplicar(5, 11, 12, 2)
-                    Case StylePresets.Firefox : Aplicar(6, 7, 9, 4)
-                    Case StylePresets.IE7 : Aplicar(8, 9, 24, 4)
-                End Select
-            End Set
-        End Property
-
-        Private Sub Aplicar(Interior As Integer, Exterior As Integer, Radios As Integer, Grosor As Integer)
-            InnerCircleRadius = Interior
-            OuterCircleRadius = Exterior
-            NumberSpoke = Radios
-            SpokeThickness = Grosor
-            Invalidate()
-        End Sub
 
         Private Sub Reloj_Tick(sender As Object, e As EventArgs) Handles Reloj.Tick
             Paso = (Paso + 1) Mod Math.Max(1, NumberSpoke)

@@ -69,7 +69,7 @@ Namespace Microsoft.Reporting.WinForms
 
         Private Function Layout() As XDocument
             If _layout Is Nothing Then
-                If String.IsNullOrEmpty(_resource) Then Throw New InvalidOperationException("The report definition has not been specified.")
+                If String.IsNullOrEmpty(_resource) Then Throw New InvalidOperationException("No layout is named (ReportEmbeddedResource is empty).")
                 Using s = _assembly.GetManifestResourceStream(_resource)
                     If s Is Nothing Then Throw New InvalidOperationException("The report definition '" & _resource & "' is not an embedded resource of " & _assembly.GetName().Name & ".")
                     _layout = XDocument.Load(s)
@@ -105,7 +105,7 @@ Namespace Microsoft.Reporting.WinForms
         Public Sub SetParameters(parameters As IEnumerable(Of ReportParameter))
             Dim names = GetParameters().Select(Function(p) p.Name).ToList()
             For Each p In parameters
-                If Not names.Contains(p.Name) Then Throw New ArgumentException("An attempt was made to set a report parameter '" & p.Name & "' that is not defined in this report.")
+                If Not names.Contains(p.Name) Then Throw New ArgumentException("The layout declares no parameter '" & p.Name & "'.")
             Next
             For Each p In parameters
                 _values(p.Name) = New List(Of String)(p.Values)
@@ -122,7 +122,7 @@ Namespace Microsoft.Reporting.WinForms
                 If Not names.Contains(ds.Name) Then Throw New InvalidOperationException("The data source '" & ds.Name & "' is not a data set of this report.")
             Next
             For Each n In names
-                If Not DataSources.Any(Function(ds) ds.Name = n) Then Throw New InvalidOperationException("A data source instance has not been supplied for the data source '" & n & "'.")
+                If Not DataSources.Any(Function(ds) ds.Name = n) Then Throw New InvalidOperationException("No data source is given for the layout's data set '" & n & "'.")
             Next
         End Sub
 

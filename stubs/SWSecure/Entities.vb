@@ -2,7 +2,6 @@
 ' members the program reads from the session (ids and names; the owner's data for the packing-slip layouts).
 Namespace SWSecure
 
-    <Serializable>
     Public Class TMT_OWNERS
         Public Property OWN_ID As Long
         Public Property OWN_UID As String
@@ -20,16 +19,13 @@ Namespace SWSecure
         Public Property OWN_LOGO As Byte()
     End Class
 
-    <Serializable>
     Public Class TMT_DEPOTS
         Public Property DPT_ID As Long
         Public Property DPT_NAME As String
     End Class
 
-    <Serializable>
     Public Class TMT_PLANTS
         Public Property PLT_ID As Long
-        Public Property PLT_NAME As String
     End Class
 
 End Namespace

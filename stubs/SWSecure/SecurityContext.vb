@@ -2,7 +2,6 @@
 ' (user, owner, depot, plant). It signs nobody in by itself; the program's LoginFrm fills it.
 Namespace SWSecure
 
-    <Serializable>
     Public Class SecurityContext
 
         Public Property UserName As String
