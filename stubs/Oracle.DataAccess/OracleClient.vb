@@ -8,34 +8,12 @@ Imports MySqlConnector
 
 Namespace Oracle.DataAccess.Client
 
+    ''' <summary>The types Util.SetParameter takes for the values it sends (Long, Integer, Decimal, String).</summary>
     Public Enum OracleDbType
-        BFile = 101
-        Blob = 102
-        [Byte] = 103
-        [Char] = 104
-        Clob = 105
-        [Date] = 106
-        [Decimal] = 107
-        [Double] = 108
-        [Long] = 109
-        LongRaw = 110
-        Int16 = 111
-        Int32 = 112
-        Int64 = 113
-        IntervalDS = 114
-        IntervalYM = 115
-        NClob = 116
-        NChar = 117
-        NVarchar2 = 119
-        Raw = 120
-        RefCursor = 121
-        [Single] = 122
-        TimeStamp = 123
-        TimeStampLTZ = 124
-        TimeStampTZ = 125
-        Varchar2 = 126
-        XmlType = 127
-        [Boolean] = 134
+        Int32
+        Int64
+        [Decimal]
+        Varchar2
     End Enum
 
     Public NotInheritable Class OracleClientFactory
@@ -49,10 +27,6 @@ Namespace Oracle.DataAccess.Client
 
         Public Overrides Function CreateCommand() As DbCommand
             Return New OracleCommand()
-        End Function
-
-        Public Overrides Function CreateParameter() As DbParameter
-            Return New OracleParameter()
         End Function
     End Class
 
@@ -311,16 +285,9 @@ Namespace Oracle.DataAccess.Client
                 _oracleDbType = value
                 _typeSet = True
                 Select Case value
-                    Case OracleDbType.Byte : _dbType = DbType.Byte
-                    Case OracleDbType.Int16 : _dbType = DbType.Int16
                     Case OracleDbType.Int32 : _dbType = DbType.Int32
                     Case OracleDbType.Int64 : _dbType = DbType.Int64
                     Case OracleDbType.Decimal : _dbType = DbType.Decimal
-                    Case OracleDbType.Double : _dbType = DbType.Double
-                    Case OracleDbType.Single : _dbType = DbType.Single
-                    Case OracleDbType.Date, OracleDbType.TimeStamp, OracleDbType.TimeStampLTZ, OracleDbType.TimeStampTZ : _dbType = DbType.DateTime
-                    Case OracleDbType.Blob, OracleDbType.Raw, OracleDbType.LongRaw, OracleDbType.BFile : _dbType = DbType.Binary
-                    Case OracleDbType.Boolean : _dbType = DbType.Boolean
                     Case Else : _dbType = DbType.String
                 End Select
             End Set

@@ -23,10 +23,6 @@ Namespace Oracle.DataAccess.Client
             Return New OracleProviderManifest()
         End Function
 
-        Protected Overrides Function DbDatabaseExists(connection As DbConnection, commandTimeout As Integer?, storeItemCollection As StoreItemCollection) As Boolean
-            Return True
-        End Function
-
         Protected Overrides Function CreateDbCommandDefinition(providerManifest As DbProviderManifest, commandTree As DbCommandTree) As DbCommandDefinition
             Dim cmd As New OracleCommand()
             Dim gen As New OracleSqlGenerator()
@@ -35,7 +31,7 @@ Namespace Oracle.DataAccess.Client
                 cmd.CommandType = CommandType.StoredProcedure
                 cmd.CommandText = If(String.IsNullOrEmpty(f.StoreFunctionNameAttribute), f.Name, f.StoreFunctionNameAttribute)
                 For Each fp In f.Parameters
-                    cmd.Parameters.Add(NewParameter(fp.Name, fp.TypeUsage, Nothing, If(fp.Mode = ParameterMode.Out, ParameterDirection.Output, If(fp.Mode = ParameterMode.InOut, ParameterDirection.InputOutput, If(fp.Mode = ParameterMode.ReturnValue, ParameterDirection.ReturnValue, ParameterDirection.Input)))))
+                    cmd.Parameters.Add(NewParameter(fp.Name, fp.TypeUsage, Nothing, If(fp.Mode = ParameterMode.Out, ParameterDirection.Output, ParameterDirection.Input)))
                 Next
             Else
                 cmd.CommandText = gen.Generate(commandTree)
@@ -54,14 +50,10 @@ Namespace Oracle.DataAccess.Client
             Dim pt = TryCast(type.EdmType, PrimitiveType)
             If pt IsNot Nothing Then
                 Select Case pt.PrimitiveTypeKind
-                    Case PrimitiveTypeKind.Boolean : p.DbType = DbType.Boolean
-                    Case PrimitiveTypeKind.Byte : p.DbType = DbType.Byte
                     Case PrimitiveTypeKind.Int16 : p.DbType = DbType.Int16
                     Case PrimitiveTypeKind.Int32 : p.DbType = DbType.Int32
                     Case PrimitiveTypeKind.Int64 : p.DbType = DbType.Int64
                     Case PrimitiveTypeKind.Decimal : p.DbType = DbType.Decimal
-                    Case PrimitiveTypeKind.Double : p.DbType = DbType.Double
-                    Case PrimitiveTypeKind.Single : p.DbType = DbType.Single
                     Case PrimitiveTypeKind.DateTime : p.DbType = DbType.DateTime
                     Case PrimitiveTypeKind.Binary : p.DbType = DbType.Binary
                     Case PrimitiveTypeKind.String : p.DbType = DbType.String
@@ -72,7 +64,7 @@ Namespace Oracle.DataAccess.Client
         End Function
     End Class
 
-    ''' <summary>The Oracle store types: number (by precision to Boolean/Byte/Int16/Int32/Int64, else Decimal), varchar2, nvarchar2, char, nchar, clob, nclob, date, timestamp, blob, raw, binary_double, binary_float.</summary>
+    ''' <summary>The store types the mapping (ContextInbound.ssdl) uses: number (precision 5, 10 and 19 as Int16, Int32 and Int64, else Decimal), varchar2, date and blob.</summary>
     Public NotInheritable Class OracleProviderManifest
         Inherits DbXmlEnabledProviderManifest
 
@@ -92,49 +84,9 @@ Namespace Oracle.DataAccess.Client
                             <FixedLength DefaultValue="false" Constant="true"/>
                         </FacetDescriptions>
                     </Type>
-                    <Type Name="nvarchar2" PrimitiveTypeKind="String">
-                        <FacetDescriptions>
-                            <MaxLength Minimum="1" Maximum="2000" DefaultValue="2000" Constant="false"/>
-                            <Unicode DefaultValue="true" Constant="true"/>
-                            <FixedLength DefaultValue="false" Constant="true"/>
-                        </FacetDescriptions>
-                    </Type>
-                    <Type Name="char" PrimitiveTypeKind="String">
-                        <FacetDescriptions>
-                            <MaxLength Minimum="1" Maximum="2000" DefaultValue="1" Constant="false"/>
-                            <Unicode DefaultValue="false" Constant="true"/>
-                            <FixedLength DefaultValue="true" Constant="true"/>
-                        </FacetDescriptions>
-                    </Type>
-                    <Type Name="nchar" PrimitiveTypeKind="String">
-                        <FacetDescriptions>
-                            <MaxLength Minimum="1" Maximum="1000" DefaultValue="1" Constant="false"/>
-                            <Unicode DefaultValue="true" Constant="true"/>
-                            <FixedLength DefaultValue="true" Constant="true"/>
-                        </FacetDescriptions>
-                    </Type>
-                    <Type Name="clob" PrimitiveTypeKind="String">
-                        <FacetDescriptions>
-                            <MaxLength DefaultValue="2147483647" Constant="true"/>
-                            <Unicode DefaultValue="false" Constant="true"/>
-                            <FixedLength DefaultValue="false" Constant="true"/>
-                        </FacetDescriptions>
-                    </Type>
-                    <Type Name="nclob" PrimitiveTypeKind="String">
-                        <FacetDescriptions>
-                            <MaxLength DefaultValue="2147483647" Constant="true"/>
-                            <Unicode DefaultValue="true" Constant="true"/>
-                            <FixedLength DefaultValue="false" Constant="true"/>
-                        </FacetDescriptions>
-                    </Type>
                     <Type Name="date" PrimitiveTypeKind="DateTime">
                         <FacetDescriptions>
                             <Precision DefaultValue="0" Constant="true"/>
-                        </FacetDescriptions>
-                    </Type>
-                    <Type Name="timestamp" PrimitiveTypeKind="DateTime">
-                        <FacetDescriptions>
-                            <Precision Minimum="0" Maximum="9" DefaultValue="6" Constant="false"/>
                         </FacetDescriptions>
                     </Type>
                     <Type Name="blob" PrimitiveTypeKind="Binary">
@@ -143,15 +95,6 @@ Namespace Oracle.DataAccess.Client
                             <FixedLength DefaultValue="false" Constant="true"/>
                         </FacetDescriptions>
                     </Type>
-                    <Type Name="raw" PrimitiveTypeKind="Binary">
-                        <FacetDescriptions>
-                            <MaxLength Minimum="1" Maximum="2000" DefaultValue="2000" Constant="false"/>
-                            <FixedLength DefaultValue="false" Constant="true"/>
-                        </FacetDescriptions>
-                    </Type>
-                    <Type Name="binary_double" PrimitiveTypeKind="Double"/>
-                    <Type Name="float" PrimitiveTypeKind="Double"/>
-                    <Type Name="binary_float" PrimitiveTypeKind="Single"/>
                 </Types>
             </ProviderManifest>
 
@@ -181,58 +124,27 @@ Namespace Oracle.DataAccess.Client
                     Dim p = FacetValue(storeType, "Precision"), s = FacetValue(storeType, "Scale")
                     If p IsNot Nothing AndAlso (s Is Nothing OrElse CInt(s) = 0) Then
                         Select Case CInt(p)
-                            Case 1 : Return TypeUsage.CreateDefaultTypeUsage(Edm(PrimitiveTypeKind.Boolean))
-                            Case 2, 3 : Return TypeUsage.CreateDefaultTypeUsage(Edm(PrimitiveTypeKind.Byte))
-                            Case 4, 5 : Return TypeUsage.CreateDefaultTypeUsage(Edm(PrimitiveTypeKind.Int16))
-                            Case 6 To 10 : Return TypeUsage.CreateDefaultTypeUsage(Edm(PrimitiveTypeKind.Int32))
-                            Case 11 To 19 : Return TypeUsage.CreateDefaultTypeUsage(Edm(PrimitiveTypeKind.Int64))
+                            Case 5 : Return TypeUsage.CreateDefaultTypeUsage(Edm(PrimitiveTypeKind.Int16))
+                            Case 10 : Return TypeUsage.CreateDefaultTypeUsage(Edm(PrimitiveTypeKind.Int32))
+                            Case 19 : Return TypeUsage.CreateDefaultTypeUsage(Edm(PrimitiveTypeKind.Int64))
                         End Select
                     End If
                     If p Is Nothing Then Return TypeUsage.CreateDecimalTypeUsage(Edm(PrimitiveTypeKind.Decimal))
                     Return TypeUsage.CreateDecimalTypeUsage(Edm(PrimitiveTypeKind.Decimal), CByte(p), CByte(If(s, 0)))
-                Case "varchar2", "nvarchar2", "char", "nchar"
-                    Dim unicode = name.StartsWith("n"), fixedLength = name.EndsWith("char")
-                    If maxLength Is Nothing Then Return TypeUsage.CreateStringTypeUsage(Edm(PrimitiveTypeKind.String), unicode, fixedLength)
-                    Return TypeUsage.CreateStringTypeUsage(Edm(PrimitiveTypeKind.String), unicode, fixedLength, CInt(maxLength))
-                Case "clob", "nclob"
-                    Return TypeUsage.CreateStringTypeUsage(Edm(PrimitiveTypeKind.String), name = "nclob", False)
-                Case "date", "timestamp"
+                Case "varchar2"
+                    If maxLength Is Nothing Then Return TypeUsage.CreateStringTypeUsage(Edm(PrimitiveTypeKind.String), False, False)
+                    Return TypeUsage.CreateStringTypeUsage(Edm(PrimitiveTypeKind.String), False, False, CInt(maxLength))
+                Case "date"
                     Return TypeUsage.CreateDateTimeTypeUsage(Edm(PrimitiveTypeKind.DateTime), Nothing)
-                Case "blob", "raw"
-                    If maxLength Is Nothing OrElse name = "blob" Then Return TypeUsage.CreateBinaryTypeUsage(Edm(PrimitiveTypeKind.Binary), False)
-                    Return TypeUsage.CreateBinaryTypeUsage(Edm(PrimitiveTypeKind.Binary), False, CInt(maxLength))
-                Case "binary_double", "float"
-                    Return TypeUsage.CreateDefaultTypeUsage(Edm(PrimitiveTypeKind.Double))
-                Case "binary_float"
-                    Return TypeUsage.CreateDefaultTypeUsage(Edm(PrimitiveTypeKind.Single))
+                Case "blob"
+                    Return TypeUsage.CreateBinaryTypeUsage(Edm(PrimitiveTypeKind.Binary), False)
             End Select
             Throw New NotSupportedException("Store type '" & name & "' is not supported.")
         End Function
 
+        ''' <summary>Only Code First asks for this; the program maps through ContextInbound.ssdl.</summary>
         Public Overrides Function GetStoreType(edmType As TypeUsage) As TypeUsage
-            Dim types = GetStoreTypes().ToDictionary(Function(t) t.Name)
-            Dim pt = TryCast(edmType.EdmType, PrimitiveType)
-            If pt Is Nothing Then Throw New NotSupportedException("Type '" & edmType.EdmType.Name & "' has no store type.")
-            Dim maxLength = FacetValue(edmType, "MaxLength")
-            Select Case pt.PrimitiveTypeKind
-                Case PrimitiveTypeKind.Boolean : Return TypeUsage.CreateDecimalTypeUsage(types("number"), 1, 0)
-                Case PrimitiveTypeKind.Byte : Return TypeUsage.CreateDecimalTypeUsage(types("number"), 3, 0)
-                Case PrimitiveTypeKind.Int16 : Return TypeUsage.CreateDecimalTypeUsage(types("number"), 5, 0)
-                Case PrimitiveTypeKind.Int32 : Return TypeUsage.CreateDecimalTypeUsage(types("number"), 10, 0)
-                Case PrimitiveTypeKind.Int64 : Return TypeUsage.CreateDecimalTypeUsage(types("number"), 19, 0)
-                Case PrimitiveTypeKind.Decimal
-                    Dim p = FacetValue(edmType, "Precision"), s = FacetValue(edmType, "Scale")
-                    Return TypeUsage.CreateDecimalTypeUsage(types("number"), CByte(If(p, 38)), CByte(If(s, 0)))
-                Case PrimitiveTypeKind.String
-                    Dim unicode = CBool(If(FacetValue(edmType, "Unicode"), True))
-                    If maxLength Is Nothing OrElse CInt(maxLength) > 4000 Then Return TypeUsage.CreateStringTypeUsage(types(If(unicode, "nclob", "clob")), unicode, False)
-                    Return TypeUsage.CreateStringTypeUsage(types(If(unicode, "nvarchar2", "varchar2")), unicode, False, CInt(maxLength))
-                Case PrimitiveTypeKind.DateTime : Return TypeUsage.CreateDefaultTypeUsage(types("date"))
-                Case PrimitiveTypeKind.Double : Return TypeUsage.CreateDefaultTypeUsage(types("binary_double"))
-                Case PrimitiveTypeKind.Single : Return TypeUsage.CreateDefaultTypeUsage(types("binary_float"))
-                Case PrimitiveTypeKind.Binary : Return TypeUsage.CreateBinaryTypeUsage(types("blob"), False)
-            End Select
-            Throw New NotSupportedException("Type '" & pt.Name & "' has no store type.")
+            Throw New NotSupportedException("The Oracle stand-in maps no EDM type to a store type.")
         End Function
 
         Public Overrides Function SupportsEscapingLikeArgument(ByRef escapeCharacter As Char) As Boolean

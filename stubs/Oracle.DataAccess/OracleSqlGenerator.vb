@@ -1,5 +1,6 @@
-' Part of the stand-in for Oracle's Entity Framework provider: turns query, insert, update and
-' delete command trees into SQL that MariaDB runs in sql_mode=ORACLE. Constants become parameters.
+' Part of the stand-in for Oracle's Entity Framework provider: turns the query, insert and update
+' command trees of the program's LINQ and SaveChanges into SQL that MariaDB runs in sql_mode=ORACLE.
+' Constants become parameters.
 Imports System.Data.Entity.Core.Common.CommandTrees
 Imports System.Data.Entity.Core.Metadata.Edm
 Imports System.Text
@@ -56,10 +57,6 @@ Namespace Oracle.DataAccess.Client
                 Dim sets = t.SetClauses.Cast(Of DbSetClause)().Select(Function(c) Quote(DirectCast(c.Property, DbPropertyExpression).Property.Name) & " = " & Scalar(c.Value)).ToList()
                 If sets.Count = 0 Then Throw New NotSupportedException("An update without set clauses is not supported.")
                 Return "UPDATE " & TableName(t.Target) & " SET " & String.Join(", ", sets) & " WHERE " & Scalar(t.Predicate)
-            ElseIf TypeOf tree Is DbDeleteCommandTree Then
-                Dim t = DirectCast(tree, DbDeleteCommandTree)
-                BindTarget(t.Target)
-                Return "DELETE FROM " & TableName(t.Target) & " WHERE " & Scalar(t.Predicate)
             End If
             Throw New NotSupportedException(tree.GetType().Name)
         End Function
@@ -151,36 +148,6 @@ Namespace Oracle.DataAccess.Client
                     row.Add(j.Left.VariableName, l.Row)
                     row.Add(j.Right.VariableName, r.Row)
                     Return New Sel() With {.From = l.From & If(e.ExpressionKind = DbExpressionKind.InnerJoin, " INNER JOIN ", " LEFT OUTER JOIN ") & r.From & " ON " & Scalar(j.JoinCondition), .IsJoin = True, .Row = row}
-                Case DbExpressionKind.CrossJoin
-                    Dim j = DirectCast(e, DbCrossJoinExpression)
-                    Dim row As New Rec(), froms As New List(Of String)
-                    For i = 0 To j.Inputs.Count - 1
-                        Dim x = FromItem(j.Inputs(i).Expression, i > 0)
-                        froms.Add(x.From)
-                        row.Add(j.Inputs(i).VariableName, x.Row)
-                        Scope(j.Inputs(i).VariableName) = x.Row
-                    Next
-                    Return New Sel() With {.From = String.Join(" CROSS JOIN ", froms), .IsJoin = True, .Row = row}
-                Case DbExpressionKind.CrossApply, DbExpressionKind.OuterApply
-                    ' The applied side becomes one correlated scalar subquery per column, which holds when it gives at most one row.
-                    Dim ap = DirectCast(e, DbApplyExpression)
-                    Dim l = FromItem(ap.Input.Expression, False)
-                    Scope(ap.Input.VariableName) = l.Row
-                    Dim s = Rel(ap.Apply.Expression)
-                    If s.Limit Is Nothing Then s.Limit = "1"
-                    Dim row As New Rec()
-                    row.Add(ap.Input.VariableName, l.Row)
-                    row.Add(ap.Apply.VariableName, MapLeaves(s.Row, Function(x) "(" & Render(s, New List(Of String) From {x}, Nothing) & ")"))
-                    Scope(ap.Apply.VariableName) = row.Items(ap.Apply.VariableName)
-                    Dim res As New Sel() With {.From = l.From, .IsJoin = l.IsJoin, .Row = row}
-                    If e.ExpressionKind = DbExpressionKind.CrossApply Then res.Where.Add("EXISTS (" & Emit(s, Nothing) & ")")
-                    Return res
-                Case DbExpressionKind.UnionAll, DbExpressionKind.Intersect, DbExpressionKind.Except
-                    Dim b = DirectCast(e, DbBinaryExpression)
-                    Dim shape As Object = Nothing
-                    Dim l = Emit(Rel(b.Left), shape), r = Emit(Rel(b.Right), Nothing)
-                    Dim op = If(e.ExpressionKind = DbExpressionKind.UnionAll, " UNION ALL ", If(e.ExpressionKind = DbExpressionKind.Intersect, " INTERSECT ", " EXCEPT "))
-                    Return Derived("(" & l & op & r & ")", shape)
                 Case DbExpressionKind.NewInstance
                     ' A collection constructor, such as the single-row table EF puts under scalar queries.
                     Dim n = DirectCast(e, DbNewInstanceExpression)
@@ -342,12 +309,6 @@ Namespace Oracle.DataAccess.Client
                                      Return x
                                  End Function)
                     Return "(" & String.Join(" AND ", tests) & ")"
-                Case DbExpressionKind.Plus : Return Bin(e, " + ")
-                Case DbExpressionKind.Minus : Return Bin(e, " - ")
-                Case DbExpressionKind.Multiply : Return Bin(e, " * ")
-                Case DbExpressionKind.Divide : Return Bin(e, If(IsIntegral(e.ResultType), " DIV ", " / "))
-                Case DbExpressionKind.Modulo : Return Bin(e, " MOD ")
-                Case DbExpressionKind.UnaryMinus : Return "(-" & Scalar(DirectCast(e, DbArithmeticExpression).Arguments(0)) & ")"
                 Case DbExpressionKind.Case
                     Dim c = DirectCast(e, DbCaseExpression)
                     Dim sb As New StringBuilder("CASE")
@@ -369,9 +330,6 @@ Namespace Oracle.DataAccess.Client
                     Return "(" & Scalar(i.Item) & " IN (" & String.Join(", ", i.List.Select(Function(x) Scalar(x))) & "))"
                 Case DbExpressionKind.IsEmpty
                     Return "(NOT EXISTS (" & Emit(SubRel(DirectCast(e, DbIsEmptyExpression).Argument), Nothing) & "))"
-                Case DbExpressionKind.Element
-                    Dim s = SubRel(DirectCast(e, DbElementExpression).Argument)
-                    Return MapLeaves(s.Row, Function(x) "(" & Render(s, New List(Of String) From {x}, Nothing) & ")")
                 Case DbExpressionKind.Function
                     Return Func(DirectCast(e, DbFunctionExpression))
             End Select
@@ -390,8 +348,6 @@ Namespace Oracle.DataAccess.Client
         End Function
 
         Private Function Bin(e As DbExpression, op As String) As String
-            Dim a = TryCast(e, DbArithmeticExpression)
-            If a IsNot Nothing Then Return "(" & Scalar(a.Arguments(0)) & op & Scalar(a.Arguments(1)) & ")"
             Dim b = DirectCast(e, DbBinaryExpression)
             Return "(" & Scalar(b.Left) & op & Scalar(b.Right) & ")"
         End Function
@@ -402,21 +358,14 @@ Namespace Oracle.DataAccess.Client
             Return pt.PrimitiveTypeKind
         End Function
 
-        Private Shared Function IsIntegral(t As TypeUsage) As Boolean
-            Dim k = Kind(t)
-            Return k.HasValue AndAlso (k.Value = PrimitiveTypeKind.Byte OrElse k.Value = PrimitiveTypeKind.SByte OrElse k.Value = PrimitiveTypeKind.Int16 OrElse k.Value = PrimitiveTypeKind.Int32 OrElse k.Value = PrimitiveTypeKind.Int64)
-        End Function
-
         Private Shared Function CastType(t As TypeUsage) As String
-            If IsIntegral(t) Then Return "SIGNED"
             Select Case Kind(t)
-                Case PrimitiveTypeKind.Boolean : Return "SIGNED"
+                Case PrimitiveTypeKind.Int16, PrimitiveTypeKind.Int32, PrimitiveTypeKind.Int64 : Return "SIGNED"
                 Case PrimitiveTypeKind.Decimal
                     Dim p As Facet = Nothing, s As Facet = Nothing
                     Dim pr = If(t.Facets.TryGetValue("Precision", False, p) AndAlso p.Value IsNot Nothing AndAlso Not p.IsUnbounded, CInt(p.Value), 38)
                     Dim sc = If(t.Facets.TryGetValue("Scale", False, s) AndAlso s.Value IsNot Nothing AndAlso Not s.IsUnbounded, CInt(s.Value), 10)
                     Return "DECIMAL(" & Math.Min(pr, 65) & ", " & Math.Min(sc, 30) & ")"
-                Case PrimitiveTypeKind.Double, PrimitiveTypeKind.Single : Return "DOUBLE"
                 Case PrimitiveTypeKind.DateTime : Return "DATETIME"
                 Case PrimitiveTypeKind.String : Return "CHAR"
             End Select
@@ -425,40 +374,9 @@ Namespace Oracle.DataAccess.Client
 
         Private Function Func(f As DbFunctionExpression) As String
             Dim a = f.Arguments.Select(Function(x) Scalar(x)).ToList()
-            If f.Function.NamespaceName <> "Edm" Then Return f.Function.Name & "(" & String.Join(", ", a) & ")"
-            Select Case f.Function.Name
-                Case "ToLower" : Return "LOWER(" & a(0) & ")"
-                Case "ToUpper" : Return "UPPER(" & a(0) & ")"
-                Case "Trim" : Return "TRIM(" & a(0) & ")"
-                Case "LTrim" : Return "LTRIM(" & a(0) & ")"
-                Case "RTrim" : Return "RTRIM(" & a(0) & ")"
-                Case "Length" : Return "CHAR_LENGTH(" & a(0) & ")"
-                Case "Substring" : Return "SUBSTRING(" & a(0) & ", " & a(1) & ", " & a(2) & ")"
-                Case "Left" : Return "LEFT(" & a(0) & ", " & a(1) & ")"
-                Case "Right" : Return "RIGHT(" & a(0) & ", " & a(1) & ")"
-                Case "Replace" : Return "REPLACE(" & a(0) & ", " & a(1) & ", " & a(2) & ")"
-                Case "Reverse" : Return "REVERSE(" & a(0) & ")"
-                Case "Concat" : Return "CONCAT(" & a(0) & ", " & a(1) & ")"
-                Case "IndexOf" : Return "LOCATE(" & a(0) & ", " & a(1) & ")"
-                Case "Contains" : Return "(LOCATE(" & a(1) & ", " & a(0) & ") > 0)"
-                Case "StartsWith" : Return "(LEFT(" & a(0) & ", CHAR_LENGTH(" & a(1) & ")) = " & a(1) & ")"
-                Case "EndsWith" : Return "(RIGHT(" & a(0) & ", CHAR_LENGTH(" & a(1) & ")) = " & a(1) & ")"
-                Case "Year", "Month", "Day", "Hour", "Minute", "Second" : Return f.Function.Name.ToUpperInvariant() & "(" & a(0) & ")"
-                Case "DayOfYear" : Return "DAYOFYEAR(" & a(0) & ")"
-                Case "CurrentDateTime", "CurrentUtcDateTime" : Return If(f.Function.Name = "CurrentDateTime", "NOW()", "UTC_TIMESTAMP()")
-                Case "TruncateTime" : Return "CAST(DATE(" & a(0) & ") AS DATETIME)"
-                Case "CreateDateTime" : Return "CAST(CONCAT(" & a(0) & ", '-', " & a(1) & ", '-', " & a(2) & ", ' ', " & a(3) & ", ':', " & a(4) & ", ':', " & a(5) & ") AS DATETIME)"
-                Case "AddYears", "AddMonths", "AddDays", "AddHours", "AddMinutes", "AddSeconds"
-                    Return "DATE_ADD(" & a(0) & ", INTERVAL " & a(1) & " " & f.Function.Name.Substring(3, f.Function.Name.Length - 4).ToUpperInvariant() & ")"
-                Case "DiffYears", "DiffMonths", "DiffDays", "DiffHours", "DiffMinutes", "DiffSeconds"
-                    Return "TIMESTAMPDIFF(" & f.Function.Name.Substring(4, f.Function.Name.Length - 5).ToUpperInvariant() & ", " & a(0) & ", " & a(1) & ")"
-                Case "Abs", "Floor", "Round", "Power" : Return f.Function.Name.ToUpperInvariant() & "(" & String.Join(", ", a) & ")"
-                Case "Ceiling" : Return "CEILING(" & a(0) & ")"
-                Case "Truncate" : Return "TRUNCATE(" & a(0) & ", " & a(1) & ")"
-                Case "Count", "BigCount" : Return "COUNT(" & a(0) & ")"
-                Case "Sum", "Max", "Min", "Avg" : Return f.Function.Name.ToUpperInvariant() & "(" & a(0) & ")"
-            End Select
-            Throw New NotSupportedException("Function Edm." & f.Function.Name & " is not supported.")
+            If f.Function.NamespaceName = "Edm" AndAlso f.Function.Name = "ToLower" Then Return "LOWER(" & a(0) & ")"
+            If f.Function.NamespaceName = "Edm" AndAlso f.Function.Name = "Concat" Then Return "CONCAT(" & a(0) & ", " & a(1) & ")"
+            Throw New NotSupportedException("Function " & f.Function.FullName & " is not supported.")
         End Function
     End Class
 
