@@ -64,33 +64,28 @@ Public Class QueryInboundWorksTaskForm
     Public Sub LoadBotonesPersonalizados() Implements CCLControls.CCLIDatagridControl.LoadBotonesPersonalizados
     End Sub
 
-    Private Sub AddColumn(Name As String, Title As String, Type As Type, Visible As Boolean, Width As Integer)
-        CCLDatagridControl1.AgregarColumnas(Name, Title,
-                                            True, Type, CType(1, CCLControls.Controls.TipoCampoDataGridView), True, Visible, True, CType(3, CCLControls.Controls.TipoOrden), True, Visible, Width, CType(1, CCLControls.Controls.TipoDeLetra), 0, False, False, "A", "I", "", False, CType(2, CCLControls.Controls.CCLBoolean), "", False, False, Nothing)
-    End Sub
-
     Public Sub LoadColumnas() Implements CCLControls.CCLIDatagridControl.LoadColumnas
         Try
-            AddColumn("TSK_ID", Util.GetResxMessage("TibInboundTasksIdLbl"), GetType(Long), True, 80)
-            AddColumn("TIB_PACKINGSLIP_ID", Util.GetResxMessage("TibInboundTasksPackingSlipLbl"), GetType(Long), True, 80)
-            AddColumn("IBO_ORDER", Util.GetResxMessage("AppIboOrderLbl"), GetType(String), True, 100)
-            AddColumn("LPN_CODE", Util.GetResxMessage("AppLpnLbl"), GetType(String), True, 120)
-            AddColumn("MAI_SKU", Util.GetResxMessage("AppSkuLbl"), GetType(String), True, 100)
-            AddColumn("MAI_DESCRIPTION", Util.GetResxMessage("TmtItemsDescriptionLbl"), GetType(String), True, 180)
-            AddColumn("PSL_QTY_PR", Util.GetResxMessage("AppQtyLbl"), GetType(Decimal), True, 70)
-            AddColumn("PSL_LOT", Util.GetResxMessage("AppLotLbl"), GetType(String), True, 80)
-            AddColumn("PSL_SERIAL", Util.GetResxMessage("AppSerialLbl"), GetType(String), True, 100)
-            AddColumn("TTT_NAME", Util.GetResxMessage("TibInboundTasksNameLbl"), GetType(String), True, 100)
-            AddColumn("USR_NAME", Util.GetResxMessage("TibInboundTasksUserLbl"), GetType(String), True, 80)
-            AddColumn("TSK_PRIORITY", Util.GetResxMessage("TibInboundTasksPriorityLbl"), GetType(Long), True, 60)
-            AddColumn("TSK_ENABLED_DATE", Util.GetResxMessage("TibInboundTasksEnabledDateLbl"), GetType(String), True, 120)
-            AddColumn("ELAPSED_TIME", Util.GetResxMessage("TibInboundTasksElapsedTimeLbl"), GetType(String), True, 80)
-            AddColumn("TSK_STATE", Util.GetResxMessage("TibInboundTasksStateLbl"), GetType(String), True, 60)
-            AddColumn("TSK_CREATED_BY", Util.GetResxMessage("AudCreatedByLbl"), GetType(String), True, 80)
-            AddColumn("TSK_CREATED_ON", Util.GetResxMessage("AudCreatedOnLbl"), GetType(String), True, 120)
-            AddColumn("TSK_MODIFIED_BY", Util.GetResxMessage("AudModifiedByLbl"), GetType(String), True, 80)
-            AddColumn("TSK_MODIFIED_ON", Util.GetResxMessage("AudModifiedOnLbl"), GetType(String), True, 120)
-            AddColumn("TSK_VERSION", Util.GetResxMessage("AudVersionLbl"), GetType(String), True, 60)
+            AddColumn(CCLDatagridControl1, "TSK_ID", Util.GetResxMessage("TibInboundTasksIdLbl"), GetType(Long), True, 80)
+            AddColumn(CCLDatagridControl1, "TIB_PACKINGSLIP_ID", Util.GetResxMessage("TibInboundTasksPackingSlipLbl"), GetType(Long), True, 80)
+            AddColumn(CCLDatagridControl1, "IBO_ORDER", Util.GetResxMessage("AppIboOrderLbl"), GetType(String), True, 100)
+            AddColumn(CCLDatagridControl1, "LPN_CODE", Util.GetResxMessage("AppLpnLbl"), GetType(String), True, 120)
+            AddColumn(CCLDatagridControl1, "MAI_SKU", Util.GetResxMessage("AppSkuLbl"), GetType(String), True, 100)
+            AddColumn(CCLDatagridControl1, "MAI_DESCRIPTION", Util.GetResxMessage("TmtItemsDescriptionLbl"), GetType(String), True, 180)
+            AddColumn(CCLDatagridControl1, "PSL_QTY_PR", Util.GetResxMessage("AppQtyLbl"), GetType(Decimal), True, 70)
+            AddColumn(CCLDatagridControl1, "PSL_LOT", Util.GetResxMessage("AppLotLbl"), GetType(String), True, 80)
+            AddColumn(CCLDatagridControl1, "PSL_SERIAL", Util.GetResxMessage("AppSerialLbl"), GetType(String), True, 100)
+            AddColumn(CCLDatagridControl1, "TTT_NAME", Util.GetResxMessage("TibInboundTasksNameLbl"), GetType(String), True, 100)
+            AddColumn(CCLDatagridControl1, "USR_NAME", Util.GetResxMessage("TibInboundTasksUserLbl"), GetType(String), True, 80)
+            AddColumn(CCLDatagridControl1, "TSK_PRIORITY", Util.GetResxMessage("TibInboundTasksPriorityLbl"), GetType(Long), True, 60)
+            AddColumn(CCLDatagridControl1, "TSK_ENABLED_DATE", Util.GetResxMessage("TibInboundTasksEnabledDateLbl"), GetType(String), True, 120)
+            AddColumn(CCLDatagridControl1, "ELAPSED_TIME", Util.GetResxMessage("TibInboundTasksElapsedTimeLbl"), GetType(String), True, 80)
+            AddColumn(CCLDatagridControl1, "TSK_STATE", Util.GetResxMessage("TibInboundTasksStateLbl"), GetType(String), True, 60)
+            AddColumn(CCLDatagridControl1, "TSK_CREATED_BY", Util.GetResxMessage("AudCreatedByLbl"), GetType(String), True, 80)
+            AddColumn(CCLDatagridControl1, "TSK_CREATED_ON", Util.GetResxMessage("AudCreatedOnLbl"), GetType(String), True, 120)
+            AddColumn(CCLDatagridControl1, "TSK_MODIFIED_BY", Util.GetResxMessage("AudModifiedByLbl"), GetType(String), True, 80)
+            AddColumn(CCLDatagridControl1, "TSK_MODIFIED_ON", Util.GetResxMessage("AudModifiedOnLbl"), GetType(String), True, 120)
+            AddColumn(CCLDatagridControl1, "TSK_VERSION", Util.GetResxMessage("AudVersionLbl"), GetType(String), True, 60)
         Catch ex As Exception
             CCLControls.CCLUtilidades.ShowError(ex.Message)
         End Try

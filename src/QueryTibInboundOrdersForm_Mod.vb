@@ -85,13 +85,6 @@ Public Class QueryTibInboundOrdersForm_Mod
         End Try
     End Sub
 
-    ''' <summary>
-    ''' Adds a column with the settings every column of these grids shares.
-    ''' </summary>
-    Private Sub AddColumn(Grid As CCLControls.CCLDatagridControl, Name As String, Header As String, DataType As Type, Optional Visible As Boolean = True, Optional Width As Integer = 100)
-        Grid.AgregarColumnas(Name, Header, True, DataType, CCLControls.Controls.TipoCampoDataGridView.Texto, True, Visible, True, CCLControls.Controls.TipoOrden.Asc, True, Visible, Width, CCLControls.Controls.TipoDeLetra.Normal, 0, False, False, "A", "I", "", False, CCLControls.Controls.CCLBoolean.Falso, "", False, False, Nothing)
-    End Sub
-
     Public Sub LoadColumnas() Implements CCLControls.CCLIDatagridControl.LoadColumnas
         Try
             Using Rs = New Resources.ResXResourceSet(My.Resources.langFile)

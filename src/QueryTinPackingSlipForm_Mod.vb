@@ -69,39 +69,32 @@ Public Class QueryTinPackingSlipForm_Mod
     End Sub
 
     ''' <summary>
-    ''' Adds a column with the settings every column of this grid shares.
-    ''' </summary>
-    Private Sub AddColumn(Name As String, Header As String, DataType As Type, Optional Visible As Boolean = True, Optional Width As Integer = 100)
-        CCLDatagridControl1.AgregarColumnas(Name, Header, True, DataType, CCLControls.Controls.TipoCampoDataGridView.Texto, True, Visible, True, CCLControls.Controls.TipoOrden.Asc, True, Visible, Width, CCLControls.Controls.TipoDeLetra.Normal, 0, False, False, "A", "I", "", False, CCLControls.Controls.CCLBoolean.Falso, "", False, False, Nothing)
-    End Sub
-
-    ''' <summary>
     ''' The print forms read every column of the slip from the row, so the hidden ones must stay.
     ''' </summary>
     Public Sub LoadColumnas() Implements CCLControls.CCLIDatagridControl.LoadColumnas
         Try
             Using Rs = New Resources.ResXResourceSet(My.Resources.langFile)
-                AddColumn("TPS_ID", Rs.GetString("QueryTinPackingSlipPackingSlipIdLbl"), GetType(Long), True, 80)
-                AddColumn("TPS_ORDER_ID", Rs.GetString("QueryTinPackingSlipOrderIdLbl"), GetType(Long), True, 80)
-                AddColumn("IBO_ORDER", Rs.GetString("AppDocumentoBaseLbl"), GetType(String), True, 120)
-                AddColumn("IBT_DESCRIPTION", Rs.GetString("QueryTinPackingSlipOrderTypeLbl"), GetType(String), True, 120)
-                AddColumn("TPS_DATE", Rs.GetString("QueryTinPackingSlipPackingSlipDateLbl"), GetType(Date))
-                AddColumn("TPS_ISSUER", Rs.GetString("QueryTinPackingSlipIssuerLbl"), GetType(String), True, 120)
-                AddColumn("TPS_RECEIVER", Rs.GetString("QueryTinPackingSlipreceiverLbl"), GetType(String), True, 120)
-                AddColumn("TPS_STATE", Rs.GetString("QueryTinPackingSlipStateLbl"), GetType(String), True, 60)
-                AddColumn("TPS_DOCUMENT", Rs.GetString("TinPackingSlipDocument1Lbl"), GetType(String))
-                AddColumn("TPS_CREATED_BY", Rs.GetString("AudCreatedByLbl"), GetType(String))
-                AddColumn("TPS_CREATED_ON", Rs.GetString("AudCreatedOnLbl"), GetType(Date))
-                AddColumn("TPS_MODIFIED_BY", Rs.GetString("AudModifiedByLbl"), GetType(String))
-                AddColumn("TPS_MODIFIED_ON", Rs.GetString("AudModifiedOnLbl"), GetType(Date))
+                AddColumn(CCLDatagridControl1, "TPS_ID", Rs.GetString("QueryTinPackingSlipPackingSlipIdLbl"), GetType(Long), True, 80)
+                AddColumn(CCLDatagridControl1, "TPS_ORDER_ID", Rs.GetString("QueryTinPackingSlipOrderIdLbl"), GetType(Long), True, 80)
+                AddColumn(CCLDatagridControl1, "IBO_ORDER", Rs.GetString("AppDocumentoBaseLbl"), GetType(String), True, 120)
+                AddColumn(CCLDatagridControl1, "IBT_DESCRIPTION", Rs.GetString("QueryTinPackingSlipOrderTypeLbl"), GetType(String), True, 120)
+                AddColumn(CCLDatagridControl1, "TPS_DATE", Rs.GetString("QueryTinPackingSlipPackingSlipDateLbl"), GetType(Date))
+                AddColumn(CCLDatagridControl1, "TPS_ISSUER", Rs.GetString("QueryTinPackingSlipIssuerLbl"), GetType(String), True, 120)
+                AddColumn(CCLDatagridControl1, "TPS_RECEIVER", Rs.GetString("QueryTinPackingSlipreceiverLbl"), GetType(String), True, 120)
+                AddColumn(CCLDatagridControl1, "TPS_STATE", Rs.GetString("QueryTinPackingSlipStateLbl"), GetType(String), True, 60)
+                AddColumn(CCLDatagridControl1, "TPS_DOCUMENT", Rs.GetString("TinPackingSlipDocument1Lbl"), GetType(String))
+                AddColumn(CCLDatagridControl1, "TPS_CREATED_BY", Rs.GetString("AudCreatedByLbl"), GetType(String))
+                AddColumn(CCLDatagridControl1, "TPS_CREATED_ON", Rs.GetString("AudCreatedOnLbl"), GetType(Date))
+                AddColumn(CCLDatagridControl1, "TPS_MODIFIED_BY", Rs.GetString("AudModifiedByLbl"), GetType(String))
+                AddColumn(CCLDatagridControl1, "TPS_MODIFIED_ON", Rs.GetString("AudModifiedOnLbl"), GetType(Date))
                 For Each ColumnName In {"TPS_OWNER_ID", "TPS_DEPOT_ID", "IBO_INBOUNDTYPE_ID"}
-                    AddColumn(ColumnName, ColumnName, GetType(Long), False)
+                    AddColumn(CCLDatagridControl1, ColumnName, ColumnName, GetType(Long), False)
                 Next
                 For Each ColumnName In {"IBO_ORDER2", "IBO_PURCHASE_ORDER", "IBO_INVOICE", "TTC_PLATE", "TRK_NAME", "PTF_DESCRIPTION", "TPS_NOTES", "TPS_DOCUMENT2"}
-                    AddColumn(ColumnName, ColumnName, GetType(String), False)
+                    AddColumn(CCLDatagridControl1, ColumnName, ColumnName, GetType(String), False)
                 Next
-                AddColumn("TTC_CHECK_IN", "TTC_CHECK_IN", GetType(Date), False)
-                AddColumn("TTC_CHECK_OUT", "TTC_CHECK_OUT", GetType(Date), False)
+                AddColumn(CCLDatagridControl1, "TTC_CHECK_IN", "TTC_CHECK_IN", GetType(Date), False)
+                AddColumn(CCLDatagridControl1, "TTC_CHECK_OUT", "TTC_CHECK_OUT", GetType(Date), False)
             End Using
         Catch ex As Exception
             CCLControls.CCLUtilidades.ShowError(ex.Message)

@@ -55,30 +55,26 @@ Public Class QueryTinPackingSlipLpnForm
     Public Sub LoadBotonesPersonalizados() Implements CCLControls.CCLIDatagridControl.LoadBotonesPersonalizados
     End Sub
 
-    Private Sub AddColumn(Grid As CCLControls.CCLDatagridControl, Name As String, Header As String, DataType As Type, Optional Width As Integer = 100)
-        Grid.AgregarColumnas(Name, Header, True, DataType, CCLControls.Controls.TipoCampoDataGridView.Texto, True, True, True, CCLControls.Controls.TipoOrden.Asc, True, True, Width, CCLControls.Controls.TipoDeLetra.Normal, 0, False, False, "A", "I", "", False, CCLControls.Controls.CCLBoolean.Falso, "", False, False, Nothing)
-    End Sub
-
     Public Sub LoadColumnas() Implements CCLControls.CCLIDatagridControl.LoadColumnas
         Try
             Using Rs = New Resources.ResXResourceSet(My.Resources.langFile)
                 ' The lines are loaded by TPS_ID, so this column name must not change.
-                AddColumn(CCLDatagridControl1, "TPS_ID", Rs.GetString("QueryTinPackingSlipPackingSlipIdLbl"), GetType(Long), 80)
-                AddColumn(CCLDatagridControl1, "TPS_ORDER_ID", Rs.GetString("QueryTinPackingSlipOrderIdLbl"), GetType(Long), 80)
-                AddColumn(CCLDatagridControl1, "IBO_ORDER", Rs.GetString("AppDocumentoBaseLbl"), GetType(String), 120)
-                AddColumn(CCLDatagridControl1, "PRV_NAME", Rs.GetString("TibInboundOrdersProviderLbl"), GetType(String), 150)
+                AddColumn(CCLDatagridControl1, "TPS_ID", Rs.GetString("QueryTinPackingSlipPackingSlipIdLbl"), GetType(Long), True, 80)
+                AddColumn(CCLDatagridControl1, "TPS_ORDER_ID", Rs.GetString("QueryTinPackingSlipOrderIdLbl"), GetType(Long), True, 80)
+                AddColumn(CCLDatagridControl1, "IBO_ORDER", Rs.GetString("AppDocumentoBaseLbl"), GetType(String), True, 120)
+                AddColumn(CCLDatagridControl1, "PRV_NAME", Rs.GetString("TibInboundOrdersProviderLbl"), GetType(String), True, 150)
                 AddColumn(CCLDatagridControl1, "TPS_DATE", Rs.GetString("QueryTinPackingSlipPackingSlipDateLbl"), GetType(Date))
-                AddColumn(CCLDatagridControl1, "TPS_STATE", Rs.GetString("QueryTinPackingSlipStateLbl"), GetType(String), 60)
+                AddColumn(CCLDatagridControl1, "TPS_STATE", Rs.GetString("QueryTinPackingSlipStateLbl"), GetType(String), True, 60)
                 AddColumn(CCLDatagridControl1, "TPS_DOCUMENT", Rs.GetString("TinPackingSlipDocument1Lbl"), GetType(String))
-                AddColumn(CCLDatagridControl1, "QTY_LPNS", Rs.GetString("AppLpnLbl"), GetType(Long), 80)
-                AddColumn(CCLDatagridControl1, "QTY_RECEIVED", Rs.GetString("AppQtyReceivedLbl"), GetType(Decimal), 80)
+                AddColumn(CCLDatagridControl1, "QTY_LPNS", Rs.GetString("AppLpnLbl"), GetType(Long), True, 80)
+                AddColumn(CCLDatagridControl1, "QTY_RECEIVED", Rs.GetString("AppQtyReceivedLbl"), GetType(Decimal), True, 80)
                 AddColumn(CCLDatagridControl1, "TPS_CREATED_BY", Rs.GetString("AudCreatedByLbl"), GetType(String))
                 AddColumn(CCLDatagridControl1, "TPS_CREATED_ON", Rs.GetString("AudCreatedOnLbl"), GetType(Date))
 
-                AddColumn(CCLDatagridControl2, "LPN_CODE", Rs.GetString("AppLpnLbl"), GetType(String), 120)
-                AddColumn(CCLDatagridControl2, "MAI_SKU", Rs.GetString("AppSkuLbl"), GetType(String), 120)
-                AddColumn(CCLDatagridControl2, "MAI_DESCRIPTION", Rs.GetString("ConfirmPackingSlipDescriptionLbl"), GetType(String), 200)
-                AddColumn(CCLDatagridControl2, "PSL_QTY_PR", Rs.GetString("AppQtyLbl"), GetType(Decimal), 80)
+                AddColumn(CCLDatagridControl2, "LPN_CODE", Rs.GetString("AppLpnLbl"), GetType(String), True, 120)
+                AddColumn(CCLDatagridControl2, "MAI_SKU", Rs.GetString("AppSkuLbl"), GetType(String), True, 120)
+                AddColumn(CCLDatagridControl2, "MAI_DESCRIPTION", Rs.GetString("ConfirmPackingSlipDescriptionLbl"), GetType(String), True, 200)
+                AddColumn(CCLDatagridControl2, "PSL_QTY_PR", Rs.GetString("AppQtyLbl"), GetType(Decimal), True, 80)
                 AddColumn(CCLDatagridControl2, "UOM_DESCRIPTION", Rs.GetString("TibInboundOrderLinesUomLbl"), GetType(String))
                 AddColumn(CCLDatagridControl2, "PSL_LOT", Rs.GetString("AppLotLbl"), GetType(String))
                 AddColumn(CCLDatagridControl2, "PSL_SERIAL", Rs.GetString("AppSerialLbl"), GetType(String))

@@ -87,36 +87,31 @@ Public Class QueryTinPutawayTasksForm_Mod
         End Try
     End Sub
 
-    Private Sub AddColumn(Name As String, Title As String, Type As Type, Visible As Boolean, Width As Integer)
-        CCLDatagridControl1.AgregarColumnas(Name, Title,
-                                            True, Type, CType(1, CCLControls.Controls.TipoCampoDataGridView), True, Visible, True, CType(3, CCLControls.Controls.TipoOrden), True, Visible, Width, CType(1, CCLControls.Controls.TipoDeLetra), 0, False, False, "A", "I", "", False, CType(2, CCLControls.Controls.CCLBoolean), "", False, False, Nothing)
-    End Sub
-
     Public Sub LoadColumnas() Implements CCLControls.CCLIDatagridControl.LoadColumnas
         Try
-            AddColumn("TSK_ID", Util.GetResxMessage("TinPutawayTasksIdLbl"), GetType(Long), True, 80)
-            AddColumn("LPN_CODE", Util.GetResxMessage("TinPutawayTasksLpnCodeLbl"), GetType(String), True, 120)
-            AddColumn("PWT_LOCATION_TYPE", Util.GetResxMessage("TinPutawayTasksLocationLbl"), GetType(String), True, 80)
-            AddColumn("PWT_LOCATION", Util.GetResxMessage("TlyLocationCodeLbl"), GetType(String), True, 120)
-            AddColumn("PWT_PACKINGSLIP_ID", Util.GetResxMessage("TibInboundTasksPackingSlipLbl"), GetType(Long), True, 80)
-            AddColumn("IBO_ORDER", Util.GetResxMessage("AppIboOrderLbl"), GetType(String), True, 100)
-            AddColumn("TTT_NAME", Util.GetResxMessage("TibInboundTasksNameLbl"), GetType(String), True, 100)
-            AddColumn("USR_NAME", Util.GetResxMessage("TinPutawayTasksUserLbl"), GetType(String), True, 80)
-            AddColumn("TSK_PRIORITY", Util.GetResxMessage("TibInboundTasksPriorityLbl"), GetType(Long), True, 60)
-            AddColumn("TSK_ENABLED_DATE", Util.GetResxMessage("TibInboundTasksEnabledDateLbl"), GetType(String), True, 120)
-            AddColumn("TSK_ELAPSED_TIME", Util.GetResxMessage("TibInboundTasksElapsedTimeLbl"), GetType(String), True, 80)
-            AddColumn("TSK_STATE", Util.GetResxMessage("TinPutawayTasksStateLbl"), GetType(String), True, 60)
-            AddColumn("TSK_CREATED_BY", Util.GetResxMessage("AudCreatedByLbl"), GetType(String), True, 80)
-            AddColumn("TSK_CREATED_ON", Util.GetResxMessage("AudCreatedOnLbl"), GetType(String), True, 120)
-            AddColumn("TSK_MODIFIED_BY", Util.GetResxMessage("AudModifiedByLbl"), GetType(String), True, 80)
-            AddColumn("TSK_MODIFIED_ON", Util.GetResxMessage("AudModifiedOnLbl"), GetType(String), True, 120)
-            AddColumn("TSK_VERSION", Util.GetResxMessage("AudVersionLbl"), GetType(String), True, 60)
+            AddColumn(CCLDatagridControl1, "TSK_ID", Util.GetResxMessage("TinPutawayTasksIdLbl"), GetType(Long), True, 80)
+            AddColumn(CCLDatagridControl1, "LPN_CODE", Util.GetResxMessage("TinPutawayTasksLpnCodeLbl"), GetType(String), True, 120)
+            AddColumn(CCLDatagridControl1, "PWT_LOCATION_TYPE", Util.GetResxMessage("TinPutawayTasksLocationLbl"), GetType(String), True, 80)
+            AddColumn(CCLDatagridControl1, "PWT_LOCATION", Util.GetResxMessage("TlyLocationCodeLbl"), GetType(String), True, 120)
+            AddColumn(CCLDatagridControl1, "PWT_PACKINGSLIP_ID", Util.GetResxMessage("TibInboundTasksPackingSlipLbl"), GetType(Long), True, 80)
+            AddColumn(CCLDatagridControl1, "IBO_ORDER", Util.GetResxMessage("AppIboOrderLbl"), GetType(String), True, 100)
+            AddColumn(CCLDatagridControl1, "TTT_NAME", Util.GetResxMessage("TibInboundTasksNameLbl"), GetType(String), True, 100)
+            AddColumn(CCLDatagridControl1, "USR_NAME", Util.GetResxMessage("TinPutawayTasksUserLbl"), GetType(String), True, 80)
+            AddColumn(CCLDatagridControl1, "TSK_PRIORITY", Util.GetResxMessage("TibInboundTasksPriorityLbl"), GetType(Long), True, 60)
+            AddColumn(CCLDatagridControl1, "TSK_ENABLED_DATE", Util.GetResxMessage("TibInboundTasksEnabledDateLbl"), GetType(String), True, 120)
+            AddColumn(CCLDatagridControl1, "TSK_ELAPSED_TIME", Util.GetResxMessage("TibInboundTasksElapsedTimeLbl"), GetType(String), True, 80)
+            AddColumn(CCLDatagridControl1, "TSK_STATE", Util.GetResxMessage("TinPutawayTasksStateLbl"), GetType(String), True, 60)
+            AddColumn(CCLDatagridControl1, "TSK_CREATED_BY", Util.GetResxMessage("AudCreatedByLbl"), GetType(String), True, 80)
+            AddColumn(CCLDatagridControl1, "TSK_CREATED_ON", Util.GetResxMessage("AudCreatedOnLbl"), GetType(String), True, 120)
+            AddColumn(CCLDatagridControl1, "TSK_MODIFIED_BY", Util.GetResxMessage("AudModifiedByLbl"), GetType(String), True, 80)
+            AddColumn(CCLDatagridControl1, "TSK_MODIFIED_ON", Util.GetResxMessage("AudModifiedOnLbl"), GetType(String), True, 120)
+            AddColumn(CCLDatagridControl1, "TSK_VERSION", Util.GetResxMessage("AudVersionLbl"), GetType(String), True, 60)
             ' Hidden columns read by the menu handlers.
-            AddColumn("PWT_ID", "PWT_ID", GetType(Long), False, 80)
-            AddColumn("PWT_LOCATION_ID", "PWT_LOCATION_ID", GetType(Long), False, 80)
-            AddColumn("TSK_OWNER_ID", "TSK_OWNER_ID", GetType(Long), False, 80)
-            AddColumn("TSK_DEPOT_ID", "TSK_DEPOT_ID", GetType(Long), False, 80)
-            AddColumn("TSK_USER_ID", "TSK_USER_ID", GetType(Long), False, 80)
+            AddColumn(CCLDatagridControl1, "PWT_ID", "PWT_ID", GetType(Long), False, 80)
+            AddColumn(CCLDatagridControl1, "PWT_LOCATION_ID", "PWT_LOCATION_ID", GetType(Long), False, 80)
+            AddColumn(CCLDatagridControl1, "TSK_OWNER_ID", "TSK_OWNER_ID", GetType(Long), False, 80)
+            AddColumn(CCLDatagridControl1, "TSK_DEPOT_ID", "TSK_DEPOT_ID", GetType(Long), False, 80)
+            AddColumn(CCLDatagridControl1, "TSK_USER_ID", "TSK_USER_ID", GetType(Long), False, 80)
         Catch ex As Exception
             CCLControls.CCLUtilidades.ShowError(ex.Message)
         End Try

@@ -105,13 +105,6 @@ Public Class TibInboundOrdersDao
     End Function
 
     ''' <summary>
-    ''' A procedure's message other than EXIT_SUCCESS is its error and is thrown.
-    ''' </summary>
-    Private Shared Sub CheckMessage(ByVal p_MSG As ObjectParameter)
-        If Convert.ToString(p_MSG.Value) <> Util.EXIT_SUCCESS Then Throw New Exception(Convert.ToString(p_MSG.Value))
-    End Sub
-
-    ''' <summary>
     ''' OrderId holds the order ids separated by commas. Returns {processed, skipped, message}.
     ''' </summary>
     Public Function SpUnfilledOrders(ByVal OwnerId As Long, ByVal DepotId As Long, ByVal OrderId As String, ByVal User As String) As String()

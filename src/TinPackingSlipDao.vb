@@ -114,7 +114,7 @@ Public Class TinPackingSlipDao
         Try
             Dim p_MSG As New ObjectParameter("P_MSG", GetType(String))
             Context.PK_INBOUND_SP_VALIDATE_PSL_CONFIRM(PackingSlipId, CloseInboundOrder, UName, p_MSG)
-            If Convert.ToString(p_MSG.Value) <> Util.EXIT_SUCCESS Then Throw New Exception(Convert.ToString(p_MSG.Value))
+            CheckMessage(p_MSG)
             Return True
         Catch ex As Exception
             Throw
@@ -125,7 +125,7 @@ Public Class TinPackingSlipDao
         Try
             Dim p_MSG As New ObjectParameter("P_MSG", GetType(String))
             Context.PK_INBOUND_SP_PSL_CONFIRM(PackingSlipId, CloseInboundOrder, UName, p_MSG)
-            If Convert.ToString(p_MSG.Value) <> Util.EXIT_SUCCESS Then Throw New Exception(Convert.ToString(p_MSG.Value))
+            CheckMessage(p_MSG)
         Catch ex As Exception
             Throw
         End Try
@@ -171,7 +171,7 @@ Public Class TinPackingSlipDao
         Try
             Dim p_MSG As New ObjectParameter("P_MSG", GetType(String))
             Context.PK_INBOUND_SP_DELETE_PACKING_SLIP(PackingSlipId, OwnerId, DepotId, User, p_MSG)
-            If Convert.ToString(p_MSG.Value) <> Util.EXIT_SUCCESS Then Throw New Exception(Convert.ToString(p_MSG.Value))
+            CheckMessage(p_MSG)
         Catch ex As Exception
             Throw
         End Try

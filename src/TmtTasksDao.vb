@@ -47,13 +47,6 @@ Public Class TmtTasksDao
         End Try
     End Sub
 
-    ''' <summary>
-    ''' A procedure's message other than EXIT_SUCCESS is its error and is thrown.
-    ''' </summary>
-    Private Shared Sub CheckMessage(ByVal p_MSG As ObjectParameter)
-        If Convert.ToString(p_MSG.Value) <> Util.EXIT_SUCCESS Then Throw New Exception(Convert.ToString(p_MSG.Value))
-    End Sub
-
     Public Function SpTasksPriorityChangeVld(ByVal TaskId As Long, ByVal Value As Long) As Boolean
         Try
             Dim p_MSG As New ObjectParameter("P_MSG", GetType(String))

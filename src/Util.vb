@@ -10,6 +10,13 @@ Public Class Util
 
     Public Const EXIT_SUCCESS As String = "EXIT_SUCCESS"
 
+    ''' <summary>
+    ''' A procedure's message other than EXIT_SUCCESS is its error and is thrown.
+    ''' </summary>
+    Public Shared Sub CheckMessage(ByVal p_MSG As System.Data.Entity.Core.Objects.ObjectParameter)
+        If Convert.ToString(p_MSG.Value) <> Util.EXIT_SUCCESS Then Throw New Exception(Convert.ToString(p_MSG.Value))
+    End Sub
+
     Public Shared Function GetSequence(Name As String, ByRef Context As ContextInbound) As Long
         ' The name goes into the SQL text, and a sequence name cannot be a bind parameter. So only
         ' identifier characters are allowed: "INB.SEQ_X" passes, anything with spaces or quotes

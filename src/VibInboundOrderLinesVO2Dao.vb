@@ -41,7 +41,7 @@ Public Class VibInboundOrderLinesVO2Dao
         Dim p_MSG As New ObjectParameter("P_MSG", GetType(String))
         Dim p_QTY_ORDER As New ObjectParameter("P_QTY_ORDER", GetType(Decimal))
         Context.PK_INBOUND_SP_PROCESS_INBOUND_LINE(CInt(p_ibo_id), p_code, p_qty, p_username, p_MSG, p_QTY_ORDER)
-        If Convert.ToString(p_MSG.Value) <> Util.EXIT_SUCCESS Then Throw New Exception(Convert.ToString(p_MSG.Value))
+        CheckMessage(p_MSG)
         Return If(IsDBNull(p_QTY_ORDER.Value) OrElse p_QTY_ORDER.Value Is Nothing, 0, CLng(p_QTY_ORDER.Value))
     End Function
 

@@ -21,12 +21,6 @@ Public Class ProcedureTests
         End Using
     End Function
 
-    Private Shared Function Task(Id As Long) As TMT_TASKS
-        Using Context As New ContextInbound
-            Return Context.TMT_TASKS.Find(Id)
-        End Using
-    End Function
-
     ''' <summary>
     ''' A pending order for 10 of item 1 (and 5 of item 2 when asked) and, with SlipQty, a pending
     ''' slip receiving SlipQty of item 1 (in no LPN). Returns {order id, slip id or 0}.
@@ -95,11 +89,11 @@ Public Class ProcedureTests
     Public Sub PriorityChangeSetsThePriorityAndItsCheckRefusesZero()
         Dim Id = NewTask("PE")
         Svc.SpTasksPriorityChange(Id, 3, "admin")
-        Assert.Equal(3L, Task(Id).TSK_PRIORITY)
-        Assert.Equal(2L, Task(Id).TSK_VERSION)
+        Assert.Equal(3L, TaskScreenTests.StoredTask(Id).TSK_PRIORITY)
+        Assert.Equal(2L, TaskScreenTests.StoredTask(Id).TSK_VERSION)
         Assert.True(Refused(Function() Svc.SpTasksPriorityChangeVld(Id, 0)))
         Assert.ThrowsAny(Of Exception)(Sub() Svc.SpTasksPriorityChange(Id, 0, "admin"))
-        Assert.Equal(3L, Task(Id).TSK_PRIORITY)
+        Assert.Equal(3L, TaskScreenTests.StoredTask(Id).TSK_PRIORITY)
     End Sub
 
     <Fact>
@@ -107,8 +101,8 @@ Public Class ProcedureTests
         Dim Id = NewTask("PE")
         Assert.True(Svc.SpTasksEnableVld(Id))
         Svc.SpTasksEnable(Id, "admin")
-        Assert.Equal("AC", Task(Id).TSK_STATE)
-        Assert.NotNull(Task(Id).TSK_ENABLED_DATE)
+        Assert.Equal("AC", TaskScreenTests.StoredTask(Id).TSK_STATE)
+        Assert.NotNull(TaskScreenTests.StoredTask(Id).TSK_ENABLED_DATE)
         Assert.True(Refused(Function() Svc.SpTasksEnableVld(Id)))
     End Sub
 
@@ -116,8 +110,8 @@ Public Class ProcedureTests
     Public Sub CompleteEndsAnActiveTaskAndItsCheckRefusesAPendingOne()
         Dim Id = NewTask("AC")
         Svc.SpTasksComplete(Id, "admin")
-        Assert.Equal("CO", Task(Id).TSK_STATE)
-        Assert.NotNull(Task(Id).TSK_END_DATE)
+        Assert.Equal("CO", TaskScreenTests.StoredTask(Id).TSK_STATE)
+        Assert.NotNull(TaskScreenTests.StoredTask(Id).TSK_END_DATE)
         Assert.True(Refused(Function() Svc.SpTasksCompleteVld(NewTask("PE"))))
     End Sub
 
@@ -126,7 +120,7 @@ Public Class ProcedureTests
         Dim Id = NewTask("PS")
         Assert.True(Svc.SpTasksCancelVld(Id))
         Svc.SpTasksCancel(Id, "admin")
-        Assert.Equal("CA", Task(Id).TSK_STATE)
+        Assert.Equal("CA", TaskScreenTests.StoredTask(Id).TSK_STATE)
         Assert.True(Refused(Function() Svc.SpTasksCancelVld(NewTask("WP"))))
     End Sub
 
@@ -134,10 +128,10 @@ Public Class ProcedureTests
     Public Sub TheListVariantsApplyTheirRuleToEveryListedTask()
         Dim A = NewTask("PE"), B = NewTask("PS")
         Svc.SpTasksEnableAll(A & "," & B, "admin")
-        Assert.Equal({"AC", "AC"}, {Task(A).TSK_STATE, Task(B).TSK_STATE})
+        Assert.Equal({"AC", "AC"}, {TaskScreenTests.StoredTask(A).TSK_STATE, TaskScreenTests.StoredTask(B).TSK_STATE})
         Svc.SpTasksCompleteAll(CStr(A), "admin")
         Svc.SpTasksCancelAll(CStr(B), "admin")
-        Assert.Equal({"CO", "CA"}, {Task(A).TSK_STATE, Task(B).TSK_STATE})
+        Assert.Equal({"CO", "CA"}, {TaskScreenTests.StoredTask(A).TSK_STATE, TaskScreenTests.StoredTask(B).TSK_STATE})
     End Sub
 
     <Fact>
@@ -145,7 +139,7 @@ Public Class ProcedureTests
         Dim A = NewTask("PE"), B = NewTask("CO")
         Dim Ex = Assert.ThrowsAny(Of Exception)(Sub() Svc.SpTasksEnableAll(A & "," & B, "admin"))
         Assert.Contains(CStr(B), Ex.Message)
-        Assert.Equal("PE", Task(A).TSK_STATE)
+        Assert.Equal("PE", TaskScreenTests.StoredTask(A).TSK_STATE)
     End Sub
 
     <Fact>
@@ -155,9 +149,9 @@ Public Class ProcedureTests
             Dim p_MSG As New ObjectParameter("P_MSG", GetType(String))
             Context.PK_MAINTENANCE_SP_USERTASK_CHANGE_ALL(A & "," & B, 3, "admin", p_MSG)
             Assert.Equal(Util.EXIT_SUCCESS, p_MSG.Value)
-            Assert.Equal({3L, 3L}, {Task(A).TSK_USER_ID.Value, Task(B).TSK_USER_ID.Value})
+            Assert.Equal({3L, 3L}, {TaskScreenTests.StoredTask(A).TSK_USER_ID.Value, TaskScreenTests.StoredTask(B).TSK_USER_ID.Value})
             Context.PK_MAINTENANCE_SP_USERTASK_CHANGE_ALL(CStr(A), Nothing, "admin", p_MSG)
-            Assert.Null(Task(A).TSK_USER_ID)
+            Assert.Null(TaskScreenTests.StoredTask(A).TSK_USER_ID)
             Context.PK_MAINTENANCE_SP_USERTASK_CHANGE_ALL(CStr(A), 999, "admin", p_MSG)
             Assert.NotEqual(Util.EXIT_SUCCESS, p_MSG.Value)
         End Using
@@ -168,8 +162,8 @@ Public Class ProcedureTests
         Dim A = NewTask("PE"), B = NewTask("PE")
         Svc.SpUserTaskChange(1, 1, A, "IB", "Y", 2, "admin")
         Svc.SpUserTaskChange(1, 1, B, "IB", "N", 2, "admin")
-        Assert.Equal({"AC", "PE"}, {Task(A).TSK_STATE, Task(B).TSK_STATE})
-        Assert.Equal(2L, Task(B).TSK_USER_ID.Value)
+        Assert.Equal({"AC", "PE"}, {TaskScreenTests.StoredTask(A).TSK_STATE, TaskScreenTests.StoredTask(B).TSK_STATE})
+        Assert.Equal(2L, TaskScreenTests.StoredTask(B).TSK_USER_ID.Value)
         Assert.ThrowsAny(Of Exception)(Sub() Svc.SpUserTaskChange(1, 1, NewTask("PE", 2), "IB", "N", 2, "admin"))
     End Sub
 
