@@ -84,6 +84,7 @@ Public Class AssingTaskForm
             IMG1.Name = "LOG_LOG_TYPE_IMG"
             IMG1.Width = 100
             IMG1.DisplayIndex = 4
+            If DgvByTaskType.Columns.Contains(IMG1.Name) Then DgvByTaskType.Columns.Remove(IMG1.Name)
             DgvByTaskType.Columns.Add(IMG1)
 
         End Using
@@ -103,6 +104,7 @@ Public Class AssingTaskForm
             IMG1.Name = "LOG_LOG_TYPE_IMG"
             IMG1.Width = 100
             IMG1.DisplayIndex = 3
+            If DgvOnlyTerminal.Columns.Contains(IMG1.Name) Then DgvOnlyTerminal.Columns.Remove(IMG1.Name)
             DgvOnlyTerminal.Columns.Add(IMG1)
 
         End Using
@@ -123,6 +125,7 @@ Public Class AssingTaskForm
             IMG1.Name = "LOG_LOG_TYPE_IMG"
             IMG1.Width = 100
             IMG1.DisplayIndex = 6
+            If DgvAllUsersConnected.Columns.Contains(IMG1.Name) Then DgvAllUsersConnected.Columns.Remove(IMG1.Name)
             DgvAllUsersConnected.Columns.Add(IMG1)
 
         End Using
@@ -149,11 +152,12 @@ Public Class AssingTaskForm
         Try
             ' Binding empty typed lists makes each grid generate its columns from the row type's
             ' properties. The style routines need those columns to exist. DoWork does nothing, so
-            ' this handler is effectively the load step.
+            ' this handler is effectively the load step. Mono binds a grid again when its handle is
+            ' made (a hidden tab's grid, when the tab first shows), so the handles are made first.
+            Dim GridHandles = {DgvByTaskType.Handle, DgvOnlyTerminal.Handle, DgvAllUsersConnected.Handle}
             DgvByTaskType.DataSource = New List(Of VRP_TMCONNECTED_USERS_VO2)
-            ' Styling must follow the DataSource assignment. Each ApplyCustomStyleDG call hides
-            ' every generated column and adds one more image column, so it must run only once per
-            ' grid.
+            ' Styling must follow the DataSource assignment, here and after each search. Each
+            ' ApplyCustomStyleDG call hides every generated column and replaces the image column.
             ApplyCustomStyleDG1()
             DgvOnlyTerminal.DataSource = New List(Of VRP_TMCONNECTED_USERS_VO3)
             ApplyCustomStyleDG2()
@@ -277,6 +281,7 @@ Public Class AssingTaskForm
             ' from ctx, not from the task being reassigned.
             DgvByTaskType.DataSource = ServiceInbound.TscUsersGetByTaskType(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, _
                                                                             SortDirection, SearchText, ChReceived, ChkAll.Checked, TaskType)
+            ApplyCustomStyleDG1()
             'Keep Sort direction
             DgvByTaskType.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = SortGlyphDirectionTaskType
             ' The image column is not data-bound, so icons are refilled row by row after every
@@ -326,6 +331,7 @@ Public Class AssingTaskForm
 
             DgvOnlyTerminal.DataSource = ServiceInbound.VrpTmConnectedUsersVo3GetOnlyTerminalDt(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, _
                                                                             SortDirection, SearchText, ChReceived)
+            ApplyCustomStyleDG2()
             'Keep Sort direction
             DgvOnlyTerminal.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection = SortGlyphDirectionOnlyTerminal
             For i = 0 To DgvOnlyTerminal.Rows.Count - 1
@@ -371,6 +377,7 @@ Public Class AssingTaskForm
 
             DgvAllUsersConnected.DataSource = ServiceInbound.VrpConnectedUsersVo2GetAllUsers(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID, _
                                                                             SortDirection, SearchText, ChReceived)
+            ApplyCustomStyleDG3()
             'Keep Sort direction
             DgvAllUsersConnected.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection = SortGlyphDirectionConnected
             For i = 0 To DgvAllUsersConnected.Rows.Count - 1

@@ -330,7 +330,7 @@ Partial Class ConfirmPackingSlipForm
         Me.LblIdValue.Location = New System.Drawing.Point(103, 2)
         Me.LblIdValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblIdValue.Name = "LblIdValue"
-        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblIdValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblIdValue.Size = New System.Drawing.Size(110, 24)
         Me.LblIdValue.TabIndex = 17
         Me.LblIdValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -346,7 +346,7 @@ Partial Class ConfirmPackingSlipForm
         Me.LblOrderValue.Location = New System.Drawing.Point(103, 30)
         Me.LblOrderValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblOrderValue.Name = "LblOrderValue"
-        Me.LblOrderValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblOrderValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblOrderValue.Size = New System.Drawing.Size(110, 24)
         Me.LblOrderValue.TabIndex = 20
         Me.LblOrderValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -384,7 +384,7 @@ Partial Class ConfirmPackingSlipForm
         Me.LblServiceDateValue.Location = New System.Drawing.Point(329, 30)
         Me.LblServiceDateValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblServiceDateValue.Name = "LblServiceDateValue"
-        Me.LblServiceDateValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblServiceDateValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblServiceDateValue.Size = New System.Drawing.Size(130, 24)
         Me.LblServiceDateValue.TabIndex = 24
         Me.LblServiceDateValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -401,7 +401,7 @@ Partial Class ConfirmPackingSlipForm
         Me.LblProviderValue.Location = New System.Drawing.Point(329, 2)
         Me.LblProviderValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblProviderValue.Name = "LblProviderValue"
-        Me.LblProviderValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblProviderValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblProviderValue.Size = New System.Drawing.Size(342, 24)
         Me.LblProviderValue.TabIndex = 25
         Me.LblProviderValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -445,7 +445,7 @@ Partial Class ConfirmPackingSlipForm
         Me.LblStateValue.Location = New System.Drawing.Point(559, 30)
         Me.LblStateValue.Margin = New System.Windows.Forms.Padding(4, 2, 4, 2)
         Me.LblStateValue.Name = "LblStateValue"
-        Me.LblStateValue.Padding = New System.Windows.Forms.Padding(5)
+        Me.LblStateValue.Padding = New System.Windows.Forms.Padding(5, 0, 5, 0)
         Me.LblStateValue.Size = New System.Drawing.Size(112, 24)
         Me.LblStateValue.TabIndex = 40
         Me.LblStateValue.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

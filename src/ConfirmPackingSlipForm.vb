@@ -187,6 +187,7 @@ Public Class ConfirmPackingSlipForm
             ' The loop below reads cells by the property names QTY_ORDERLINE and QTY_TOTAL, so
             ' those properties must stay on TIN_PACKING_SLIPLINES_VO2.
             DataGridView1.DataSource = PackingSlipLines.ToArray
+            ApplyCustomStyleDG1()
 
             ' Both buttons stay disabled from Load until a search returns at least one line.
             BtnReceivePartial.Enabled = PackingSlipLines.Count > 0

@@ -172,17 +172,18 @@ Public Class MDIParent1
 
     ''' <summary>
     ''' If the user is still signed in, they are logged out first. Application.Exit sits in Finally,
-    ''' so the application ends even if that logout throws.
+    ''' so the application ends even if that logout throws; when Exit itself closes the form, it is
+    ''' not called again.
     ''' </summary>
     Private Sub MDIParent_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             If ctx.IsAuthenticated = True Then
-                Logout()
+                ctx.Logout()
             End If
         Catch ex As Exception
             System.Diagnostics.Debug.WriteLine("" & ex.Message)
         Finally
-            Application.Exit()
+            If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
         End Try
     End Sub
 

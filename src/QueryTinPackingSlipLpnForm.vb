@@ -120,14 +120,14 @@ Public Class QueryTinPackingSlipLpnForm
 
     ''' <summary>
     ''' Shows the LPN lines of the slip in the current row; the service returns them all, so the
-    ''' page is cut here.
+    ''' grid's sort and page are applied here.
     ''' </summary>
     Private Sub LoadLineas(Initialize As Boolean)
         Dim Row As DataRow = CCLDatagridControl1.FilaActual
         Dim PackingSlipId As Long = If(Row Is Nothing, 0, CLng(Row("TPS_ID")))
         If Initialize AndAlso PackingSlipId = LinesPackingSlipId Then Exit Sub
         LinesPackingSlipId = PackingSlipId
-        Dim Lines = ServiceInbound.TinInboundPslLinesGetListVo1(PackingSlipId)
+        Dim Lines = ServiceInbound.TinInboundPslLinesGetListVo1(PackingSlipId).AsQueryable().OrderBy(CCLDatagridControl2.CCLOrdenamiento(""))
         CCLDatagridControl2.DataSource(Of VIN_INBOUND_PSL_LINES_VO1)(
             Lines.Skip(CInt(CCLDatagridControl2.CCLPaginacionRegistroInicial(Initialize))).Take(CInt(CCLDatagridControl2.CCLPaginacionCantidadRegistros)), Lines.Count)
     End Sub

@@ -23,13 +23,14 @@ Public Class TmtTasksDao
     End Sub
 
     ''' <summary>
-    ''' TaskId holds the task ids separated by commas, as "12,15,20".
+    ''' TaskId holds the task ids separated by commas, as "12,15,20"; the procedure refuses the whole
+    ''' list when one task may not change user.
     ''' </summary>
     Public Sub UpdateUserAll(ByRef TaskId As String, ByVal UserId As Long?, ByVal UName As String)
         Try
-            For Each Id In TaskId.Split(","c).Where(Function(s) s.Trim() <> "")
-                UpdateUser(CLng(Id), UserId, UName)
-            Next
+            Dim p_MSG As New ObjectParameter("P_MSG", GetType(String))
+            Context.PK_MAINTENANCE_SP_USERTASK_CHANGE_ALL(TaskId, UserId, UName, p_MSG)
+            CheckMessage(p_MSG)
         Catch ex As Exception
             Throw
         End Try

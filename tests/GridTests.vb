@@ -77,6 +77,30 @@ Public Class GridTests
     End Function
 
     <Fact>
+    Public Sub TheLpnLinesOfASlipSortByTheirHeaders()
+        Dim Screen As New QueryTinPackingSlipLpnForm(SeededSession())
+        Screen.Show()
+        Try
+            Screen.DtpDateFrom.Checked = False
+            Screen.TxtPackingSlipId.Text = "2"
+            Screen.BtnSearch.PerformClick()
+            Dim Lines = Screen.CCLDatagridControl2
+            ' Slip 2: LPN0000003 for 12, LPN0000004 for 8, LPN0000005 for 5.
+            Dim Up = {"LPN0000003", "LPN0000004", "LPN0000005"}
+            Dim Down = Up.Reverse().ToArray()
+            Assert.Equal(Up, Column(Lines, "LPN_CODE"))
+            HeaderClick(Lines, "LPN_CODE")
+            Assert.Equal(Down, Column(Lines, "LPN_CODE"))
+            HeaderClick(Lines, "PSL_QTY_PR")
+            Assert.Equal(Down, Column(Lines, "LPN_CODE"))
+            HeaderClick(Lines, "PSL_QTY_PR")
+            Assert.Equal(Up, Column(Lines, "LPN_CODE"))
+        Finally
+            Screen.Close()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub ProvidersPageAndSortThroughTheGrid()
         Using Form = OpenProviders()
             Dim Grid = Form.CCLDatagridControl1

@@ -129,6 +129,16 @@ Friend Module ScreenTestKit
         Return Texts
     End Function
 
+    ''' <summary>
+    ''' The grid shows only the columns its screen styled, none under its raw property name, has each
+    ''' column once, and every image cell holds its image.
+    ''' </summary>
+    Friend Sub AssertStyled(Grid As DataGridView)
+        Assert.All(Grid.Columns.Cast(Of DataGridViewColumn).Where(Function(c) c.Visible), Sub(c) Assert.NotEqual(c.Name, c.HeaderText))
+        Assert.Equal(Grid.Columns.Count, Grid.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.Name).Distinct().Count())
+        Assert.All(Grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).SelectMany(Function(r) r.Cells.OfType(Of DataGridViewImageCell)), Sub(c) Assert.NotNull(c.Value))
+    End Sub
+
     Friend Function Text(Key As String) As String
         Return Util.GetResxMessage(Key)
     End Function

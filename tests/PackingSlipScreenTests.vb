@@ -90,6 +90,7 @@ Public Class PackingSlipScreenTests
         WaitFor(Function() Screen.CmbPackingSlip.Items.Count > 0)
         Screen.CmbPackingSlip.SelectedItem = Screen.CmbPackingSlip.Items.Cast(Of TIN_PACKING_SLIP).Single(Function(s) s.TPS_ID = Slip)
         Screen.BtnSearch.PerformClick()
+        AssertStyled(Screen.DataGridView1)
         Return Screen
     End Function
 

@@ -171,14 +171,11 @@ Public Class ServiceTests
 
     <Fact>
     Public Sub TaskUsersAreSetAndClearedForAListOfIds()
-        Dim Ids = "4,6"
-        Try
-            Service.TmtTasksUpdateUserAll(Ids, 3, "admin")
-            Assert.Equal({3L, 3L}, Tasks({True, False, False, False, False, False, False}).Where(Function(t) t.TSK_ID = 4 Or t.TSK_ID = 6).Select(Function(t) t.TSK_USER_ID.Value))
-        Finally
-            Service.TmtTasksUpdateUserAll(Ids, Nothing, "admin")
-        End Try
-        Assert.All(Tasks({True, False, False, False, False, False, False}).Where(Function(t) t.TSK_ID = 4 Or t.TSK_ID = 6), Sub(t) Assert.Null(t.TSK_USER_ID))
+        Dim Ids = {TaskScreenTests.NewTask("IB", "PE")(0), TaskScreenTests.NewTask("IB", "PE")(0)}
+        Service.TmtTasksUpdateUserAll(String.Join(",", Ids), 3, "admin")
+        Assert.All(Ids, Sub(Id) Assert.Equal(3L, TaskScreenTests.StoredTask(Id).TSK_USER_ID))
+        Service.TmtTasksUpdateUserAll(String.Join(",", Ids), Nothing, "admin")
+        Assert.All(Ids, Sub(Id) Assert.Null(TaskScreenTests.StoredTask(Id).TSK_USER_ID))
     End Sub
 
     <Fact>
@@ -187,6 +184,11 @@ Public Class ServiceTests
         Dim Refused = Assert.ThrowsAny(Of Exception)(Sub() Service.SpTasksCancel(2, "admin"))
         Assert.False(String.IsNullOrWhiteSpace(Refused.Message))
         Assert.Equal("CO", Tasks({True, False, False, False, False, False, False}).Single(Function(t) t.TSK_ID = 2).TSK_STATE)
+        ' A cancelled task without a user keeps none, nor does the pending task listed with it.
+        Dim Ids = {TaskScreenTests.NewTask("IB", "PE")(0), TaskScreenTests.NewTask("IB", "CA")(0)}
+        Refused = Assert.ThrowsAny(Of Exception)(Sub() Service.TmtTasksUpdateUserAll(String.Join(",", Ids), 3, "admin"))
+        Assert.Contains("CA", Refused.Message)
+        Assert.All(Ids, Sub(Id) Assert.Null(TaskScreenTests.StoredTask(Id).TSK_USER_ID))
     End Sub
 
 End Class

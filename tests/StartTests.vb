@@ -45,6 +45,43 @@ Public Class StartTests
         End Using
     End Function
 
+    ''' <summary>
+    ''' The real login ends the process when it closes with nobody signed in; this one only closes.
+    ''' </summary>
+    Private Class QuietLogin
+        Inherits LoginFrm
+
+        Public Sub New(Ctx As SWSecure.SecurityContext)
+            MyBase.New(Ctx)
+        End Sub
+
+        Protected Overrides Sub OnFormClosing(e As FormClosingEventArgs)
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub ClosingTheMainWindowSignedInEndsTheSessionAndTheProgram()
+        Dim Ctx As New SWSecure.SecurityContext
+        AppModule._LoginForm = New QuietLogin(Ctx)
+        AppModule._MenuFrm = New MDIParent1(Ctx)
+        ' admin signs in at the first login, which the start opens; any later login is only counted and closed.
+        Dim Logins = 0
+        Dim Clock As New Timer With {.Interval = 100}
+        AddHandler Clock.Tick, Sub()
+                                   If Not _LoginForm.Visible Then Return
+                                   Logins += 1
+                                   _LoginForm.TxtUserName.Text = "admin"
+                                   _LoginForm.TxtPassword.Text = "admin"
+                                   If Logins = 1 Then _LoginForm.BtnLogin.PerformClick() Else _LoginForm.Close()
+                               End Sub
+        AddHandler _MenuFrm.Shown, Sub() _MenuFrm.Close()
+        Clock.Start()
+        Application.Run(_MenuFrm)
+        Clock.Dispose()
+        Assert.Equal(1, Logins)
+        Assert.False(Ctx.IsAuthenticated)
+    End Sub
+
     <Fact>
     Public Sub TheRightUserSignsInToTheChosenOwnerAndDepot()
         Dim Ctx As New SWSecure.SecurityContext

@@ -58,6 +58,13 @@ Public Class TaskScreenTests
     Private Shared Sub AssignIn(Dialog As AssingTaskForm, Tab As TabPage, Grid As DataGridView, UserName As String)
         WaitFor(Function() Dialog.DgvOnlyTerminal.DataSource IsNot Nothing)
         Dialog.BtnSearch.PerformClick()
+        ' Each tab shows its grid styled after the search.
+        Dim Grids = {Dialog.DgvByTaskType, Dialog.DgvOnlyTerminal, Dialog.DgvAllUsersConnected}
+        For Page = 0 To 2
+            Dialog.TabControl1.SelectedIndex = Page
+            Application.DoEvents()
+            AssertStyled(Grids(Page))
+        Next
         Dialog.TabControl1.SelectedTab = Tab
         Application.DoEvents()
         SelectOnly(Grid, Function(r) CStr(r.Cells("USR_NAME").Value) = UserName)
@@ -393,6 +400,37 @@ Public Class TaskScreenTests
             Assert.Equal(0L, Screen.CCLDatagridControl1.CantidadTotalFilasEstimadas)
         Finally
             Screen.Close()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub TheLpnReportCountsLpnsLocatedOnTheirDayApartFromLaterOnes()
+        ' Three LPNs generated on a day of their own: one located that day, one the next day, one not yet.
+        Dim Day = Date.Today.AddYears(-20)
+        Dim Ids = {NewTask("PW", "PE")(0), NewTask("PW", "CO")(0), NewTask("PW", "CO")(0)}
+        Using Context As New ContextInbound
+            For i = 0 To 2
+                Context.TMT_TASKS.Find(Ids(i)).TSK_CREATED_ON = Day.AddHours(9)
+                Context.TMT_TASKS.Find(Ids(i)).TSK_END_DATE = If(i = 0, CType(Nothing, Date?), Day.AddDays(i - 1).AddHours(15))
+            Next
+            Context.SaveChanges()
+        End Using
+        Dim Screen As New QueryVinPutwayTaskVO2Form(SeededSession())
+        Screen.Show()
+        Try
+            Screen.DtpDateFrom.Value = Day
+            Screen.DtpDateTo.Value = Day
+            Screen.BtnSearch.PerformClick()
+            Dim Row = GridRows(Screen.CCLDatagridControl1).Single()
+            Assert.Equal({3D, 1D, 1D}, {CDec(Row("TSK_PUTAWAY_TASKS")), CDec(Row("TSK_COMPLETE_TASKS")), CDec(Row("TSK_COMPLETELATER_TASKS"))})
+        Finally
+            Screen.Close()
+            Using Context As New ContextInbound
+                For Each Id In Ids
+                    Context.TMT_TASKS.Find(Id).TSK_DELETED = "Y"
+                Next
+                Context.SaveChanges()
+            End Using
         End Try
     End Sub
 
