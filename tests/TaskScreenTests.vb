@@ -410,8 +410,9 @@ Public Class TaskScreenTests
         Dim Ids = {NewTask("PW", "PE")(0), NewTask("PW", "CO")(0), NewTask("PW", "CO")(0)}
         Using Context As New ContextInbound
             For i = 0 To 2
-                Context.TMT_TASKS.Find(Ids(i)).TSK_CREATED_ON = Day.AddHours(9)
-                Context.TMT_TASKS.Find(Ids(i)).TSK_END_DATE = If(i = 0, CType(Nothing, Date?), Day.AddDays(i - 1).AddHours(15))
+                Dim Task = Context.TMT_TASKS.Find(Ids(i))
+                Task.TSK_CREATED_ON = Day.AddHours(9)
+                Task.TSK_END_DATE = If(i = 0, CType(Nothing, Date?), Day.AddDays(i - 1).AddHours(15))
             Next
             Context.SaveChanges()
         End Using
