@@ -241,14 +241,15 @@ Module AppModule
                         File.Delete(Directory.GetCurrentDirectory & "\" & MetadataEntityInfo)
                     End If
 
-                    Dim strmFile As New IO.FileStream(Directory.GetCurrentDirectory & "\" & MetadataEntityInfo, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+                    Using strmFile As New IO.FileStream(Directory.GetCurrentDirectory & "\" & MetadataEntityInfo, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
 
-                    While (iSize > 0)
-                        strmFile.Write(strBuff, 0, iSize)
-                        iSize = rsSite.Read(strBuff, 0, strBuff.Length)
-                    End While
+                        While (iSize > 0)
+                            strmFile.Write(strBuff, 0, iSize)
+                            iSize = rsSite.Read(strBuff, 0, strBuff.Length)
+                        End While
 
-                    strmFile.Close()
+                        strmFile.Close()
+                    End Using
                     
                 End Using
 
@@ -366,14 +367,15 @@ Module AppModule
                         File.Delete(Directory.GetCurrentDirectory & "\" & NodesInfo)
                     End If
 
-                    Dim strmFile As New IO.FileStream(Directory.GetCurrentDirectory & "\" & NodesInfo, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
+                    Using strmFile As New IO.FileStream(Directory.GetCurrentDirectory & "\" & NodesInfo, IO.FileMode.CreateNew, IO.FileAccess.ReadWrite, IO.FileShare.ReadWrite)
 
-                    While (iSize > 0)
-                        strmFile.Write(strBuff, 0, iSize)
-                        iSize = rsSite.Read(strBuff, 0, strBuff.Length)
-                    End While
+                        While (iSize > 0)
+                            strmFile.Write(strBuff, 0, iSize)
+                            iSize = rsSite.Read(strBuff, 0, strBuff.Length)
+                        End While
 
-                    strmFile.Close()
+                        strmFile.Close()
+                    End Using
 
                 End Using
 
@@ -551,8 +553,8 @@ Module AppModule
                 MsgBox("Please check to make sure the path and filenameare correct and if the file exists.", MsgBoxStyle.Exclamation, "Invalid Path or Filename")
             Else
 
-                fsInput.Close()
-                fsOutput.Close()
+                If fsInput IsNot Nothing Then fsInput.Close()
+                If fsOutput IsNot Nothing Then fsOutput.Close()
 
                 If Direction = CryptoAction.ActionDecrypt Then
                     Dim newfsOutput As New IO.FileInfo(strOutputFile)
@@ -564,6 +566,7 @@ Module AppModule
                     Dim newfsOutput As New IO.FileInfo(strOutputFile)
                     newfsOutput.Delete()
                     MsgBox("This file cannot be encrypted.", MsgBoxStyle.Exclamation, "Invalid File")
+                    Throw exp
 
 
                 End If
