@@ -430,7 +430,7 @@ Public Class AssingTaskForm
 
                 If DGV.Columns(SelectedColumnIndex).Name = "LOG_LOG_TYPE_IMG" Then
                     'Get set index of LOG_LOG_TYPE column
-                    SelectedColumnIndex = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    SelectedColumnIndex = DGV.Columns("LOG_LOG_TYPE").Index
                     ' A glyph that is not Ascending becomes Ascending, so successive clicks
                     ' alternate Ascending, Descending, Ascending.
                     DGV.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndex).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
@@ -447,7 +447,7 @@ Public Class AssingTaskForm
 
                 If DGV.Columns(SelectedColumnIndexOnlyTerminal).Name = "LOG_LOG_TYPE_IMG" Then
                     'Get set index of LOG_LOG_TYPE column
-                    SelectedColumnIndexOnlyTerminal = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    SelectedColumnIndexOnlyTerminal = DGV.Columns("LOG_LOG_TYPE").Index
                     DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndexOnlyTerminal).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
                 Else
                     'Call once to toggle, again to reset...
@@ -461,7 +461,7 @@ Public Class AssingTaskForm
 
                 If DGV.Columns(SelectedColumnIndexConnected).Name = "LOG_LOG_TYPE_IMG" Then
                     'Get set index of LOG_LOG_TYPE column
-                    SelectedColumnIndexConnected = DGV.Rows(0).Cells("LOG_LOG_TYPE").ColumnIndex
+                    SelectedColumnIndexConnected = DGV.Columns("LOG_LOG_TYPE").Index
                     DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection = IIf(DGV.Columns(SelectedColumnIndexConnected).HeaderCell.SortGlyphDirection = SortOrder.Ascending, SortOrder.Descending, SortOrder.Ascending)
                 Else
                     'Call once to toggle, again to reset...
