@@ -73,6 +73,7 @@ Public Class ConfirmPackingSlipForm
             PendingPackingSlipList = ServiceInbound.TinPackingSlipUnconfirmedGetList(ctx.Owner.OWN_ID, ctx.Depot.DPT_ID)
         Catch ex As Exception
             Debug.WriteLine(ex.Message)
+            Throw
         End Try
     End Sub
 
@@ -80,9 +81,15 @@ Public Class ConfirmPackingSlipForm
         ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs _
         ) Handles BackgroundWorker1.RunWorkerCompleted
         Try
-            ' DoWork logs and swallows its own errors, so this step runs with whatever list that
-            ' field holds; if it is Nothing, the catch below logs the error and the combo keeps
-            ' its previous items.
+            ' DoWork logs and passes on its own errors; on an error the combo is emptied and the
+            ' message shown. If the list is Nothing, the catch below logs the error and the combo
+            ' keeps its previous items.
+            If e.Error IsNot Nothing Then
+                CmbPackingSlip.DataSource = Nothing
+                MessageBox.Show(e.Error.Message, Util.GetResxMessage("AppMsgBoxErrorTitle"), _
+                        MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+                Exit Try
+            End If
             CmbPackingSlip.DataSource = PendingPackingSlipList.ToArray
             CmbPackingSlip.DisplayMember = "TPS_ID"
             ' Starts with no slip selected, so Search shows the alert until the user picks one.
