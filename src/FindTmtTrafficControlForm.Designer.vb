@@ -297,8 +297,8 @@ Partial Class FindTmtTrafficControlForm
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 50.0!))
         Me.TableLayoutPanel2.Controls.Add(Me.TxtTruckerUid, 1, 1)
         Me.TableLayoutPanel2.Controls.Add(Me.TxtTrucker, 1, 0)
-        Me.TableLayoutPanel2.Controls.Add(Me.LblTrucker, 0, 1)
-        Me.TableLayoutPanel2.Controls.Add(Me.LblTruckerUId, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.LblTrucker, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.LblTruckerUId, 0, 1)
         Me.TableLayoutPanel2.Location = New System.Drawing.Point(7, 20)
         Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
         Me.TableLayoutPanel2.RowCount = 2
