@@ -58,15 +58,16 @@ Public Class FindTmtTrafficControlForm
     End Sub
 
     ''' <summary>
-    ''' Runs on the worker thread, so it must not touch controls. An exception here is swallowed,
-    ''' and a list left unset makes the completed handler stop at its first use of it.
+    ''' Runs on the worker thread, so it must not touch controls. An exception here is passed
+    ''' to the completed handler in e.Error.
     ''' </summary>
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
             StateTypes = ServiceInbound.TmtGetStatesTruckers()
             Carriers = ServiceInbound.TmtCarriersGetCList(Nothing)
             Truckers = ServiceInbound.TmtTruckersGetCList(Nothing)
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -76,12 +77,15 @@ Public Class FindTmtTrafficControlForm
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                MessageBox.Show(e.Error.Message)
+                Exit Sub
+            End If
             CmbState.DataSource = StateTypes.ToArray()
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"
-            ' With an empty state list this throws, and the suggestion lists and grid setup below
-            ' are skipped.
-            CmbState.SelectedIndex = 0
+            ' An empty state list leaves nothing selected.
+            If StateTypes.Count > 0 Then CmbState.SelectedIndex = 0
 
             For Each item As TMT_CARRIERS_VL In Carriers
                 ' A carrier whose ID is a key in hCarriers gets no suggestion. Names are added
@@ -106,7 +110,8 @@ Public Class FindTmtTrafficControlForm
             DataGridView1.DataSource = New List(Of VMT_TRAFFIC_CONTROL_VO1)
             ApplyCustomStyleDG1()
 
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             BtnSearch.Enabled = True
             Cursor = Cursors.Default
@@ -142,10 +147,14 @@ Public Class FindTmtTrafficControlForm
 
             carrier = TxtCarriers.Text
 
-            ' Blank means no ID filter, which is sent as 0. Text over 19 digits overflows Long,
-            ' and non-numeric text fails CLng. Either error is rethrown by the Catch.
+            ' Blank means no ID filter, which is sent as 0. Text over 19 digits or non-numeric
+            ' text is reported and the search is not run.
             If TxtTruckerUid.Text.Trim() <> "" Then
-                truckerUid = CLng(TxtTruckerUid.Text)
+                If Not Long.TryParse(TxtTruckerUid.Text.Trim(), truckerUid) Then
+                    MessageBox.Show(LblTruckerUId.Text, Util.GetResxMessage("AppMsgBoxNotValidAlert"), MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                    TxtTruckerUid.Focus()
+                    Exit Sub
+                End If
             End If
 
             trucker = TxtTrucker.Text
@@ -235,7 +244,7 @@ Public Class FindTmtTrafficControlForm
 
     Private Sub TxtCarriers_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtCarriers.KeyUp, TxtTruckerUid.KeyUp, TxtTrucker.KeyUp, TxtPlate.KeyUp
         ' Key code 13 is Enter. This handler is shared by all four filter text boxes.
-        If e.KeyValue = 13 Then
+        If e.KeyValue = 13 AndAlso BtnSearch.Enabled Then
             Search()
         End If
     End Sub

@@ -79,6 +79,10 @@ Public Class PickerScreenTests
                 Picker.TxtCarriers.Text = "Logística"
                 Picker.BtnSearch.PerformClick()
                 Assert.Equal(0, Picker.DataGridView1.Rows.Count)
+                ' An id too long for a number is refused with a message; each label stands beside its box.
+                Picker.TxtTruckerUid.Text = "12345678901234567890"
+                Assert.Single(Answering(Sub() Picker.BtnSearch.PerformClick()))
+                Assert.Equal(Picker.TableLayoutPanel2.GetRow(Picker.TxtTrucker), Picker.TableLayoutPanel2.GetRow(Picker.LblTrucker))
                 Picker.TxtCarriers.Text = "Transportes"
                 Picker.TxtTrucker.Text = "Ana"
                 Picker.TxtTruckerUid.Text = "1002"
