@@ -253,10 +253,10 @@ Public Class InterfaceInboundOrdersSPForm2
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ' Any exception from the load is discarded here. The completion handler then runs with
-            ' t, UId and CountRegister as they were before, which may be Nothing.
+            ' Any exception from the load is passed on to the completion handler through e.Error.
             Me.Initialize(ctx, Me.parametros)
-        Catch
+        Catch ex As Exception
+            Throw
         End Try
     End Sub
 
@@ -268,7 +268,13 @@ Public Class InterfaceInboundOrdersSPForm2
 
             Me.LoadingCircle1.Visible = False
             Me.LoadingCircle1.Active = False
-            ' t is Nothing when the load failed or the file type was neither xls nor xlsx.
+            If e.Error IsNot Nothing Then
+                Dim fParentErr As InterfaceInboundOrdersSPMDI = CType(Me.ParentForm, InterfaceInboundOrdersSPMDI)
+                fParentErr.BtnBack.Enabled = True
+                MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
+                Exit Sub
+            End If
+            ' t is Nothing when the file type was neither xls nor xlsx.
             Me.DataGridView1.DataSource = Me.t
             Dim fParent As InterfaceInboundOrdersSPMDI = CType(Me.ParentForm, InterfaceInboundOrdersSPMDI)
             fParent.BtnBack.Enabled = True
