@@ -13,6 +13,7 @@ Public Class PrintPackingSlipInboundForm
     Dim ctx As SecurityContext
     Dim ServiceInbound As IServiceInbound = New ServiceInbound
     Dim _Row As DataRow = Nothing
+    Dim _Refreshing As Boolean = False
 
     ''' <summary>
     ''' Row must carry every TPS_, TTC_, IBO_, IBT_, PTF_ and TRK_ column read in RefreshReport, and
@@ -196,8 +197,13 @@ Public Class PrintPackingSlipInboundForm
             ReportViewer1.LocalReport.DataSources.Add(rpdsOwn)
             '---Llenar Tabla Owner---
 
-            ReportViewer1.LocalReport.Refresh()
-            ReportViewer1.RefreshReport()
+            _Refreshing = True
+            Try
+                ReportViewer1.LocalReport.Refresh()
+                ReportViewer1.RefreshReport()
+            Finally
+                _Refreshing = False
+            End Try
         Catch ex As Exception
             ' Every failure above ends here. The viewer keeps whatever layout, parameters and data
             ' were set before the failure.
@@ -210,6 +216,7 @@ Public Class PrintPackingSlipInboundForm
     ''' A refresh from the viewer rebuilds the parameters and data sources through RefreshReport.
     ''' </summary>
     Private Sub ReportViewer1_ReportRefresh(sender As Object, e As CancelEventArgs) Handles ReportViewer1.ReportRefresh
+        If _Refreshing Then Return
         RefreshReport()
     End Sub
 End Class
