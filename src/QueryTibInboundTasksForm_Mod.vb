@@ -154,9 +154,7 @@ Public Class QueryTibInboundTasksForm_Mod
                                                 True, GetType(String), CType(1, CCLControls.Controls.TipoCampoDataGridView), True, True, True, CType(3, CCLControls.Controls.TipoOrden), True, True, 80, CType(1, CCLControls.Controls.TipoDeLetra), 0, False, False, "A", "I", "", False, CType(2, CCLControls.Controls.CCLBoolean), "", False, False, Nothing)
             CCLDatagridControl1.AgregarColumnas("TSK_MODIFIED_ON", Util.GetResxMessage("AudModifiedOnLbl"),
                                                 True, GetType(String), CType(1, CCLControls.Controls.TipoCampoDataGridView), True, True, True, CType(3, CCLControls.Controls.TipoOrden), True, True, 80, CType(1, CCLControls.Controls.TipoDeLetra), 0, False, False, "A", "I", "", False, CType(2, CCLControls.Controls.CCLBoolean), "", False, False, Nothing)
-            CCLDatagridControl1.AgregarColumnas("TSK_VERSION", Util.GetResxMessage("TibInboundTasksUserLbl"),
-                                                True, GetType(String), CType(1, CCLControls.Controls.TipoCampoDataGridView), True, True, True, CType(3, CCLControls.Controls.TipoOrden), True, True, 80, CType(1, CCLControls.Controls.TipoDeLetra), 0, False, False, "A", "I", "", False, CType(2, CCLControls.Controls.CCLBoolean), "", False, False, Nothing)
-            CCLDatagridControl1.AgregarColumnas("USR_NAME", Util.GetResxMessage("AudVersionLbl"),
+            CCLDatagridControl1.AgregarColumnas("TSK_VERSION", Util.GetResxMessage("AudVersionLbl"),
                                                 True, GetType(String), CType(1, CCLControls.Controls.TipoCampoDataGridView), True, True, True, CType(3, CCLControls.Controls.TipoOrden), True, True, 80, CType(1, CCLControls.Controls.TipoDeLetra), 0, False, False, "A", "I", "", False, CType(2, CCLControls.Controls.CCLBoolean), "", False, False, Nothing)
 
             ' The hidden columns TSK_OWNER_ID, TSK_DEPOT_ID, TSK_USER_ID and TIB_ID are read by

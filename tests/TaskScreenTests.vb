@@ -98,6 +98,8 @@ Public Class TaskScreenTests
             Assert.Empty(Answering(Sub() CType(Users("UNameToolStripMenuItem_oper1*2"), ToolStripMenuItem).PerformClick()))
             Assert.Equal(2L, StoredTask(Task).TSK_USER_ID)
             Assert.Equal("oper1", CStr(GridRows(Screen.CCLDatagridControl1).Single()("USR_NAME")))
+            Dim Columns = Screen.CCLDatagridControl1.CCLDataGridView.Columns
+            Assert.Equal({Text("TibInboundTasksUserLbl"), Text("AudVersionLbl")}, {Columns("USR_NAME").HeaderText, Columns("TSK_VERSION").HeaderText})
 
             ' The current user is the checked item: clicking it again clears the user.
             SelectRow(Screen.CCLDatagridControl1, "TSK_ID", Task.ToString)
