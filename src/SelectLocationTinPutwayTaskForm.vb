@@ -54,6 +54,9 @@ Public Class SelectLocationTinPutwayTaskForm
     End Sub
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As System.Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                Throw e.Error
+            End If
             CmbLocationType.DataSource = LocationTypes.ToArray
             CmbLocationType.DisplayMember = "LCT_DESCRIPTION"
             CmbLocationType.ValueMember = "LCT_CODE"
@@ -72,7 +75,8 @@ Public Class SelectLocationTinPutwayTaskForm
             ' ApplyCustomStyleDG1 can find LOC_DESCRIPTION and LOC_STATE.
             DataGridView1.DataSource = New List(Of VLY_LOCATIONS_VO1)
             ApplyCustomStyleDG1()
-        Catch
+        Catch ex As Exception
+            MessageBox.Show(ex.Message)
         Finally
             ' Runs even when binding fails, so the wait cursor set on Load is always cleared.
             BtnSearch.Enabled = True
