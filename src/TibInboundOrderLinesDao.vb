@@ -32,6 +32,8 @@ Public Class TibInboundOrderLinesDao
             ' rows 101 to 150.
             If Take = 0 AndAlso Skip = 0 Then
                 Return query.ToList()
+            ElseIf Take = 0 Then
+                Return query.Skip(Skip).ToList()
             Else
                 Return query.Skip(Skip).Take(Take).ToList()
             End If
