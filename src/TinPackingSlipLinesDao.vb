@@ -43,9 +43,8 @@ Public Class TinPackingSlipLinesDao
 
     Public Function GetListVO1_2(PackingSlipId As Long, InOrderId As Long) As List(Of VIN_PACKING_SLIPLINES_VO1)
         Try
-            ' A slip line with a null serial never passes NOT IN. If any IOL_SERIAL on the order
-            ' is null, NOT IN matches nothing and the list is empty. Deleted inbound lines are not
-            ' filtered, so their serials still exclude slip lines.
+            ' A slip line with a null serial never passes NOT IN. Null serials and deleted lines
+            ' on the inbound order are left out of the subquery.
             Dim q As String = "select * 
 from VIN_PACKING_SLIPLINES_VO1 
 where PSL_PACKINGSLIP_ID = :PSL_PACKINGSLIP_ID 
@@ -53,6 +52,8 @@ where PSL_PACKINGSLIP_ID = :PSL_PACKINGSLIP_ID
     SELECT IOL_SERIAL 
       FROM TIB_INBOUND_ORDERLINES 
       WHERE IOL_INORDER_ID = :IOL_INORDER_ID 
+        AND IOL_SERIAL IS NOT NULL 
+        AND IOL_DELETED = 'N' 
   ) "
             ' Ids are written into the SQL text. Each placeholder appears once here.
             q = q.Replace(":PSL_PACKINGSLIP_ID", CStr(PackingSlipId))

@@ -8,17 +8,23 @@ Public Class PrintTests
 
     ''' <summary>
     ''' Opens the print screen from the packing-slip query as a user does, for slip 1 (its truck
-    ''' checked in) and slip 3 (no truck, so no check-in, plate or trucker, and no notes or platform).
+    ''' checked in), slip 3 (no truck, so no check-in, plate or trucker, and no notes or platform) and a
+    ''' slip of its own whose line carries a serial that its order, with an unserialised line, lacks.
     ''' </summary>
     <Theory>
     <InlineData("TlsPrint", GetType(PrintPackingSlipInboundForm), "NorroNor.PackingSlip.rdlc", 40)>
     <InlineData("TlsPrintNoSerial", GetType(PrintPackingSlipInboundNoSerialForm), "NorroNor.PackingSlipNoSerial.rdlc", 39)>
     Public Sub TheSlipShowsItsHeaderLinesAndOwnerWithEveryParameterAndDataSet(Item As String, Layout As Type, Definition As String, Parameters As Integer)
         Dim Session = SeededSession()
+        Dim Own = NewOrder("PRINT-SERIAL", 1)(1)
+        Using Context As New ContextInbound
+            Context.TIN_PACKING_SLIPLINES.Single(Function(l) l.PSL_PACKINGSLIP_ID = Own).PSL_SERIAL = "SN-9001"
+            Context.SaveChanges()
+        End Using
         Dim Screen As New QueryTinPackingSlipForm_Mod(Session)
         Screen.Show()
         Try
-            For Each Slip In {1L, 3L}
+            For Each Slip In {1L, 3L, Own}
                 Screen.TxtPackingSlipId.Text = Slip.ToString
                 Screen.BtnSearch.PerformClick()
                 SelectRow(Screen.CCLDatagridControl1, "TPS_ID", Slip)
@@ -39,6 +45,8 @@ Public Class PrintTests
                     Using Context As New ContextInbound
                         Assert.Equal(Context.TIN_PACKING_SLIPLINES.Count(Function(l) l.PSL_PACKINGSLIP_ID = Slip AndAlso l.PSL_DELETED = "N"), Lines.Count)
                     End Using
+                    Dim Boxed = Source(Of VIN_PACKING_SLIPLINES_VO1)(Report, "DataSet4")
+                    Assert.Equal(If(Slip = Own, {"SN-9001"}, New String() {}), Boxed.Select(Function(l) l.PSL_SERIAL))
                     Assert.Same(Session.Owner, Source(Of SWSecure.TMT_OWNERS)(Report, "DataSet3").Single())
 
                     Dim Shown = Viewer.Controls.OfType(Of TextBox).Single().Text
