@@ -41,10 +41,11 @@ Public Class TmtProvidersForm
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
         Try
-            ' This runs on the worker thread, so it touches no controls. Any failure is discarded,
-            ' and StateTypes keeps its previous value, which is Nothing on the first load.
+            ' This runs on the worker thread, so it touches no controls. Any failure is passed on
+            ' to RunWorkerCompleted through e.Error, and StateTypes keeps its previous value.
             StateTypes = ServiceInbound.TlyStateTypes()
         Catch
+            Throw
         End Try
     End Sub
 
@@ -55,6 +56,10 @@ Public Class TmtProvidersForm
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
+            If e.Error IsNot Nothing Then
+                CCLControls.CCLUtilidades.ShowError(e.Error)
+                Exit Sub
+            End If
             ' StateTypes must be non-null and hold at least one item. DataSource is set before the
             ' members so DisplayMember and ValueMember resolve against the array's items.
             Me.CmbState.DataSource = StateTypes.ToArray()
@@ -64,7 +69,7 @@ Public Class TmtProvidersForm
             ' CODE.
             Me.CmbState.SelectedIndex = 0
         Catch ex As Exception
-            Throw
+            CCLControls.CCLUtilidades.ShowError(ex)
         Finally
             BtnSearch.Enabled = True
             Me.Cursor = Cursors.Default
@@ -246,7 +251,7 @@ Public Class TmtProvidersForm
     Private Sub Search_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtName.KeyUp, TxtUid.KeyUp, CmbState.KeyUp, TxtContact.KeyUp
         ' Enter in any filter field restarts the search from the first record. LoadDatos already
         ' shows its own errors.
-        If e.KeyCode.Equals(Keys.Enter) Then
+        If e.KeyCode.Equals(Keys.Enter) AndAlso BtnSearch.Enabled Then
             LoadDatos(True)
         End If
     End Sub
