@@ -28,17 +28,19 @@ Public Class Util
 
         ' The query runs on the first MoveNext, and its single row is read. Every call advances
         ' the sequence, even if the caller discards the value.
-        Dim Enu As IEnumerator(Of Long) = Context.Database.SqlQuery(Of Long)(Sql).GetEnumerator()
-        Enu.MoveNext()
-        Return Enu.Current
+        Using Enu As IEnumerator(Of Long) = Context.Database.SqlQuery(Of Long)(Sql).GetEnumerator()
+            Enu.MoveNext()
+            Return Enu.Current
+        End Using
     End Function
 
     Public Shared Function GetCurrentDate(ByRef Context As ContextInbound) As Date
         ' Takes the date from the database server, not from the local machine clock.
         Dim Sql As String = "SELECT CURRENT_DATE FROM DUAL"
-        Dim Enu As IEnumerator(Of Date) = Context.Database.SqlQuery(Of Date)(Sql).GetEnumerator()
-        Enu.MoveNext()
-        Return Enu.Current
+        Using Enu As IEnumerator(Of Date) = Context.Database.SqlQuery(Of Date)(Sql).GetEnumerator()
+            Enu.MoveNext()
+            Return Enu.Current
+        End Using
     End Function
 
     Public Enum TaskTypes
@@ -241,7 +243,7 @@ Public Class Util
             ' A month outside 1–12 or a year outside 1–9999 makes DaysInMonth throw, so the method
             ' returns False.
             Dim DiasEnMes As Integer = Date.DaysInMonth(Anio, Mes)
-            If Dia <= DiasEnMes Then
+            If Dia >= 1 AndAlso Dia <= DiasEnMes Then
                 Return True
             Else
                 Return False
@@ -293,6 +295,9 @@ Public Class Util
                 End If
                 If Value.GetType() Is GetType(String) Then
                     If Not String.IsNullOrEmpty(Value) Then Parameter.Value = Value
+                End If
+                If TypeOf Value Is Date OrElse TypeOf Value Is Double OrElse TypeOf Value Is Boolean Then
+                    Parameter.Value = Value
                 End If
             End If
             Comando.Parameters.Add(Parameter)
