@@ -23,6 +23,8 @@ Public Class VinPutawayTaskDao
             ' Sorting must come before Skip and Take so each page is cut from the sorted sequence.
             If SortExpression IsNot Nothing Then
                 query = query.OrderBy(SortExpression)
+            Else
+                query = query.OrderBy(Function(o) o.TSK_DATE)
             End If
 
             Return query.Skip(Skip).Take(Take).ToList()
