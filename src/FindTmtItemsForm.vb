@@ -204,6 +204,7 @@ Public Class FindTmtItemsForm
             Uoms = ServiceInbound.TinUomsGetCList
 
         Catch ex As Exception
+            Throw
         End Try
 
     End Sub
@@ -213,7 +214,7 @@ Public Class FindTmtItemsForm
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(sender As Object, e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
-
+            If e.Error IsNot Nothing Then Throw e.Error
 
             CmbTypeItem.DataSource = ItemTypes.ToArray
             CmbTypeItem.DisplayMember = "ITT_DESCRIPTION"
@@ -231,7 +232,7 @@ Public Class FindTmtItemsForm
             ApplyCustomStyleDG2()
 
         Catch ex As Exception
-            Throw ex
+            CCLControls.CCLUtilidades.ShowError(ex.Message)
         Finally
 
             TxtSku.Focus()
@@ -329,7 +330,7 @@ Public Class FindTmtItemsForm
     End Sub
 
     Private Sub TxtSku_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TxtSku.KeyUp, TxtDescription.KeyUp
-        If e.KeyValue = 13 Then
+        If e.KeyValue = 13 AndAlso BtnSearch.Enabled Then
             ' Key code 13 is Enter. A new search starts again from the first page. Only TxtSku and
             ' TxtDescription are wired to this handler.
             CurrentIndex = 0

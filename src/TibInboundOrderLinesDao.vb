@@ -24,9 +24,11 @@ Public Class TibInboundOrderLinesDao
                                                                       Where o.IOL_INORDER_ID = InboundOrderId
                                                               Select o)
             ' Sorting comes before Skip/Take so pages follow the sort order. Entity Framework only
-            ' accepts Skip on sorted input, so paged calls need a sort expression.
+            ' accepts Skip on sorted input, so without a sort expression lines go in id order.
             If SortExpression IsNot Nothing Then
                 query = query.OrderBy(SortExpression)
+            Else
+                query = query.OrderBy(Function(o) o.IOL_ID)
             End If
             ' Pages only when Skip or Take is nonzero. For example, Skip 100 and Take 50 return
             ' rows 101 to 150.
