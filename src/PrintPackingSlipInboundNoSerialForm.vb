@@ -12,6 +12,7 @@ Public Class PrintPackingSlipInboundNoSerialForm
     Private ctx As SecurityContext
     Dim ServiceInbound As IServiceInbound = New ServiceInbound
     Private _Row As DataRow = Nothing
+    Private _Refreshing As Boolean = False
 
     ''' <summary>
     ''' Row must hold the TPS_, IBO_, TTC_, TRK_NAME, PTF_DESCRIPTION and IBT_DESCRIPTION columns
@@ -176,8 +177,13 @@ Public Class PrintPackingSlipInboundNoSerialForm
             Dim rdsOwner As New ReportDataSource("DataSet3", _Owner)
             Me.ReportViewer1.LocalReport.DataSources.Add(rdsOwner)
 
-            Me.ReportViewer1.LocalReport.Refresh()
-            Me.ReportViewer1.RefreshReport()
+            _Refreshing = True
+            Try
+                Me.ReportViewer1.LocalReport.Refresh()
+                Me.ReportViewer1.RefreshReport()
+            Finally
+                _Refreshing = False
+            End Try
 
         Catch ex As Exception
             ' Any failure while building the report is shown to the user and not rethrown.
@@ -192,6 +198,7 @@ Public Class PrintPackingSlipInboundNoSerialForm
     ''' parameter and data source is reset, instead of re-rendering the sources already attached.
     ''' </summary>
     Private Sub ReportViewer1_ReportRefresh(sender As Object, e As CancelEventArgs) Handles ReportViewer1.ReportRefresh
+        If _Refreshing Then Return
         RefreshReport()
     End Sub
 End Class
