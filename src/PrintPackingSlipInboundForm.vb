@@ -130,7 +130,7 @@ Public Class PrintPackingSlipInboundForm
             ' A DBNull in TPS_ID or TPS_ORDER_ID fails the cast and ends in the error message
             ' below.
             Dim ListPackingSlipLines = ServiceInbound.TinPackingSlipLinesGetListVo1(CType(_Row("TPS_ID"), Long))
-            'Inicio Agregado 17/10/2019 - HT1013
+            'Inicio Agregado 17/10/2019
             Dim ListPackingSlipBoxedLines = ServiceInbound.TinPackingSlipLinesGetListVo1_2(CType(_Row("TPS_ID"), Long), CType(_Row("TPS_ORDER_ID"), Long))
 
             ' This method runs again on each viewer refresh, so clearing first means each run
@@ -143,7 +143,7 @@ Public Class PrintPackingSlipInboundForm
             '---Llenar Tabla PSL_BOXED's---
             Dim rpdsBoxedPrsl As New ReportDataSource("DataSet4", ListPackingSlipBoxedLines)
             ReportViewer1.LocalReport.DataSources.Add(rpdsBoxedPrsl)
-            'Fin Agregado 17/10/2019 - HT1013
+            'Fin Agregado 17/10/2019
 
             '---Llenar Tabla inbound's---
             Dim ListPackingSlip As New List(Of VIN_INBOUND_PACKINGSLIP_VO1)

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The screens of issue 16, opened as a caller would against the seeded database: the item picker
+''' The picker screens, opened as a caller would against the seeded database: the item picker
 ''' with its basket, the truck picker, and the providers of the owner.
 ''' </summary>
 Public Class PickerScreenTests

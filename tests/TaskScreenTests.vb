@@ -1,5 +1,5 @@
 ''' <summary>
-''' The task screens of issue 13 against the seeded database: inbound tasks and its row menu, the
+''' The task screens against the seeded database: inbound tasks and its row menu, the
 ''' assign-user dialog, putaway tasks with the location picker, inbound work orders and the
 ''' generated-against-located LPN report. Each test makes the tasks it changes.
 ''' </summary>
