@@ -619,8 +619,7 @@ Public Class AssingTaskForm
     End Sub
 
     Private Sub TxtUser_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TxtUser.KeyUp
-        ' KeyValue 13 is the Enter key.
-        If e.KeyValue = 13 AndAlso BtnSearch.Enabled Then
+        If e.KeyValue = Keys.Enter AndAlso BtnSearch.Enabled Then
             Search(True)
         End If
     End Sub

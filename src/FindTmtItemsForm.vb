@@ -330,8 +330,8 @@ Public Class FindTmtItemsForm
     End Sub
 
     Private Sub TxtSku_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles TxtSku.KeyUp, TxtDescription.KeyUp
-        If e.KeyValue = 13 AndAlso BtnSearch.Enabled Then
-            ' Key code 13 is Enter. A new search starts again from the first page. Only TxtSku and
+        If e.KeyValue = Keys.Enter AndAlso BtnSearch.Enabled Then
+            ' A new search starts again from the first page. Only TxtSku and
             ' TxtDescription are wired to this handler.
             CurrentIndex = 0
             Search()

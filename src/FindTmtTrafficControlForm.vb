@@ -243,8 +243,8 @@ Public Class FindTmtTrafficControlForm
 #End Region
 
     Private Sub TxtCarriers_KeyUp(sender As Object, e As KeyEventArgs) Handles TxtCarriers.KeyUp, TxtTruckerUid.KeyUp, TxtTrucker.KeyUp, TxtPlate.KeyUp
-        ' Key code 13 is Enter. This handler is shared by all four filter text boxes.
-        If e.KeyValue = 13 AndAlso BtnSearch.Enabled Then
+        ' This handler is shared by all four filter text boxes.
+        If e.KeyValue = Keys.Enter AndAlso BtnSearch.Enabled Then
             Search()
         End If
     End Sub

@@ -269,8 +269,7 @@ Public Class InterfaceInboundOrdersSPForm2
             Me.LoadingCircle1.Visible = False
             Me.LoadingCircle1.Active = False
             If e.Error IsNot Nothing Then
-                Dim fParentErr As InterfaceInboundOrdersSPMDI = CType(Me.ParentForm, InterfaceInboundOrdersSPMDI)
-                fParentErr.BtnBack.Enabled = True
+                CType(Me.ParentForm, InterfaceInboundOrdersSPMDI).BtnBack.Enabled = True
                 MsgBox(e.Error.Message, MsgBoxStyle.Exclamation)
                 Exit Sub
             End If
