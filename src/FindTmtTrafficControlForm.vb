@@ -77,10 +77,7 @@ Public Class FindTmtTrafficControlForm
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
-            If e.Error IsNot Nothing Then
-                MessageBox.Show(e.Error.Message)
-                Exit Sub
-            End If
+            If e.Error IsNot Nothing Then Throw e.Error
             CmbState.DataSource = StateTypes.ToArray()
             CmbState.DisplayMember = "DESCRIPTION"
             CmbState.ValueMember = "CODE"

@@ -25,11 +25,7 @@ Public Class TibInboundOrderLinesDao
                                                               Select o)
             ' Sorting comes before Skip/Take so pages follow the sort order. Entity Framework only
             ' accepts Skip on sorted input, so without a sort expression lines go in id order.
-            If SortExpression IsNot Nothing Then
-                query = query.OrderBy(SortExpression)
-            Else
-                query = query.OrderBy(Function(o) o.IOL_ID)
-            End If
+            query = query.OrderBy(If(SortExpression, "IOL_ID"))
             ' Pages only when Skip or Take is nonzero. For example, Skip 100 and Take 50 return
             ' rows 101 to 150.
             If Take = 0 AndAlso Skip = 0 Then

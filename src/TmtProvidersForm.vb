@@ -56,10 +56,7 @@ Public Class TmtProvidersForm
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         Try
-            If e.Error IsNot Nothing Then
-                CCLControls.CCLUtilidades.ShowError(e.Error)
-                Exit Sub
-            End If
+            If e.Error IsNot Nothing Then Throw e.Error
             ' StateTypes must be non-null and hold at least one item. DataSource is set before the
             ' members so DisplayMember and ValueMember resolve against the array's items.
             Me.CmbState.DataSource = StateTypes.ToArray()

@@ -21,11 +21,7 @@ Public Class VinPutawayTaskDao
             Select o
 
             ' Sorting must come before Skip and Take so each page is cut from the sorted sequence.
-            If SortExpression IsNot Nothing Then
-                query = query.OrderBy(SortExpression)
-            Else
-                query = query.OrderBy(Function(o) o.TSK_DATE)
-            End If
+            query = query.OrderBy(If(SortExpression, "TSK_DATE"))
 
             Return query.Skip(Skip).Take(Take).ToList()
 
