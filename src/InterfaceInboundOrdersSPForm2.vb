@@ -130,12 +130,12 @@ Public Class InterfaceInboundOrdersSPForm2
                 ' An empty sheet produces a file with the header line only.
                 For Each dr As DataRow In t.Rows
                     ' A data line for process 42 reads "42;owner;depot;1;a;b;user;" and ends with
-                    ' a semicolon after the user name. Cell values go out unquoted through
-                    ' ToString, so DBNull becomes an empty field. A ";" or line feed inside a cell
-                    ' adds a field or a line.
+                    ' a semicolon after the user name. Cell values go out through ToString, so
+                    ' DBNull becomes an empty field. A value holding ";", a quote or a line break
+                    ' goes out in double quotes, its quotes doubled.
                     header &= row & _
                         String.Format("{0};", registro.ToString) & _
-                        String.Join(Of String)(";", (From item In dr.ItemArray Select s = item.ToString)) & _
+                        String.Join(Of String)(";", (From item In dr.ItemArray Let v = item.ToString Select s = If(v.IndexOfAny((";""" & vbCrLf).ToCharArray) < 0, v, """" & v.Replace("""", """""") & """"))) & _
                         ";" & ctx.UserName & ";" & vbLf
                     registro += 1
                 Next

@@ -223,21 +223,23 @@ Public Class TibInboundOrdersDao
 
     ''' <summary>
     ''' Loads the rows InterfaceInboundOrdersSPForm2 wrote to Temp\inboundorders_&lt;Uid&gt;.csv (under
-    ''' the current directory; header line of column names, fields separated by ";") into
+    ''' the current directory; header line of column names, fields separated by ";", a field in double
+    ''' quotes may hold ";", doubled quotes and line breaks) into
     ''' TIB_INBOUND_ORDERS_LOAD, then runs the import procedure over them and hands back its counts.
     ''' </summary>
     Public Sub ExecuteImportOrders(ByVal Uid As Decimal, ByVal UName As String, ByRef InsertedRows As Integer?, ByRef ReadRows As Integer?)
         Try
-            Dim Lines = IO.File.ReadAllLines(IO.Path.Combine(IO.Directory.GetCurrentDirectory(), "Temp", "inboundorders_" & Uid.ToString() & ".csv"))
-            Dim Columns = Lines(0).Split(";"c)
-            ' Column names go into the SQL text, so only plain identifiers pass.
-            If Not Columns.All(Function(c) Regex.IsMatch(c, "^[A-Za-z_][A-Za-z0-9_]*$")) Then Throw New ArgumentException(Util.GetResxMessage("TmtInterfaceInvalidFileAlert"))
-            Dim Sql As String = "INSERT INTO TIB_INBOUND_ORDERS_LOAD (" & String.Join(", ", Columns) & ") VALUES (" & String.Join(", ", Columns.Select(Function(c, i) "{" & i & "}")) & ")"
-            Context.Database.ExecuteSqlCommand("DELETE FROM TIB_INBOUND_ORDERS_LOAD WHERE IBL_PROCESS_ID = {0}", Uid)
-            For Each Line In Lines.Skip(1).Where(Function(l) l.Trim() <> "")
-                Dim Values = Line.Split(";"c).Concat(Enumerable.Repeat("", Columns.Length)).Take(Columns.Length)
-                Context.Database.ExecuteSqlCommand(Sql, Values.Select(Function(v) If(v = "", CObj(DBNull.Value), v)).ToArray())
-            Next
+            Using Reader As New FileIO.TextFieldParser(IO.Path.Combine(IO.Directory.GetCurrentDirectory(), "Temp", "inboundorders_" & Uid.ToString() & ".csv")) With {.Delimiters = {";"}, .HasFieldsEnclosedInQuotes = True, .TrimWhiteSpace = False}
+                Dim Columns = Reader.ReadFields()
+                ' Column names go into the SQL text, so only plain identifiers pass.
+                If Not Columns.All(Function(c) Regex.IsMatch(c, "^[A-Za-z_][A-Za-z0-9_]*$")) Then Throw New ArgumentException(Util.GetResxMessage("TmtInterfaceInvalidFileAlert"))
+                Dim Sql As String = "INSERT INTO TIB_INBOUND_ORDERS_LOAD (" & String.Join(", ", Columns) & ") VALUES (" & String.Join(", ", Columns.Select(Function(c, i) "{" & i & "}")) & ")"
+                Context.Database.ExecuteSqlCommand("DELETE FROM TIB_INBOUND_ORDERS_LOAD WHERE IBL_PROCESS_ID = {0}", Uid)
+                Do Until Reader.EndOfData
+                    Dim Values = Reader.ReadFields().Concat(Enumerable.Repeat("", Columns.Length)).Take(Columns.Length)
+                    Context.Database.ExecuteSqlCommand(Sql, Values.Select(Function(v) If(v = "", CObj(DBNull.Value), v)).ToArray())
+                Loop
+            End Using
             Dim p_MSG As New ObjectParameter("P_MSG", GetType(String))
             Dim p_INSERTED_ROWS As New ObjectParameter("P_INSERTED_ROWS", GetType(Integer))
             Dim p_ROWS_READ As New ObjectParameter("P_ROWS_READ", GetType(Integer))

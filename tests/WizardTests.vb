@@ -14,7 +14,7 @@ Public Class WizardTests
         Directory.CreateDirectory(Path.Combine(Directory.GetCurrentDirectory(), "Temp"))
         File.WriteAllText(Path.Combine(Directory.GetCurrentDirectory(), "Temp", "inboundorders_" & Uid & ".csv"),
             "IBL_PROCESS_ID;IBL_OWNER_ID;IBL_DEPOT_ID;IBL_LINE_IDX;N_ORDER;PROVIDER_UID;ORDER_DATE;SERVICE_DATE;INBOUNDTYPE_CODE;NOTE;SKU;QTY;UOM_CODE;VALUE;REFERENCE;OBL_CREATED_BY" & vbLf &
-            Uid & ";1;1;1;" & Order & ";PRV001;2026-01-10;;COM;;A-100;12;UN;;;admin;" & vbLf &
+            Uid & ";1;1;1;" & Order & ";PRV001;2026-01-10;;COM;""Frágil; """"arriba""""" & vbLf & "2 cajas"";A-100;12;UN;;;admin;" & vbLf &
             Uid & ";1;1;2;" & Order & ";PRV001;2026-01-10;;COM;;A-200;3;CJ;;;admin;" & vbLf &
             Uid & ";1;1;3;" & Order & ";PRV001;2026-01-10;;COM;;NO-SUCH;1;UN;;;admin;" & vbLf)
         Using Wizard As New InterfaceInboundOrdersSPMDI(ScreenTestKit.SeededSession())
@@ -28,6 +28,7 @@ Public Class WizardTests
         End Using
         Using Context As New ContextInbound
             Dim Imported = Context.TIB_INBOUND_ORDERS.Single(Function(o) o.IBO_ORDER = Order)
+            Assert.Equal("Frágil; ""arriba""" & vbLf & "2 cajas", Imported.IBO_NOTE)
             Assert.Equal({12D, 3D}, Context.TIB_INBOUND_ORDERLINES.Where(Function(l) l.IOL_INORDER_ID = Imported.IBO_ID).OrderBy(Function(l) l.IOL_ITEM_ID).Select(Function(l) l.IOL_QTY).ToArray())
         End Using
     End Sub
